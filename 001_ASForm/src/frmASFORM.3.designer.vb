@@ -1,0 +1,67 @@
+Partial Class frmASFORM
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtosigcfhemd As System.Windows.Forms.RichTextBox
+    Friend WithEvents rbosigcfhemp As System.Windows.Forms.RadioButton
+    Friend WithEvents rbosigcfhemi As System.Windows.Forms.RadioButton
+    Friend WithEvents cbosigcfhem As System.Windows.Forms.CheckBox
+    Friend WithEvents rbosigcfno As System.Windows.Forms.RadioButton
+    Friend WithEvents rbosigcfyes As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbhraadno As System.Windows.Forms.RadioButton
+    Friend WithEvents rbhraadyes As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents txthraadother As System.Windows.Forms.RichTextBox
+    Friend WithEvents cbhraadprola As System.Windows.Forms.CheckBox
+    Friend WithEvents cbhraadbleed As System.Windows.Forms.CheckBox
+    Friend WithEvents cbhraadstool As System.Windows.Forms.CheckBox
+    Friend WithEvents cbhraaddiffu As System.Windows.Forms.CheckBox
+    Friend WithEvents cbhraadpaint As System.Windows.Forms.CheckBox
+    Friend WithEvents cbhraadhemor As System.Windows.Forms.CheckBox
+    Friend WithEvents cbhraadswell As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbingnndnc As System.Windows.Forms.RadioButton
+    Friend WithEvents rbingnnno As System.Windows.Forms.RadioButton
+    Friend WithEvents rbingnnyes As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtingnnspeci As System.Windows.Forms.RichTextBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbdarenrmlna As System.Windows.Forms.RadioButton
+    Friend WithEvents rbdarenrmlno As System.Windows.Forms.RadioButton
+    Friend WithEvents rbdarenrmlye As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtdaredescri As System.Windows.Forms.RichTextBox
+    Friend WithEvents cbdaresuspca As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtdareother As System.Windows.Forms.RichTextBox
+    Friend WithEvents cbdarehardma As System.Windows.Forms.CheckBox
+    Friend WithEvents cbdareulcer As System.Windows.Forms.CheckBox
+    Friend WithEvents cbdareindura As System.Windows.Forms.CheckBox
+    Friend WithEvents cbdarethicke As System.Windows.Forms.CheckBox
+    Friend WithEvents cbdaregranul As System.Windows.Forms.CheckBox
+    Friend WithEvents cbdarewarty As System.Windows.Forms.CheckBox
+    Friend WithEvents cbdareanalpa As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtresprosspe As System.Windows.Forms.RichTextBox
+    Friend WithEvents rbresprosabs As System.Windows.Forms.RadioButton
+    Friend WithEvents rbresprosina As System.Windows.Forms.RadioButton
+    Friend WithEvents rbresprosabn As System.Windows.Forms.RadioButton
+    Friend WithEvents rbresprosnor As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtaspother As System.Windows.Forms.RichTextBox
+    Friend WithEvents cbasppainras As System.Windows.Forms.CheckBox
+    Friend WithEvents cbasppainbow As System.Windows.Forms.CheckBox
+    Friend WithEvents cbasplumprep As System.Windows.Forms.CheckBox
+    Friend WithEvents cbaspbleedin As System.Windows.Forms.CheckBox
+    Friend WithEvents cbaspitching As System.Windows.Forms.CheckBox
+    Friend WithEvents cbaspirritat As System.Windows.Forms.CheckBox
+    Friend WithEvents cbasppainord As System.Windows.Forms.CheckBox
+    Friend WithEvents rbaspna As System.Windows.Forms.RadioButton
+    Friend WithEvents rbaspno As System.Windows.Forms.RadioButton
+    Friend WithEvents rbaspyes As System.Windows.Forms.RadioButton
+    Friend WithEvents lblansw As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,334 @@
+Imports System.IO
+Imports Newtonsoft.Json
+
+Imports SOAnnotationChart
+Imports SOAnnotationChartControl.SOAnnotationChartControl
+
+Partial Public Class frmASFORM
+    Inherits System.Windows.Forms.Form
+
+    Public Cancel As Boolean = False
+    Private thisVariationType As VariationType = VariationType.Anchor
+    Private thisDocType As String = ""
+    Private thisDocName As String = ""
+    'SOANNOptions, .Diagrams is a list of SOANNOptions so need a new constructor
+    Public diagramList As New SOANNOptions
+    'a copy of SOANN.SOAnnotationChartUserControl
+    Public _diagramIndex As Integer = -1 'should be position in listofdiagrams
+    ''' <summary>
+    ''' This instance is replaced by the editor's control when the editor closes with OK, so the
+    ''' handlers that update the header text afterwards target the replacement.
+    ''' </summary>
+    Dim SOAnnotationChartControl1 As New SOAnnotationChartControl.SOAnnotationChartControl
+
+    ''' <summary>
+    ''' Anchor runs the diagram editor outside the treatment arm; every other value, here HRA, runs
+    ''' it inside it.
+    ''' </summary>
+    Public Enum VariationType
+        Anchor
+        HRA
+    End Enum
+
+    ''' <summary>
+    ''' Prompts only when a record folder is open. The image is disposed on every path, including a
+    ''' declined prompt or no open folder, so callers must not use it after this call.
+    ''' </summary>
+    Public Sub AddNewImage(ByVal image As System.Drawing.Image)
+        If g_ManagerApplication.AllFolders.Folder.IsOpen Then
+            Dim r As DialogResult
+            r = MessageBox.Show("Save Summary Image?", "Summary Image", MessageBoxButtons.YesNo)
+            If r = DialogResult.Yes Then
+
+                Dim workingFolder As Object
+                Dim workingFolderDoc As Object
+                workingFolder = g_ManagerApplication.AllFolders.Folder
+                ' The document entry is created before the file exists; its fields are filled in
+                ' and flushed only after the image is written.
+                workingFolderDoc = workingFolder.Documents.Add("", "IMAGE", "", "")
+
+                Dim abslocation As String = "" 'new image file
+
+                ' The file name is the hex form of the six-digit yymmdd stamp followed by the hex
+                ' millisecond (0 to 999, so millisecond 255 adds "FF"). Within one day only the
+                ' millisecond part changes, so the loop keeps reading the clock until it produces
+                ' a name with no existing .jpg.
+                While True
+                    Dim dateStamp As Long
+                    Dim nowtime As Date
+                    Dim varMil As String
+                    nowtime = Now()
+                    'obtain timestamp as string to use as filename
+                    dateStamp = Format$(nowtime, "yymmdd")
+                    Dim thisDateHex As String = Hex$(dateStamp)
+                    Dim thisMs As Date = Date.Now
+                    varMil = thisDateHex + Hex(CLng(Replace((thisMs.Millisecond), ".", "")))
+                    abslocation = workingFolderDoc.abslocation & varMil
+                    If Not File.Exists(abslocation & ".jpg") Then
+                        Exit While
+                    End If
+                End While
+
+                'save image as {timestamp}.jpg
+                image.Save(abslocation & ".jpg")
+
+                workingFolderDoc.source = "ASForm Doc ID: " + Key
+
+                workingFolderDoc.Type = "IMAGE"
+
+                Dim fInfo As New FileInfo(abslocation & ".jpg")
+                ' Stores only the bare file name, not the full path, so the location is relative
+                ' to the document's folder.
+                workingFolderDoc.Location = fInfo.Name
+                workingFolderDoc.Descript = "Summary Image"
+
+                ' Persists the entry only after source, type, location and description are all
+                ' set.
+                workingFolderDoc.Flush()
+            End If
+        End If
+        image.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Returns the next chunk length, capped at 100. With stringLength 250 and i 200 it returns 50;
+    ''' with i 100 it returns 100.
+    ''' </summary>
+    Private Function determineIncrementAmount(ByVal i As Integer, ByVal stringLength As Integer)
+        If (stringLength - i) > 100 Then
+            Return 100
+        End If
+        Return stringLength - i
+    End Function
+
+#Region " RB Control Definitions "
+    ''' <summary>
+    ''' Each controller pairs one list of buttons or checkboxes with a second list and with the
+    ''' controls it manages. For yes/no questions the answer that reveals details goes in the first
+    ''' list. For the normal/abnormal question it is "no" (rbdarenrmlno), and for the specimen
+    ''' question it is the non-normal answers.
+    ''' </summary>
+    Private Sub buildRBControls()
+
+        '1.3321.	Remove %2
+        Dim rbcontrollers As RBController
+        rbcontrollers = New RBController(New List(Of RadioButton) From {Me.rbaspyes},
+                                         New List(Of RadioButton) From {Me.rbaspno, Me.rbaspna}
+                                        )
+        rbcontrollers.AddControl(cbasppainord)
+        rbcontrollers.AddControl(cbasplumprep)
+        rbcontrollers.AddControl(cbaspirritat)
+        rbcontrollers.AddControl(cbasppainbow)
+        rbcontrollers.AddControl(cbaspitching)
+        rbcontrollers.AddControl(cbaspbleedin)
+        rbcontrollers.AddControl(cbasppainras)
+        rbcontrollers.AddControl(txtaspother)
+
+        Dim rbcontrollere2 As RBController
+        rbcontrollere2 = New RBController(New List(Of RadioButton) From {Me.rbresprosina, Me.rbresprosabn, Me.rbresprosabs},
+                                          New List(Of RadioButton) From {Me.rbresprosnor})
+        rbcontrollere2.AddControl(txtresprosspe)
+
+        Dim rbcontrollere1 As RBController
+        rbcontrollere1 = New RBController(New List(Of RadioButton) From {Me.rbdarenrmlno},
+                                          New List(Of RadioButton) From {Me.rbdarenrmlye, Me.rbdarenrmlna})
+        rbcontrollere1.AddControl(cbdareanalpa)
+        rbcontrollere1.AddControl(cbdareindura)
+        rbcontrollere1.AddControl(cbdarewarty)
+        rbcontrollere1.AddControl(cbdareulcer)
+        rbcontrollere1.AddControl(cbdaregranul)
+        rbcontrollere1.AddControl(cbdarehardma)
+        rbcontrollere1.AddControl(cbdarethicke)
+        rbcontrollere1.AddControl(cbdaresuspca)
+        rbcontrollere1.AddControl(txtdaredescri)
+        rbcontrollere1.AddControl(txtdareother)
+
+        Dim rbcontrolleraca1 As RBController
+        rbcontrolleraca1 = New RBController(New List(Of RadioButton) From {Me.rbhraadno},
+                                           New List(Of RadioButton) From {Me.rbhraadyes})
+        rbcontrolleraca1.AddControl(cbhraadswell)
+        rbcontrolleraca1.AddControl(cbhraadstool)
+        rbcontrolleraca1.AddControl(cbhraadbleed)
+        rbcontrolleraca1.AddControl(cbhraadhemor)
+        rbcontrolleraca1.AddControl(cbhraadpaint)
+        rbcontrolleraca1.AddControl(cbhraadprola)
+        rbcontrolleraca1.AddControl(cbhraaddiffu)
+        rbcontrolleraca1.AddControl(txthraadother)
+
+        Dim rbcontrollermc1 As RBController
+        ' An empty first list means only rbosigcfno is tied to the group. The flag pattern differs
+        ' from the yes controller below, so the two controllers act on different subsets of
+        ' GroupBox11.
+        rbcontrollermc1 = New RBController(New List(Of RadioButton),
+                                           New List(Of RadioButton) From {Me.rbosigcfno})
+        rbcontrollermc1.AddControlsFromGroupBox(GroupBox11, True, True, True, True, True, True, True, True)
+
+        Dim rbcontrollermc2 As RBController
+        rbcontrollermc2 = New RBController(New List(Of RadioButton) From {Me.rbosigcfyes},
+                                           New List(Of RadioButton))
+        rbcontrollermc2.AddControlsFromGroupBox(GroupBox11, True, True, False, False, False, False, False, True)
+
+        Dim rbcontrollermcgb1 As RBController
+        ' These controllers are keyed on checkboxes rather than radio buttons. Each ticked finding
+        ' governs the detail controls inside its own group box.
+        rbcontrollermcgb1 = New RBController(New List(Of CheckBox) From {Me.cbosigcfhem},
+                                             New List(Of CheckBox))
+        rbcontrollermcgb1.AddControlsFromGroupBox(GroupBox13, False, False, True, True, False, False, False, True)
+
+        Dim rbcontrollermcgb2 As RBController
+        rbcontrollermcgb2 = New RBController(New List(Of CheckBox) From {Me.cbosigcffis},
+                                             New List(Of CheckBox))
+        rbcontrollermcgb2.AddControlsFromGroupBox(GroupBox14, False, False, True, True, False, False, False, True)
+
+        Dim rbcontrollermcgb3 As RBController
+        rbcontrollermcgb3 = New RBController(New List(Of CheckBox) From {Me.cbosigcffst},
+                                             New List(Of CheckBox))
+        rbcontrollermcgb3.AddControlsFromGroupBox(GroupBox15, False, False, True, True, False, False, False, True)
+
+        Dim rbcontrollermcgb4 As RBController
+        rbcontrollermcgb4 = New RBController(New List(Of CheckBox) From {Me.cbosigcfscr},
+                                             New List(Of CheckBox))
+        rbcontrollermcgb4.AddControlsFromGroupBox(GroupBox18, False, False, True, True, False, False, False, True)
+
+        Dim rbcontrollermcgb5 As RBController
+        rbcontrollermcgb5 = New RBController(New List(Of CheckBox) From {Me.cbosigcfhsv},
+                                             New List(Of CheckBox))
+        rbcontrollermcgb5.AddControlsFromGroupBox(GroupBox17, False, False, True, True, False, False, False, True)
+
+        Dim rbcontrollermcgb6 As RBController
+        rbcontrollermcgb6 = New RBController(New List(Of CheckBox) From {Me.cbosigcfexc},
+                                             New List(Of CheckBox))
+        rbcontrollermcgb6.AddControlsFromGroupBox(GroupBox16, False, False, True, True, False, False, False, True)
+
+        Dim rbcontrollermcgb7 As RBController
+        rbcontrollermcgb7 = New RBController(New List(Of CheckBox) From {Me.cbosigcfoth},
+                                             New List(Of CheckBox))
+        rbcontrollermcgb7.AddControlsFromGroupBox(GroupBox19, False, False, True, True, False, False, False, True)
+
+        Dim rbcontrollermcgb8 As RBController
+        rbcontrollermcgb8 = New RBController(New List(Of CheckBox) From {Me.cbosigcfbl},
+                                             New List(Of CheckBox))
+        rbcontrollermcgb8.AddControlsFromGroupBox(GroupBox25, False, False, True, True, False, False, False, True)
+
+        Dim rbcontrollersignb1 As RBController
+        rbcontrollersignb1 = New RBController(New List(Of RadioButton) From {Me.rbanswn},
+                                              New List(Of RadioButton) From {Me.rbanswy})
+        rbcontrollersignb1.AddControl(txtansspec)
+
+        ' Runs after every controller is registered, so the variation settings come after the
+        ' controllers' own setup.
+        Variation(thisVariationType, thisDocType)
+
+    End Sub
+#End Region
+
+    Private Sub txtstudyid_TextChanged(sender As Object, e As EventArgs) Handles txtstudyid.TextChanged
+        ' Both the study ID and the date feed the header, so a change to either rebuilds the
+        ' header from both current values.
+        SOAnnotationChartControl1.changeDescriptorImageHeaderText(createHeaderText(txtstudyid.Text, mtxtdate.Text))
+    End Sub
+
+    Private Sub mtxtdate_TextChanged(sender As Object, e As EventArgs) Handles mtxtdate.ValueChanged
+        SOAnnotationChartControl1.changeDescriptorImageHeaderText(createHeaderText(txtstudyid.Text, mtxtdate.Text))
+    End Sub
+
+    Private Sub frmASFORM_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+        ' Sizes from the outer form size rather than the client area. The fixed margins absorb the
+        ' frame and leave room below and to the right of the panel.
+        Panel1.Height = Me.Height - (Panel1.Top + 40)
+        Panel1.Width = Me.Width - 30
+    End Sub
+
+    Private Sub frmASFORM_Scroll(sender As Object, e As ScrollEventArgs) Handles Me.Scroll
+
+    End Sub
+
+    Sub New()
+
+        ' This call is required by the designer.
+        Debug.WriteLine("before InitializeComponent")
+        InitializeComponent()
+        Debug.WriteLine("after InitializeComponent")
+        ' Add any initialization after the InitializeComponent() call.
+
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+
+        Dim form As New frmLesionInput()
+        ' A fresh key for every editor launch also registers the editor in Forms under that key.
+        Dim formKey As String = CStr(g_ManagerApplication.SystemUtility.CreateGRI)
+
+        '1.3090.	Annotation - Removal Buttons for HRAD Form Annotation controls
+        form.Key = formKey
+        form.LaunchingDocID = Me.Key
+        AddHandler form.Closing, AddressOf mdlMain.Closing
+        form.soannOptions.Options.ShowSelectTool = True
+        form.soannOptions.Options.ShowLesionTool = True
+        form.soannOptions.Options.ShowAutoRevert = False
+        form.soannOptions.Options.ShowBiopsyTool = True
+        form.soannOptions.Options.ShowColorTool = True
+        form.soannOptions.Options.ShowDrawTool = True
+        form.soannOptions.Options.ShowInjuryTool = True
+        form.soannOptions.Options.ShowLineThickness = True
+        form.soannOptions.Options.ShowMarkerTool = True
+        form.soannOptions.Options.ShowRectangleTool = True
+        form.soannOptions.Options.ShowTextTool = True
+        Forms.Add(formKey, form)
+
+        'Need to pass the actual SOAnnotationChartControl1 control to the sub form
+        Dim encodedString As String = SOAnnotationChartControl1.getSerializedAnnotations()
+        ' The diagram list, diagram index, new-document flag and treatment-arm flag are passed
+        ' only when annotations already exist. A first-time launch opens the editor with its own
+        ' defaults.
+        If Not String.IsNullOrEmpty(encodedString) Then
+
+            form.diagramIndex = Me._diagramIndex
+            form.soannOptions.Diagrams = diagramList.Diagrams
+            form.SoAnnotationChartControl1.setSerializedAnnotations(encodedString, False, False)
+
+            form.SoAnnotationChartControl1.isNewDoc = NewDoc
+
+            ' Anchor is the only variation that opens the editor outside the treatment arm.
+            If thisVariationType = VariationType.Anchor Then
+                form.SoAnnotationChartControl1.isInTreatmentArm = False
+            Else
+                form.SoAnnotationChartControl1.isInTreatmentArm = True
+            End If
+        End If
+
+        'this is a cytology record being edited, load everything into the new instance of TRIF
+        Dim cytologyData As CytologyFields = SOAnnotationChartControl1.getCytologyFields()
+        ' Cytology fields are copied independently of annotations, so they are carried over even
+        ' when no annotations exist yet.
+        If Not cytologyData Is Nothing Then
+            form.SoAnnotationChartControl1.setCytologyFields(cytologyData)
+        End If
+
+        Dim result As DialogResult = form.ShowDialog()
+        If result = DialogResult.OK Then
+
+            ' Locked and orange-red annotations are stripped before the editor's control is
+            ' adopted, so they never reach this form's chart.
+            form.SoAnnotationChartControl1.getSOAnnotationChartInstance.DeleteAllLockedAndOrangeRedAnnotations()
+            ' Adopts the editor's control by reference instead of copying annotations back. If the
+            ' editor is cancelled, the previous chart and diagram index stay unchanged.
+            SOAnnotationChartControl1 = form.SoAnnotationChartControl1
+            Me._diagramIndex = SOAnnotationChartControl1.getDiagramIndex()
+        End If
+        form = Nothing
+
+    End Sub
+
+    Private Sub txtVisitNumber_KeyUp(sender As Object, e As KeyEventArgs) Handles txtVisitNumber.KeyUp
+
+        Dim result As Integer
+        ' Any text that is not a whole Int32 clears the field. This includes a lone "-" typed
+        ' before a negative number, and values past the Int32 range such as "3000000000".
+        If Not Integer.TryParse(txtVisitNumber.Text, result) Then
+            txtVisitNumber.Text = ""
+        End If
+
+    End Sub
+
+End Class

@@ -1,0 +1,1731 @@
+Partial Class frmASFORM6MMA
+    Inherits System.Windows.Forms.Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmASFORM6MMA))
+        Me.btnCancelTop = New System.Windows.Forms.Button
+        Me.btnOKTop = New System.Windows.Forms.Button
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.GroupBox66 = New System.Windows.Forms.GroupBox
+        Me.btnManagementPlan = New System.Windows.Forms.Button
+        Me.GroupBox32 = New System.Windows.Forms.GroupBox
+        Me.Label9 = New System.Windows.Forms.Label
+        Me.ddlExaminer1 = New System.Windows.Forms.ComboBox
+        Me.lblVisitNumber = New System.Windows.Forms.Label
+        Me.txtVisitNumber = New System.Windows.Forms.TextBox
+        Me.mtxtdate = New System.Windows.Forms.DateTimePicker
+        Me.Label7 = New System.Windows.Forms.Label
+        Me.txtstudyid = New System.Windows.Forms.TextBox
+        Me.Label8 = New System.Windows.Forms.Label
+        Me.GroupBox31 = New System.Windows.Forms.GroupBox
+        Me.rbcondn = New System.Windows.Forms.RadioButton
+        Me.rbcondy = New System.Windows.Forms.RadioButton
+        Me.GroupBox29 = New System.Windows.Forms.GroupBox
+        Me.GroupBox30 = New System.Windows.Forms.GroupBox
+        Me.txtpiwhy = New System.Windows.Forms.RichTextBox
+        Me.rbpin = New System.Windows.Forms.RadioButton
+        Me.rbpiy = New System.Windows.Forms.RadioButton
+        Me.GroupBox28 = New System.Windows.Forms.GroupBox
+        Me.Panel4 = New System.Windows.Forms.Panel
+        Me.rbcsnhsiln = New System.Windows.Forms.RadioButton
+        Me.rbcsnhsily = New System.Windows.Forms.RadioButton
+        Me.Panel3 = New System.Windows.Forms.Panel
+        Me.rbcsphsiln = New System.Windows.Forms.RadioButton
+        Me.rbcsphsily = New System.Windows.Forms.RadioButton
+        Me.Panel2 = New System.Windows.Forms.Panel
+        Me.rbcsbpna = New System.Windows.Forms.RadioButton
+        Me.rbcsbpn = New System.Windows.Forms.RadioButton
+        Me.rbcsbpy = New System.Windows.Forms.RadioButton
+        Me.Panel5 = New System.Windows.Forms.Panel
+        Me.rbcssfcn = New System.Windows.Forms.RadioButton
+        Me.rbcssfcy = New System.Windows.Forms.RadioButton
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.ShapeContainer1 = New Microsoft.VisualBasic.PowerPacks.ShapeContainer
+        Me.LineShape3 = New Microsoft.VisualBasic.PowerPacks.LineShape
+        Me.LineShape2 = New Microsoft.VisualBasic.PowerPacks.LineShape
+        Me.LineShape1 = New Microsoft.VisualBasic.PowerPacks.LineShape
+        Me.GroupBox18 = New System.Windows.Forms.GroupBox
+        Me.GroupBox26 = New System.Windows.Forms.GroupBox
+        Me.txtosfoth = New System.Windows.Forms.RichTextBox
+        Me.rbosfothp = New System.Windows.Forms.RadioButton
+        Me.rbosfothi = New System.Windows.Forms.RadioButton
+        Me.chosfoth = New System.Windows.Forms.CheckBox
+        Me.GroupBox27 = New System.Windows.Forms.GroupBox
+        Me.txtosfexc = New System.Windows.Forms.RichTextBox
+        Me.rbosfexcp = New System.Windows.Forms.RadioButton
+        Me.rbosfexci = New System.Windows.Forms.RadioButton
+        Me.chosfexc = New System.Windows.Forms.CheckBox
+        Me.GroupBox19 = New System.Windows.Forms.GroupBox
+        Me.txtosfhsv = New System.Windows.Forms.RichTextBox
+        Me.rbosfhsvp = New System.Windows.Forms.RadioButton
+        Me.rbosfhsvi = New System.Windows.Forms.RadioButton
+        Me.chosfhsv = New System.Windows.Forms.CheckBox
+        Me.GroupBox20 = New System.Windows.Forms.GroupBox
+        Me.txtosfsc = New System.Windows.Forms.RichTextBox
+        Me.rbosfscp = New System.Windows.Forms.RadioButton
+        Me.rbosfsci = New System.Windows.Forms.RadioButton
+        Me.chosfsc = New System.Windows.Forms.CheckBox
+        Me.GroupBox21 = New System.Windows.Forms.GroupBox
+        Me.txtosffis = New System.Windows.Forms.RichTextBox
+        Me.rbosffisp = New System.Windows.Forms.RadioButton
+        Me.rbosffisi = New System.Windows.Forms.RadioButton
+        Me.chosffis = New System.Windows.Forms.CheckBox
+        Me.GroupBox22 = New System.Windows.Forms.GroupBox
+        Me.txtosffi = New System.Windows.Forms.RichTextBox
+        Me.rbosffip = New System.Windows.Forms.RadioButton
+        Me.rbosffii = New System.Windows.Forms.RadioButton
+        Me.chosffi = New System.Windows.Forms.CheckBox
+        Me.GroupBox23 = New System.Windows.Forms.GroupBox
+        Me.txtosfhem = New System.Windows.Forms.RichTextBox
+        Me.rbosfhemp = New System.Windows.Forms.RadioButton
+        Me.rbosfhemi = New System.Windows.Forms.RadioButton
+        Me.chosfhem = New System.Windows.Forms.CheckBox
+        Me.GroupBox24 = New System.Windows.Forms.GroupBox
+        Me.txtosfinf = New System.Windows.Forms.RichTextBox
+        Me.rbosfinfp = New System.Windows.Forms.RadioButton
+        Me.rbosfinfi = New System.Windows.Forms.RadioButton
+        Me.chosfinf = New System.Windows.Forms.CheckBox
+        Me.GroupBox25 = New System.Windows.Forms.GroupBox
+        Me.txtosfble = New System.Windows.Forms.RichTextBox
+        Me.rbosfblep = New System.Windows.Forms.RadioButton
+        Me.rbosfblei = New System.Windows.Forms.RadioButton
+        Me.chosfble = New System.Windows.Forms.CheckBox
+        Me.rbosfn = New System.Windows.Forms.RadioButton
+        Me.rbosfy = New System.Windows.Forms.RadioButton
+        Me.GroupBox16 = New System.Windows.Forms.GroupBox
+        Me.cbhraaoth = New System.Windows.Forms.CheckBox
+        Me.cbhraapro = New System.Windows.Forms.CheckBox
+        Me.cbhraable = New System.Windows.Forms.CheckBox
+        Me.cbhraaputt = New System.Windows.Forms.CheckBox
+        Me.cbhraasto = New System.Windows.Forms.CheckBox
+        Me.cbhraadif = New System.Windows.Forms.CheckBox
+        Me.cbhraahem = New System.Windows.Forms.CheckBox
+        Me.cbhraasw = New System.Windows.Forms.CheckBox
+        Me.GroupBox17 = New System.Windows.Forms.GroupBox
+        Me.txthraaoth = New System.Windows.Forms.RichTextBox
+        Me.rbhraan = New System.Windows.Forms.RadioButton
+        Me.rbhraay = New System.Windows.Forms.RadioButton
+        Me.GroupBox15 = New System.Windows.Forms.GroupBox
+        Me.btnLesions = New System.Windows.Forms.Button
+        Me.GroupBox14 = New System.Windows.Forms.GroupBox
+        Me.rbhrapn = New System.Windows.Forms.RadioButton
+        Me.rbhrapy = New System.Windows.Forms.RadioButton
+        Me.GroupBox12 = New System.Windows.Forms.GroupBox
+        Me.rbinndnc = New System.Windows.Forms.RadioButton
+        Me.GroupBox13 = New System.Windows.Forms.GroupBox
+        Me.txtinnoth = New System.Windows.Forms.RichTextBox
+        Me.rbinnn = New System.Windows.Forms.RadioButton
+        Me.rbinny = New System.Windows.Forms.RadioButton
+        Me.GroupBox9 = New System.Windows.Forms.GroupBox
+        Me.GroupBox11 = New System.Windows.Forms.GroupBox
+        Me.txtdnfpod = New System.Windows.Forms.RichTextBox
+        Me.chdnfpod = New System.Windows.Forms.CheckBox
+        Me.chdnhm = New System.Windows.Forms.CheckBox
+        Me.chdngran = New System.Windows.Forms.CheckBox
+        Me.rbdnna = New System.Windows.Forms.RadioButton
+        Me.chdnother = New System.Windows.Forms.CheckBox
+        Me.chdnpabn = New System.Windows.Forms.CheckBox
+        Me.chdnsfc = New System.Windows.Forms.CheckBox
+        Me.chdnthick = New System.Windows.Forms.CheckBox
+        Me.chdnulcfis = New System.Windows.Forms.CheckBox
+        Me.chdnwn = New System.Windows.Forms.CheckBox
+        Me.chdnindur = New System.Windows.Forms.CheckBox
+        Me.chdnap = New System.Windows.Forms.CheckBox
+        Me.GroupBox10 = New System.Windows.Forms.GroupBox
+        Me.txtdnother = New System.Windows.Forms.RichTextBox
+        Me.rbdnn = New System.Windows.Forms.RadioButton
+        Me.rbdny = New System.Windows.Forms.RadioButton
+        Me.GroupBox7 = New System.Windows.Forms.GroupBox
+        Me.rbaspna = New System.Windows.Forms.RadioButton
+        Me.chaspother = New System.Windows.Forms.CheckBox
+        Me.chasppdras = New System.Windows.Forms.CheckBox
+        Me.chasppdbm = New System.Windows.Forms.CheckBox
+        Me.chasplure = New System.Windows.Forms.CheckBox
+        Me.chaspbleed = New System.Windows.Forms.CheckBox
+        Me.chaspitch = New System.Windows.Forms.CheckBox
+        Me.chaspirrit = New System.Windows.Forms.CheckBox
+        Me.chasppord = New System.Windows.Forms.CheckBox
+        Me.GroupBox8 = New System.Windows.Forms.GroupBox
+        Me.txtaspoth = New System.Windows.Forms.RichTextBox
+        Me.rbaspn = New System.Windows.Forms.RadioButton
+        Me.rbaspy = New System.Windows.Forms.RadioButton
+        Me.GroupBox5 = New System.Windows.Forms.GroupBox
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.GroupBox6 = New System.Windows.Forms.GroupBox
+        Me.txtanswab = New System.Windows.Forms.RichTextBox
+        Me.rbanswabn = New System.Windows.Forms.RadioButton
+        Me.rbanswaby = New System.Windows.Forms.RadioButton
+        Me.GroupBox4 = New System.Windows.Forms.GroupBox
+        Me.rbrhpvvn = New System.Windows.Forms.RadioButton
+        Me.rbrhpvvy = New System.Windows.Forms.RadioButton
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox
+        Me.rbrtyhsiln = New System.Windows.Forms.RadioButton
+        Me.rbrtyhsily = New System.Windows.Forms.RadioButton
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox
+        Me.txtrtnhsil = New System.Windows.Forms.RichTextBox
+        Me.rbrtnhsiln = New System.Windows.Forms.RadioButton
+        Me.rbrtnhsily = New System.Windows.Forms.RadioButton
+        Me.Panel1.SuspendLayout()
+        Me.GroupBox66.SuspendLayout()
+        Me.GroupBox32.SuspendLayout()
+        Me.GroupBox31.SuspendLayout()
+        Me.GroupBox29.SuspendLayout()
+        Me.GroupBox30.SuspendLayout()
+        Me.GroupBox28.SuspendLayout()
+        Me.Panel4.SuspendLayout()
+        Me.Panel3.SuspendLayout()
+        Me.Panel2.SuspendLayout()
+        Me.Panel5.SuspendLayout()
+        Me.GroupBox18.SuspendLayout()
+        Me.GroupBox26.SuspendLayout()
+        Me.GroupBox27.SuspendLayout()
+        Me.GroupBox19.SuspendLayout()
+        Me.GroupBox20.SuspendLayout()
+        Me.GroupBox21.SuspendLayout()
+        Me.GroupBox22.SuspendLayout()
+        Me.GroupBox23.SuspendLayout()
+        Me.GroupBox24.SuspendLayout()
+        Me.GroupBox25.SuspendLayout()
+        Me.GroupBox16.SuspendLayout()
+        Me.GroupBox17.SuspendLayout()
+        Me.GroupBox15.SuspendLayout()
+        Me.GroupBox14.SuspendLayout()
+        Me.GroupBox12.SuspendLayout()
+        Me.GroupBox13.SuspendLayout()
+        Me.GroupBox9.SuspendLayout()
+        Me.GroupBox11.SuspendLayout()
+        Me.GroupBox10.SuspendLayout()
+        Me.GroupBox7.SuspendLayout()
+        Me.GroupBox8.SuspendLayout()
+        Me.GroupBox5.SuspendLayout()
+        Me.GroupBox6.SuspendLayout()
+        Me.GroupBox4.SuspendLayout()
+        Me.GroupBox3.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.SuspendLayout()
+        'btnCancelTop
+        Me.btnCancelTop.Location = New System.Drawing.Point(15, 12)
+        Me.btnCancelTop.Name = "btnCancelTop"
+        Me.btnCancelTop.Size = New System.Drawing.Size(75, 23)
+        Me.btnCancelTop.TabIndex = 103
+        Me.btnCancelTop.Text = "Cancel"
+        Me.btnCancelTop.UseVisualStyleBackColor = True
+        'btnOKTop
+        Me.btnOKTop.Location = New System.Drawing.Point(583, 12)
+        Me.btnOKTop.Name = "btnOKTop"
+        Me.btnOKTop.Size = New System.Drawing.Size(75, 23)
+        Me.btnOKTop.TabIndex = 102
+        Me.btnOKTop.Text = "OK"
+        Me.btnOKTop.UseVisualStyleBackColor = True
+        'Panel1
+        Me.Panel1.AutoScroll = True
+        Me.Panel1.Controls.Add(Me.GroupBox66)
+        Me.Panel1.Controls.Add(Me.GroupBox32)
+        Me.Panel1.Controls.Add(Me.GroupBox31)
+        Me.Panel1.Controls.Add(Me.GroupBox29)
+        Me.Panel1.Controls.Add(Me.GroupBox28)
+        Me.Panel1.Controls.Add(Me.GroupBox18)
+        Me.Panel1.Controls.Add(Me.GroupBox16)
+        Me.Panel1.Controls.Add(Me.GroupBox15)
+        Me.Panel1.Controls.Add(Me.GroupBox14)
+        Me.Panel1.Controls.Add(Me.GroupBox12)
+        Me.Panel1.Controls.Add(Me.GroupBox9)
+        Me.Panel1.Controls.Add(Me.GroupBox7)
+        Me.Panel1.Controls.Add(Me.GroupBox5)
+        Me.Panel1.Controls.Add(Me.GroupBox4)
+        Me.Panel1.Controls.Add(Me.GroupBox3)
+        Me.Panel1.Controls.Add(Me.GroupBox1)
+        Me.Panel1.Location = New System.Drawing.Point(12, 41)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(672, 638)
+        Me.Panel1.TabIndex = 104
+        'GroupBox66
+        Me.GroupBox66.Controls.Add(Me.btnManagementPlan)
+        Me.GroupBox66.Location = New System.Drawing.Point(3, 2281)
+        Me.GroupBox66.Name = "GroupBox66"
+        Me.GroupBox66.Size = New System.Drawing.Size(641, 50)
+        Me.GroupBox66.TabIndex = 281
+        Me.GroupBox66.TabStop = False
+        Me.GroupBox66.Text = "15. Management plan"
+        'btnManagementPlan
+        Me.btnManagementPlan.Location = New System.Drawing.Point(8, 19)
+        Me.btnManagementPlan.Name = "btnManagementPlan"
+        Me.btnManagementPlan.Size = New System.Drawing.Size(622, 23)
+        Me.btnManagementPlan.TabIndex = 2
+        Me.btnManagementPlan.Text = "Lesions / Cytology / Management Plan"
+        Me.btnManagementPlan.UseVisualStyleBackColor = True
+        'GroupBox32
+        Me.GroupBox32.Controls.Add(Me.Label9)
+        Me.GroupBox32.Controls.Add(Me.ddlExaminer1)
+        Me.GroupBox32.Controls.Add(Me.lblVisitNumber)
+        Me.GroupBox32.Controls.Add(Me.txtVisitNumber)
+        Me.GroupBox32.Controls.Add(Me.mtxtdate)
+        Me.GroupBox32.Controls.Add(Me.Label7)
+        Me.GroupBox32.Controls.Add(Me.txtstudyid)
+        Me.GroupBox32.Controls.Add(Me.Label8)
+        Me.GroupBox32.Location = New System.Drawing.Point(3, 3)
+        Me.GroupBox32.Name = "GroupBox32"
+        Me.GroupBox32.Size = New System.Drawing.Size(643, 77)
+        Me.GroupBox32.TabIndex = 266
+        Me.GroupBox32.TabStop = False
+        'Label9
+        Me.Label9.AutoSize = True
+        Me.Label9.Location = New System.Drawing.Point(6, 52)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(53, 13)
+        Me.Label9.TabIndex = 59
+        Me.Label9.Text = "Examiner:"
+        'ddlExaminer1
+        Me.ddlExaminer1.FormattingEnabled = True
+        Me.ddlExaminer1.Location = New System.Drawing.Point(65, 49)
+        Me.ddlExaminer1.Name = "ddlExaminer1"
+        Me.ddlExaminer1.Size = New System.Drawing.Size(150, 21)
+        Me.ddlExaminer1.TabIndex = 58
+        'lblVisitNumber
+        Me.lblVisitNumber.AutoSize = True
+        Me.lblVisitNumber.Location = New System.Drawing.Point(500, 26)
+        Me.lblVisitNumber.Name = "lblVisitNumber"
+        Me.lblVisitNumber.Size = New System.Drawing.Size(39, 13)
+        Me.lblVisitNumber.TabIndex = 57
+        Me.lblVisitNumber.Text = "Visit #:"
+        'txtVisitNumber
+        Me.txtVisitNumber.Location = New System.Drawing.Point(545, 23)
+        Me.txtVisitNumber.Name = "txtVisitNumber"
+        Me.txtVisitNumber.Size = New System.Drawing.Size(92, 20)
+        Me.txtVisitNumber.TabIndex = 4
+        'mtxtdate
+        Me.mtxtdate.Checked = False
+        Me.mtxtdate.CustomFormat = "M/d/yyyy"
+        Me.mtxtdate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.mtxtdate.Location = New System.Drawing.Point(264, 23)
+        Me.mtxtdate.Name = "mtxtdate"
+        Me.mtxtdate.Size = New System.Drawing.Size(110, 20)
+        Me.mtxtdate.TabIndex = 3
+        'Label7
+        Me.Label7.AutoSize = True
+        Me.Label7.Location = New System.Drawing.Point(10, 26)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(51, 13)
+        Me.Label7.TabIndex = 43
+        Me.Label7.Text = "Study ID:"
+        'txtstudyid
+        Me.txtstudyid.Location = New System.Drawing.Point(65, 23)
+        Me.txtstudyid.Name = "txtstudyid"
+        Me.txtstudyid.Size = New System.Drawing.Size(150, 20)
+        Me.txtstudyid.TabIndex = 2
+        'Label8
+        Me.Label8.AutoSize = True
+        Me.Label8.Location = New System.Drawing.Point(223, 26)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(33, 13)
+        Me.Label8.TabIndex = 41
+        Me.Label8.Text = "Date:"
+        'GroupBox31
+        Me.GroupBox31.Controls.Add(Me.rbcondn)
+        Me.GroupBox31.Controls.Add(Me.rbcondy)
+        Me.GroupBox31.Location = New System.Drawing.Point(3, 2227)
+        Me.GroupBox31.Name = "GroupBox31"
+        Me.GroupBox31.Size = New System.Drawing.Size(641, 48)
+        Me.GroupBox31.TabIndex = 280
+        Me.GroupBox31.TabStop = False
+        Me.GroupBox31.Text = "14. Were condyloma treated?"
+        'rbcondn
+        Me.rbcondn.AutoSize = True
+        Me.rbcondn.Location = New System.Drawing.Point(252, 19)
+        Me.rbcondn.Name = "rbcondn"
+        Me.rbcondn.Size = New System.Drawing.Size(39, 17)
+        Me.rbcondn.TabIndex = 146
+        Me.rbcondn.TabStop = True
+        Me.rbcondn.Text = "No"
+        Me.rbcondn.UseVisualStyleBackColor = True
+        'rbcondy
+        Me.rbcondy.AutoSize = True
+        Me.rbcondy.Location = New System.Drawing.Point(9, 19)
+        Me.rbcondy.Name = "rbcondy"
+        Me.rbcondy.Size = New System.Drawing.Size(234, 17)
+        Me.rbcondy.TabIndex = 145
+        Me.rbcondy.TabStop = True
+        Me.rbcondy.Text = "Yes   (Complete Condyloma Treatment Form)"
+        Me.rbcondy.UseVisualStyleBackColor = True
+        'GroupBox29
+        Me.GroupBox29.Controls.Add(Me.GroupBox30)
+        Me.GroupBox29.Controls.Add(Me.rbpin)
+        Me.GroupBox29.Controls.Add(Me.rbpiy)
+        Me.GroupBox29.Location = New System.Drawing.Point(3, 2106)
+        Me.GroupBox29.Name = "GroupBox29"
+        Me.GroupBox29.Size = New System.Drawing.Size(641, 115)
+        Me.GroupBox29.TabIndex = 279
+        Me.GroupBox29.TabStop = False
+        Me.GroupBox29.Text = "13. Was participant instructed to inform clinician if symptoms develop or worsen o" & _
+            "r there is a perceived change in the lesions?"
+        'GroupBox30
+        Me.GroupBox30.Controls.Add(Me.txtpiwhy)
+        Me.GroupBox30.Location = New System.Drawing.Point(6, 42)
+        Me.GroupBox30.Name = "GroupBox30"
+        Me.GroupBox30.Size = New System.Drawing.Size(626, 64)
+        Me.GroupBox30.TabIndex = 142
+        Me.GroupBox30.TabStop = False
+        Me.GroupBox30.Text = "If No, Why?"
+        'txtpiwhy
+        Me.txtpiwhy.Location = New System.Drawing.Point(6, 19)
+        Me.txtpiwhy.Name = "txtpiwhy"
+        Me.txtpiwhy.Size = New System.Drawing.Size(614, 33)
+        Me.txtpiwhy.TabIndex = 143
+        Me.txtpiwhy.Text = ""
+        'rbpin
+        Me.rbpin.AutoSize = True
+        Me.rbpin.Location = New System.Drawing.Point(122, 19)
+        Me.rbpin.Name = "rbpin"
+        Me.rbpin.Size = New System.Drawing.Size(39, 17)
+        Me.rbpin.TabIndex = 141
+        Me.rbpin.TabStop = True
+        Me.rbpin.Text = "No"
+        Me.rbpin.UseVisualStyleBackColor = True
+        'rbpiy
+        Me.rbpiy.AutoSize = True
+        Me.rbpiy.Location = New System.Drawing.Point(6, 19)
+        Me.rbpiy.Name = "rbpiy"
+        Me.rbpiy.Size = New System.Drawing.Size(43, 17)
+        Me.rbpiy.TabIndex = 140
+        Me.rbpiy.TabStop = True
+        Me.rbpiy.Text = "Yes"
+        Me.rbpiy.UseVisualStyleBackColor = True
+        'GroupBox28
+        Me.GroupBox28.Controls.Add(Me.Panel4)
+        Me.GroupBox28.Controls.Add(Me.Panel3)
+        Me.GroupBox28.Controls.Add(Me.Panel2)
+        Me.GroupBox28.Controls.Add(Me.Panel5)
+        Me.GroupBox28.Controls.Add(Me.Label6)
+        Me.GroupBox28.Controls.Add(Me.Label2)
+        Me.GroupBox28.Controls.Add(Me.Label1)
+        Me.GroupBox28.Controls.Add(Me.Label5)
+        Me.GroupBox28.Controls.Add(Me.Label4)
+        Me.GroupBox28.Controls.Add(Me.ShapeContainer1)
+        Me.GroupBox28.Location = New System.Drawing.Point(3, 1927)
+        Me.GroupBox28.Name = "GroupBox28"
+        Me.GroupBox28.Size = New System.Drawing.Size(641, 173)
+        Me.GroupBox28.TabIndex = 278
+        Me.GroupBox28.TabStop = False
+        Me.GroupBox28.Text = "12. Clinical Summary for Post-Monitoring Arm Exam"
+        'Panel4
+        Me.Panel4.Controls.Add(Me.rbcsnhsiln)
+        Me.Panel4.Controls.Add(Me.rbcsnhsily)
+        Me.Panel4.Location = New System.Drawing.Point(367, 143)
+        Me.Panel4.Name = "Panel4"
+        Me.Panel4.Size = New System.Drawing.Size(262, 24)
+        Me.Panel4.TabIndex = 136
+        'rbcsnhsiln
+        Me.rbcsnhsiln.AutoSize = True
+        Me.rbcsnhsiln.Location = New System.Drawing.Point(117, 3)
+        Me.rbcsnhsiln.Name = "rbcsnhsiln"
+        Me.rbcsnhsiln.Size = New System.Drawing.Size(39, 17)
+        Me.rbcsnhsiln.TabIndex = 138
+        Me.rbcsnhsiln.TabStop = True
+        Me.rbcsnhsiln.Text = "No"
+        Me.rbcsnhsiln.UseVisualStyleBackColor = True
+        'rbcsnhsily
+        Me.rbcsnhsily.AutoSize = True
+        Me.rbcsnhsily.Location = New System.Drawing.Point(21, 3)
+        Me.rbcsnhsily.Name = "rbcsnhsily"
+        Me.rbcsnhsily.Size = New System.Drawing.Size(43, 17)
+        Me.rbcsnhsily.TabIndex = 137
+        Me.rbcsnhsily.TabStop = True
+        Me.rbcsnhsily.Text = "Yes"
+        Me.rbcsnhsily.UseVisualStyleBackColor = True
+        'Panel3
+        Me.Panel3.Controls.Add(Me.rbcsphsiln)
+        Me.Panel3.Controls.Add(Me.rbcsphsily)
+        Me.Panel3.Location = New System.Drawing.Point(367, 107)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(262, 28)
+        Me.Panel3.TabIndex = 133
+        'rbcsphsiln
+        Me.rbcsphsiln.AutoSize = True
+        Me.rbcsphsiln.Location = New System.Drawing.Point(117, 5)
+        Me.rbcsphsiln.Name = "rbcsphsiln"
+        Me.rbcsphsiln.Size = New System.Drawing.Size(39, 17)
+        Me.rbcsphsiln.TabIndex = 135
+        Me.rbcsphsiln.TabStop = True
+        Me.rbcsphsiln.Text = "No"
+        Me.rbcsphsiln.UseVisualStyleBackColor = True
+        'rbcsphsily
+        Me.rbcsphsily.AutoSize = True
+        Me.rbcsphsily.Location = New System.Drawing.Point(21, 5)
+        Me.rbcsphsily.Name = "rbcsphsily"
+        Me.rbcsphsily.Size = New System.Drawing.Size(43, 17)
+        Me.rbcsphsily.TabIndex = 134
+        Me.rbcsphsily.TabStop = True
+        Me.rbcsphsily.Text = "Yes"
+        Me.rbcsphsily.UseVisualStyleBackColor = True
+        'Panel2
+        Me.Panel2.Controls.Add(Me.rbcsbpna)
+        Me.Panel2.Controls.Add(Me.rbcsbpn)
+        Me.Panel2.Controls.Add(Me.rbcsbpy)
+        Me.Panel2.Location = New System.Drawing.Point(367, 72)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(262, 29)
+        Me.Panel2.TabIndex = 129
+        'rbcsbpna
+        Me.rbcsbpna.AutoSize = True
+        Me.rbcsbpna.Location = New System.Drawing.Point(201, 5)
+        Me.rbcsbpna.Name = "rbcsbpna"
+        Me.rbcsbpna.Size = New System.Drawing.Size(45, 17)
+        Me.rbcsbpna.TabIndex = 132
+        Me.rbcsbpna.TabStop = True
+        Me.rbcsbpna.Text = "N/A"
+        Me.rbcsbpna.UseVisualStyleBackColor = True
+        'rbcsbpn
+        Me.rbcsbpn.AutoSize = True
+        Me.rbcsbpn.Location = New System.Drawing.Point(117, 5)
+        Me.rbcsbpn.Name = "rbcsbpn"
+        Me.rbcsbpn.Size = New System.Drawing.Size(39, 17)
+        Me.rbcsbpn.TabIndex = 131
+        Me.rbcsbpn.TabStop = True
+        Me.rbcsbpn.Text = "No"
+        Me.rbcsbpn.UseVisualStyleBackColor = True
+        'rbcsbpy
+        Me.rbcsbpy.AutoSize = True
+        Me.rbcsbpy.Location = New System.Drawing.Point(21, 5)
+        Me.rbcsbpy.Name = "rbcsbpy"
+        Me.rbcsbpy.Size = New System.Drawing.Size(43, 17)
+        Me.rbcsbpy.TabIndex = 130
+        Me.rbcsbpy.TabStop = True
+        Me.rbcsbpy.Text = "Yes"
+        Me.rbcsbpy.UseVisualStyleBackColor = True
+        'Panel5
+        Me.Panel5.Controls.Add(Me.rbcssfcn)
+        Me.Panel5.Controls.Add(Me.rbcssfcy)
+        Me.Panel5.Location = New System.Drawing.Point(367, 16)
+        Me.Panel5.Name = "Panel5"
+        Me.Panel5.Size = New System.Drawing.Size(262, 40)
+        Me.Panel5.TabIndex = 126
+        'rbcssfcn
+        Me.rbcssfcn.AutoSize = True
+        Me.rbcssfcn.Location = New System.Drawing.Point(117, 11)
+        Me.rbcssfcn.Name = "rbcssfcn"
+        Me.rbcssfcn.Size = New System.Drawing.Size(39, 17)
+        Me.rbcssfcn.TabIndex = 128
+        Me.rbcssfcn.TabStop = True
+        Me.rbcssfcn.Text = "No"
+        Me.rbcssfcn.UseVisualStyleBackColor = True
+        'rbcssfcy
+        Me.rbcssfcy.AutoSize = True
+        Me.rbcssfcy.Location = New System.Drawing.Point(21, 11)
+        Me.rbcssfcy.Name = "rbcssfcy"
+        Me.rbcssfcy.Size = New System.Drawing.Size(43, 17)
+        Me.rbcssfcy.TabIndex = 127
+        Me.rbcssfcy.TabStop = True
+        Me.rbcssfcy.Text = "Yes"
+        Me.rbcssfcy.UseVisualStyleBackColor = True
+        'Label6
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(9, 147)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(157, 13)
+        Me.Label6.TabIndex = 58
+        Me.Label6.Text = "Is there suspicion of new HSIL?"
+        'Label2
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(9, 114)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(175, 13)
+        Me.Label2.TabIndex = 55
+        Me.Label2.Text = "Is there suspected persistent HSIL?"
+        'Label1
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(26, 77)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(157, 13)
+        Me.Label1.TabIndex = 51
+        Me.Label1.Text = "If Yes, was a biopsy performed?"
+        'Label5
+        Me.Label5.AutoSize = True
+        Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label5.Location = New System.Drawing.Point(9, 40)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(300, 13)
+        Me.Label5.TabIndex = 49
+        Me.Label5.Text = "(If suspicious for cancer, contact the Quality Control Committee)"
+        'Label4
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(9, 27)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(212, 13)
+        Me.Label4.TabIndex = 40
+        Me.Label4.Text = "Is the exam clinically suspicious for cancer?"
+        'ShapeContainer1
+        Me.ShapeContainer1.Location = New System.Drawing.Point(3, 16)
+        Me.ShapeContainer1.Margin = New System.Windows.Forms.Padding(0)
+        Me.ShapeContainer1.Name = "ShapeContainer1"
+        Me.ShapeContainer1.Shapes.AddRange(New Microsoft.VisualBasic.PowerPacks.Shape() {Me.LineShape3, Me.LineShape2, Me.LineShape1})
+        Me.ShapeContainer1.Size = New System.Drawing.Size(635, 154)
+        Me.ShapeContainer1.TabIndex = 50
+        Me.ShapeContainer1.TabStop = False
+        'LineShape3
+        Me.LineShape3.Name = "LineShape3"
+        Me.LineShape3.X1 = 8
+        Me.LineShape3.X2 = 626
+        Me.LineShape3.Y1 = 119
+        Me.LineShape3.Y2 = 119
+        'LineShape2
+        Me.LineShape2.Name = "LineShape2"
+        Me.LineShape2.X1 = 8
+        Me.LineShape2.X2 = 626
+        Me.LineShape2.Y1 = 85
+        Me.LineShape2.Y2 = 85
+        'LineShape1
+        Me.LineShape1.Name = "LineShape1"
+        Me.LineShape1.X1 = 8
+        Me.LineShape1.X2 = 626
+        Me.LineShape1.Y1 = 50
+        Me.LineShape1.Y2 = 50
+        'GroupBox18
+        Me.GroupBox18.Controls.Add(Me.GroupBox26)
+        Me.GroupBox18.Controls.Add(Me.GroupBox27)
+        Me.GroupBox18.Controls.Add(Me.GroupBox19)
+        Me.GroupBox18.Controls.Add(Me.GroupBox20)
+        Me.GroupBox18.Controls.Add(Me.GroupBox21)
+        Me.GroupBox18.Controls.Add(Me.GroupBox22)
+        Me.GroupBox18.Controls.Add(Me.GroupBox23)
+        Me.GroupBox18.Controls.Add(Me.GroupBox24)
+        Me.GroupBox18.Controls.Add(Me.GroupBox25)
+        Me.GroupBox18.Controls.Add(Me.rbosfn)
+        Me.GroupBox18.Controls.Add(Me.rbosfy)
+        Me.GroupBox18.Location = New System.Drawing.Point(3, 1320)
+        Me.GroupBox18.Name = "GroupBox18"
+        Me.GroupBox18.Size = New System.Drawing.Size(641, 601)
+        Me.GroupBox18.TabIndex = 277
+        Me.GroupBox18.TabStop = False
+        Me.GroupBox18.Text = "11. Other significant clinical findings?"
+        'GroupBox26
+        Me.GroupBox26.Controls.Add(Me.txtosfoth)
+        Me.GroupBox26.Controls.Add(Me.rbosfothp)
+        Me.GroupBox26.Controls.Add(Me.rbosfothi)
+        Me.GroupBox26.Controls.Add(Me.chosfoth)
+        Me.GroupBox26.Location = New System.Drawing.Point(13, 535)
+        Me.GroupBox26.Name = "GroupBox26"
+        Me.GroupBox26.Size = New System.Drawing.Size(622, 61)
+        Me.GroupBox26.TabIndex = 120
+        Me.GroupBox26.TabStop = False
+        'txtosfoth
+        Me.txtosfoth.Location = New System.Drawing.Point(243, 19)
+        Me.txtosfoth.Name = "txtosfoth"
+        Me.txtosfoth.Size = New System.Drawing.Size(373, 33)
+        Me.txtosfoth.TabIndex = 124
+        Me.txtosfoth.Text = ""
+        'rbosfothp
+        Me.rbosfothp.AutoSize = True
+        Me.rbosfothp.Location = New System.Drawing.Point(172, 26)
+        Me.rbosfothp.Name = "rbosfothp"
+        Me.rbosfothp.Size = New System.Drawing.Size(63, 17)
+        Me.rbosfothp.TabIndex = 123
+        Me.rbosfothp.TabStop = True
+        Me.rbosfothp.Text = "Perianal"
+        Me.rbosfothp.UseVisualStyleBackColor = True
+        'rbosfothi
+        Me.rbosfothi.AutoSize = True
+        Me.rbosfothi.Location = New System.Drawing.Point(97, 26)
+        Me.rbosfothi.Name = "rbosfothi"
+        Me.rbosfothi.Size = New System.Drawing.Size(69, 17)
+        Me.rbosfothi.TabIndex = 122
+        Me.rbosfothi.TabStop = True
+        Me.rbosfothi.Text = "Intra-anal"
+        Me.rbosfothi.UseVisualStyleBackColor = True
+        'chosfoth
+        Me.chosfoth.AutoSize = True
+        Me.chosfoth.Location = New System.Drawing.Point(6, 26)
+        Me.chosfoth.Name = "chosfoth"
+        Me.chosfoth.Size = New System.Drawing.Size(52, 17)
+        Me.chosfoth.TabIndex = 121
+        Me.chosfoth.Text = "Other"
+        Me.chosfoth.UseVisualStyleBackColor = True
+        'GroupBox27
+        Me.GroupBox27.Controls.Add(Me.txtosfexc)
+        Me.GroupBox27.Controls.Add(Me.rbosfexcp)
+        Me.GroupBox27.Controls.Add(Me.rbosfexci)
+        Me.GroupBox27.Controls.Add(Me.chosfexc)
+        Me.GroupBox27.Location = New System.Drawing.Point(13, 475)
+        Me.GroupBox27.Name = "GroupBox27"
+        Me.GroupBox27.Size = New System.Drawing.Size(622, 61)
+        Me.GroupBox27.TabIndex = 115
+        Me.GroupBox27.TabStop = False
+        'txtosfexc
+        Me.txtosfexc.Location = New System.Drawing.Point(241, 19)
+        Me.txtosfexc.Name = "txtosfexc"
+        Me.txtosfexc.Size = New System.Drawing.Size(373, 33)
+        Me.txtosfexc.TabIndex = 119
+        Me.txtosfexc.Text = ""
+        'rbosfexcp
+        Me.rbosfexcp.AutoSize = True
+        Me.rbosfexcp.Location = New System.Drawing.Point(172, 26)
+        Me.rbosfexcp.Name = "rbosfexcp"
+        Me.rbosfexcp.Size = New System.Drawing.Size(63, 17)
+        Me.rbosfexcp.TabIndex = 118
+        Me.rbosfexcp.TabStop = True
+        Me.rbosfexcp.Text = "Perianal"
+        Me.rbosfexcp.UseVisualStyleBackColor = True
+        'rbosfexci
+        Me.rbosfexci.AutoSize = True
+        Me.rbosfexci.Location = New System.Drawing.Point(97, 26)
+        Me.rbosfexci.Name = "rbosfexci"
+        Me.rbosfexci.Size = New System.Drawing.Size(69, 17)
+        Me.rbosfexci.TabIndex = 117
+        Me.rbosfexci.TabStop = True
+        Me.rbosfexci.Text = "Intra-anal"
+        Me.rbosfexci.UseVisualStyleBackColor = True
+        'chosfexc
+        Me.chosfexc.AutoSize = True
+        Me.chosfexc.Location = New System.Drawing.Point(6, 26)
+        Me.chosfexc.Name = "chosfexc"
+        Me.chosfexc.Size = New System.Drawing.Size(78, 17)
+        Me.chosfexc.TabIndex = 116
+        Me.chosfexc.Text = "Excoriation"
+        Me.chosfexc.UseVisualStyleBackColor = True
+        'GroupBox19
+        Me.GroupBox19.Controls.Add(Me.txtosfhsv)
+        Me.GroupBox19.Controls.Add(Me.rbosfhsvp)
+        Me.GroupBox19.Controls.Add(Me.rbosfhsvi)
+        Me.GroupBox19.Controls.Add(Me.chosfhsv)
+        Me.GroupBox19.Location = New System.Drawing.Point(13, 408)
+        Me.GroupBox19.Name = "GroupBox19"
+        Me.GroupBox19.Size = New System.Drawing.Size(622, 61)
+        Me.GroupBox19.TabIndex = 110
+        Me.GroupBox19.TabStop = False
+        'txtosfhsv
+        Me.txtosfhsv.Location = New System.Drawing.Point(243, 19)
+        Me.txtosfhsv.Name = "txtosfhsv"
+        Me.txtosfhsv.Size = New System.Drawing.Size(373, 33)
+        Me.txtosfhsv.TabIndex = 114
+        Me.txtosfhsv.Text = ""
+        'rbosfhsvp
+        Me.rbosfhsvp.AutoSize = True
+        Me.rbosfhsvp.Location = New System.Drawing.Point(172, 26)
+        Me.rbosfhsvp.Name = "rbosfhsvp"
+        Me.rbosfhsvp.Size = New System.Drawing.Size(63, 17)
+        Me.rbosfhsvp.TabIndex = 113
+        Me.rbosfhsvp.TabStop = True
+        Me.rbosfhsvp.Text = "Perianal"
+        Me.rbosfhsvp.UseVisualStyleBackColor = True
+        'rbosfhsvi
+        Me.rbosfhsvi.AutoSize = True
+        Me.rbosfhsvi.Location = New System.Drawing.Point(97, 26)
+        Me.rbosfhsvi.Name = "rbosfhsvi"
+        Me.rbosfhsvi.Size = New System.Drawing.Size(69, 17)
+        Me.rbosfhsvi.TabIndex = 112
+        Me.rbosfhsvi.TabStop = True
+        Me.rbosfhsvi.Text = "Intra-anal"
+        Me.rbosfhsvi.UseVisualStyleBackColor = True
+        'chosfhsv
+        Me.chosfhsv.AutoSize = True
+        Me.chosfhsv.Location = New System.Drawing.Point(6, 26)
+        Me.chosfhsv.Name = "chosfhsv"
+        Me.chosfhsv.Size = New System.Drawing.Size(48, 17)
+        Me.chosfhsv.TabIndex = 111
+        Me.chosfhsv.Text = "HSV"
+        Me.chosfhsv.UseVisualStyleBackColor = True
+        'GroupBox20
+        Me.GroupBox20.Controls.Add(Me.txtosfsc)
+        Me.GroupBox20.Controls.Add(Me.rbosfscp)
+        Me.GroupBox20.Controls.Add(Me.rbosfsci)
+        Me.GroupBox20.Controls.Add(Me.chosfsc)
+        Me.GroupBox20.Location = New System.Drawing.Point(13, 348)
+        Me.GroupBox20.Name = "GroupBox20"
+        Me.GroupBox20.Size = New System.Drawing.Size(622, 61)
+        Me.GroupBox20.TabIndex = 105
+        Me.GroupBox20.TabStop = False
+        'txtosfsc
+        Me.txtosfsc.Location = New System.Drawing.Point(243, 19)
+        Me.txtosfsc.Name = "txtosfsc"
+        Me.txtosfsc.Size = New System.Drawing.Size(371, 33)
+        Me.txtosfsc.TabIndex = 109
+        Me.txtosfsc.Text = ""
+        'rbosfscp
+        Me.rbosfscp.AutoSize = True
+        Me.rbosfscp.Location = New System.Drawing.Point(172, 26)
+        Me.rbosfscp.Name = "rbosfscp"
+        Me.rbosfscp.Size = New System.Drawing.Size(63, 17)
+        Me.rbosfscp.TabIndex = 108
+        Me.rbosfscp.TabStop = True
+        Me.rbosfscp.Text = "Perianal"
+        Me.rbosfscp.UseVisualStyleBackColor = True
+        'rbosfsci
+        Me.rbosfsci.AutoSize = True
+        Me.rbosfsci.Location = New System.Drawing.Point(97, 26)
+        Me.rbosfsci.Name = "rbosfsci"
+        Me.rbosfsci.Size = New System.Drawing.Size(69, 17)
+        Me.rbosfsci.TabIndex = 107
+        Me.rbosfsci.TabStop = True
+        Me.rbosfsci.Text = "Intra-anal"
+        Me.rbosfsci.UseVisualStyleBackColor = True
+        'chosfsc
+        Me.chosfsc.AutoSize = True
+        Me.chosfsc.Location = New System.Drawing.Point(6, 26)
+        Me.chosfsc.Name = "chosfsc"
+        Me.chosfsc.Size = New System.Drawing.Size(48, 17)
+        Me.chosfsc.TabIndex = 106
+        Me.chosfsc.Text = "Scar"
+        Me.chosfsc.UseVisualStyleBackColor = True
+        'GroupBox21
+        Me.GroupBox21.Controls.Add(Me.txtosffis)
+        Me.GroupBox21.Controls.Add(Me.rbosffisp)
+        Me.GroupBox21.Controls.Add(Me.rbosffisi)
+        Me.GroupBox21.Controls.Add(Me.chosffis)
+        Me.GroupBox21.Location = New System.Drawing.Point(13, 288)
+        Me.GroupBox21.Name = "GroupBox21"
+        Me.GroupBox21.Size = New System.Drawing.Size(622, 61)
+        Me.GroupBox21.TabIndex = 100
+        Me.GroupBox21.TabStop = False
+        'txtosffis
+        Me.txtosffis.Location = New System.Drawing.Point(243, 19)
+        Me.txtosffis.Name = "txtosffis"
+        Me.txtosffis.Size = New System.Drawing.Size(373, 33)
+        Me.txtosffis.TabIndex = 104
+        Me.txtosffis.Text = ""
+        'rbosffisp
+        Me.rbosffisp.AutoSize = True
+        Me.rbosffisp.Location = New System.Drawing.Point(172, 26)
+        Me.rbosffisp.Name = "rbosffisp"
+        Me.rbosffisp.Size = New System.Drawing.Size(63, 17)
+        Me.rbosffisp.TabIndex = 103
+        Me.rbosffisp.TabStop = True
+        Me.rbosffisp.Text = "Perianal"
+        Me.rbosffisp.UseVisualStyleBackColor = True
+        'rbosffisi
+        Me.rbosffisi.AutoSize = True
+        Me.rbosffisi.Location = New System.Drawing.Point(97, 26)
+        Me.rbosffisi.Name = "rbosffisi"
+        Me.rbosffisi.Size = New System.Drawing.Size(69, 17)
+        Me.rbosffisi.TabIndex = 102
+        Me.rbosffisi.TabStop = True
+        Me.rbosffisi.Text = "Intra-anal"
+        Me.rbosffisi.UseVisualStyleBackColor = True
+        'chosffis
+        Me.chosffis.AutoSize = True
+        Me.chosffis.Location = New System.Drawing.Point(6, 26)
+        Me.chosffis.Name = "chosffis"
+        Me.chosffis.Size = New System.Drawing.Size(56, 17)
+        Me.chosffis.TabIndex = 101
+        Me.chosffis.Text = "Fistula"
+        Me.chosffis.UseVisualStyleBackColor = True
+        'GroupBox22
+        Me.GroupBox22.Controls.Add(Me.txtosffi)
+        Me.GroupBox22.Controls.Add(Me.rbosffip)
+        Me.GroupBox22.Controls.Add(Me.rbosffii)
+        Me.GroupBox22.Controls.Add(Me.chosffi)
+        Me.GroupBox22.Location = New System.Drawing.Point(13, 228)
+        Me.GroupBox22.Name = "GroupBox22"
+        Me.GroupBox22.Size = New System.Drawing.Size(622, 61)
+        Me.GroupBox22.TabIndex = 95
+        Me.GroupBox22.TabStop = False
+        'txtosffi
+        Me.txtosffi.Location = New System.Drawing.Point(243, 19)
+        Me.txtosffi.Name = "txtosffi"
+        Me.txtosffi.Size = New System.Drawing.Size(373, 33)
+        Me.txtosffi.TabIndex = 99
+        Me.txtosffi.Text = ""
+        'rbosffip
+        Me.rbosffip.AutoSize = True
+        Me.rbosffip.Location = New System.Drawing.Point(172, 26)
+        Me.rbosffip.Name = "rbosffip"
+        Me.rbosffip.Size = New System.Drawing.Size(63, 17)
+        Me.rbosffip.TabIndex = 98
+        Me.rbosffip.TabStop = True
+        Me.rbosffip.Text = "Perianal"
+        Me.rbosffip.UseVisualStyleBackColor = True
+        'rbosffii
+        Me.rbosffii.AutoSize = True
+        Me.rbosffii.Location = New System.Drawing.Point(97, 26)
+        Me.rbosffii.Name = "rbosffii"
+        Me.rbosffii.Size = New System.Drawing.Size(69, 17)
+        Me.rbosffii.TabIndex = 97
+        Me.rbosffii.TabStop = True
+        Me.rbosffii.Text = "Intra-anal"
+        Me.rbosffii.UseVisualStyleBackColor = True
+        'chosffi
+        Me.chosffi.AutoSize = True
+        Me.chosffi.Location = New System.Drawing.Point(6, 26)
+        Me.chosffi.Name = "chosffi"
+        Me.chosffi.Size = New System.Drawing.Size(59, 17)
+        Me.chosffi.TabIndex = 96
+        Me.chosffi.Text = "Fissure"
+        Me.chosffi.UseVisualStyleBackColor = True
+        'GroupBox23
+        Me.GroupBox23.Controls.Add(Me.txtosfhem)
+        Me.GroupBox23.Controls.Add(Me.rbosfhemp)
+        Me.GroupBox23.Controls.Add(Me.rbosfhemi)
+        Me.GroupBox23.Controls.Add(Me.chosfhem)
+        Me.GroupBox23.Location = New System.Drawing.Point(13, 168)
+        Me.GroupBox23.Name = "GroupBox23"
+        Me.GroupBox23.Size = New System.Drawing.Size(622, 61)
+        Me.GroupBox23.TabIndex = 90
+        Me.GroupBox23.TabStop = False
+        'txtosfhem
+        Me.txtosfhem.Location = New System.Drawing.Point(243, 19)
+        Me.txtosfhem.Name = "txtosfhem"
+        Me.txtosfhem.Size = New System.Drawing.Size(371, 33)
+        Me.txtosfhem.TabIndex = 94
+        Me.txtosfhem.Text = ""
+        'rbosfhemp
+        Me.rbosfhemp.AutoSize = True
+        Me.rbosfhemp.Location = New System.Drawing.Point(172, 26)
+        Me.rbosfhemp.Name = "rbosfhemp"
+        Me.rbosfhemp.Size = New System.Drawing.Size(63, 17)
+        Me.rbosfhemp.TabIndex = 93
+        Me.rbosfhemp.TabStop = True
+        Me.rbosfhemp.Text = "Perianal"
+        Me.rbosfhemp.UseVisualStyleBackColor = True
+        'rbosfhemi
+        Me.rbosfhemi.AutoSize = True
+        Me.rbosfhemi.Location = New System.Drawing.Point(97, 26)
+        Me.rbosfhemi.Name = "rbosfhemi"
+        Me.rbosfhemi.Size = New System.Drawing.Size(69, 17)
+        Me.rbosfhemi.TabIndex = 92
+        Me.rbosfhemi.TabStop = True
+        Me.rbosfhemi.Text = "Intra-anal"
+        Me.rbosfhemi.UseVisualStyleBackColor = True
+        'chosfhem
+        Me.chosfhem.AutoSize = True
+        Me.chosfhem.Location = New System.Drawing.Point(6, 26)
+        Me.chosfhem.Name = "chosfhem"
+        Me.chosfhem.Size = New System.Drawing.Size(85, 17)
+        Me.chosfhem.TabIndex = 91
+        Me.chosfhem.Text = "Hemorrhoids"
+        Me.chosfhem.UseVisualStyleBackColor = True
+        'GroupBox24
+        Me.GroupBox24.Controls.Add(Me.txtosfinf)
+        Me.GroupBox24.Controls.Add(Me.rbosfinfp)
+        Me.GroupBox24.Controls.Add(Me.rbosfinfi)
+        Me.GroupBox24.Controls.Add(Me.chosfinf)
+        Me.GroupBox24.Location = New System.Drawing.Point(13, 108)
+        Me.GroupBox24.Name = "GroupBox24"
+        Me.GroupBox24.Size = New System.Drawing.Size(622, 61)
+        Me.GroupBox24.TabIndex = 85
+        Me.GroupBox24.TabStop = False
+        'txtosfinf
+        Me.txtosfinf.Location = New System.Drawing.Point(243, 19)
+        Me.txtosfinf.Name = "txtosfinf"
+        Me.txtosfinf.Size = New System.Drawing.Size(371, 33)
+        Me.txtosfinf.TabIndex = 89
+        Me.txtosfinf.Text = ""
+        'rbosfinfp
+        Me.rbosfinfp.AutoSize = True
+        Me.rbosfinfp.Location = New System.Drawing.Point(172, 26)
+        Me.rbosfinfp.Name = "rbosfinfp"
+        Me.rbosfinfp.Size = New System.Drawing.Size(63, 17)
+        Me.rbosfinfp.TabIndex = 88
+        Me.rbosfinfp.TabStop = True
+        Me.rbosfinfp.Text = "Perianal"
+        Me.rbosfinfp.UseVisualStyleBackColor = True
+        'rbosfinfi
+        Me.rbosfinfi.AutoSize = True
+        Me.rbosfinfi.Location = New System.Drawing.Point(97, 26)
+        Me.rbosfinfi.Name = "rbosfinfi"
+        Me.rbosfinfi.Size = New System.Drawing.Size(69, 17)
+        Me.rbosfinfi.TabIndex = 87
+        Me.rbosfinfi.TabStop = True
+        Me.rbosfinfi.Text = "Intra-anal"
+        Me.rbosfinfi.UseVisualStyleBackColor = True
+        'chosfinf
+        Me.chosfinf.AutoSize = True
+        Me.chosfinf.Location = New System.Drawing.Point(6, 26)
+        Me.chosfinf.Name = "chosfinf"
+        Me.chosfinf.Size = New System.Drawing.Size(67, 17)
+        Me.chosfinf.TabIndex = 86
+        Me.chosfinf.Text = "Infection"
+        Me.chosfinf.UseVisualStyleBackColor = True
+        'GroupBox25
+        Me.GroupBox25.Controls.Add(Me.txtosfble)
+        Me.GroupBox25.Controls.Add(Me.rbosfblep)
+        Me.GroupBox25.Controls.Add(Me.rbosfblei)
+        Me.GroupBox25.Controls.Add(Me.chosfble)
+        Me.GroupBox25.Location = New System.Drawing.Point(13, 48)
+        Me.GroupBox25.Name = "GroupBox25"
+        Me.GroupBox25.Size = New System.Drawing.Size(622, 61)
+        Me.GroupBox25.TabIndex = 80
+        Me.GroupBox25.TabStop = False
+        'txtosfble
+        Me.txtosfble.Location = New System.Drawing.Point(243, 19)
+        Me.txtosfble.Name = "txtosfble"
+        Me.txtosfble.Size = New System.Drawing.Size(377, 33)
+        Me.txtosfble.TabIndex = 84
+        Me.txtosfble.Text = ""
+        'rbosfblep
+        Me.rbosfblep.AutoSize = True
+        Me.rbosfblep.Location = New System.Drawing.Point(172, 26)
+        Me.rbosfblep.Name = "rbosfblep"
+        Me.rbosfblep.Size = New System.Drawing.Size(63, 17)
+        Me.rbosfblep.TabIndex = 83
+        Me.rbosfblep.TabStop = True
+        Me.rbosfblep.Text = "Perianal"
+        Me.rbosfblep.UseVisualStyleBackColor = True
+        'rbosfblei
+        Me.rbosfblei.AutoSize = True
+        Me.rbosfblei.Location = New System.Drawing.Point(97, 26)
+        Me.rbosfblei.Name = "rbosfblei"
+        Me.rbosfblei.Size = New System.Drawing.Size(69, 17)
+        Me.rbosfblei.TabIndex = 82
+        Me.rbosfblei.TabStop = True
+        Me.rbosfblei.Text = "Intra-anal"
+        Me.rbosfblei.UseVisualStyleBackColor = True
+        'chosfble
+        Me.chosfble.AutoSize = True
+        Me.chosfble.Location = New System.Drawing.Point(6, 26)
+        Me.chosfble.Name = "chosfble"
+        Me.chosfble.Size = New System.Drawing.Size(67, 17)
+        Me.chosfble.TabIndex = 81
+        Me.chosfble.Text = "Bleeding"
+        Me.chosfble.UseVisualStyleBackColor = True
+        'rbosfn
+        Me.rbosfn.AutoSize = True
+        Me.rbosfn.Location = New System.Drawing.Point(259, 19)
+        Me.rbosfn.Name = "rbosfn"
+        Me.rbosfn.Size = New System.Drawing.Size(39, 17)
+        Me.rbosfn.TabIndex = 79
+        Me.rbosfn.TabStop = True
+        Me.rbosfn.Text = "No"
+        Me.rbosfn.UseVisualStyleBackColor = True
+        'rbosfy
+        Me.rbosfy.AutoSize = True
+        Me.rbosfy.Location = New System.Drawing.Point(19, 19)
+        Me.rbosfy.Name = "rbosfy"
+        Me.rbosfy.Size = New System.Drawing.Size(189, 17)
+        Me.rbosfy.TabIndex = 78
+        Me.rbosfy.TabStop = True
+        Me.rbosfy.Text = "Yes   (If Yes, select findings below)"
+        Me.rbosfy.UseVisualStyleBackColor = True
+        'GroupBox16
+        Me.GroupBox16.Controls.Add(Me.cbhraaoth)
+        Me.GroupBox16.Controls.Add(Me.cbhraapro)
+        Me.GroupBox16.Controls.Add(Me.cbhraable)
+        Me.GroupBox16.Controls.Add(Me.cbhraaputt)
+        Me.GroupBox16.Controls.Add(Me.cbhraasto)
+        Me.GroupBox16.Controls.Add(Me.cbhraadif)
+        Me.GroupBox16.Controls.Add(Me.cbhraahem)
+        Me.GroupBox16.Controls.Add(Me.cbhraasw)
+        Me.GroupBox16.Controls.Add(Me.GroupBox17)
+        Me.GroupBox16.Controls.Add(Me.rbhraan)
+        Me.GroupBox16.Controls.Add(Me.rbhraay)
+        Me.GroupBox16.Location = New System.Drawing.Point(4, 1138)
+        Me.GroupBox16.Name = "GroupBox16"
+        Me.GroupBox16.Size = New System.Drawing.Size(641, 176)
+        Me.GroupBox16.TabIndex = 276
+        Me.GroupBox16.TabStop = False
+        Me.GroupBox16.Text = "10. Was HRA exam adequate?"
+        'cbhraaoth
+        Me.cbhraaoth.AutoSize = True
+        Me.cbhraaoth.Location = New System.Drawing.Point(391, 74)
+        Me.cbhraaoth.Name = "cbhraaoth"
+        Me.cbhraaoth.Size = New System.Drawing.Size(52, 17)
+        Me.cbhraaoth.TabIndex = 74
+        Me.cbhraaoth.Text = "Other"
+        Me.cbhraaoth.UseVisualStyleBackColor = True
+        'cbhraapro
+        Me.cbhraapro.AutoSize = True
+        Me.cbhraapro.Location = New System.Drawing.Point(391, 51)
+        Me.cbhraapro.Name = "cbhraapro"
+        Me.cbhraapro.Size = New System.Drawing.Size(75, 17)
+        Me.cbhraapro.TabIndex = 70
+        Me.cbhraapro.Text = "Prolapsing"
+        Me.cbhraapro.UseVisualStyleBackColor = True
+        'cbhraable
+        Me.cbhraable.AutoSize = True
+        Me.cbhraable.Location = New System.Drawing.Point(223, 74)
+        Me.cbhraable.Name = "cbhraable"
+        Me.cbhraable.Size = New System.Drawing.Size(67, 17)
+        Me.cbhraable.TabIndex = 73
+        Me.cbhraable.Text = "Bleeding"
+        Me.cbhraable.UseVisualStyleBackColor = True
+        'cbhraaputt
+        Me.cbhraaputt.AutoSize = True
+        Me.cbhraaputt.Location = New System.Drawing.Point(223, 51)
+        Me.cbhraaputt.Name = "cbhraaputt"
+        Me.cbhraaputt.Size = New System.Drawing.Size(134, 17)
+        Me.cbhraaputt.TabIndex = 69
+        Me.cbhraaputt.Text = "Pain/unable to tolerate"
+        Me.cbhraaputt.UseVisualStyleBackColor = True
+        'cbhraasto
+        Me.cbhraasto.AutoSize = True
+        Me.cbhraasto.Location = New System.Drawing.Point(125, 74)
+        Me.cbhraasto.Name = "cbhraasto"
+        Me.cbhraasto.Size = New System.Drawing.Size(50, 17)
+        Me.cbhraasto.TabIndex = 72
+        Me.cbhraasto.Text = "Stool"
+        Me.cbhraasto.UseVisualStyleBackColor = True
+        'cbhraadif
+        Me.cbhraadif.AutoSize = True
+        Me.cbhraadif.Location = New System.Drawing.Point(125, 51)
+        Me.cbhraadif.Name = "cbhraadif"
+        Me.cbhraadif.Size = New System.Drawing.Size(87, 17)
+        Me.cbhraadif.TabIndex = 68
+        Me.cbhraadif.Text = "Diffuse warts"
+        Me.cbhraadif.UseVisualStyleBackColor = True
+        'cbhraahem
+        Me.cbhraahem.AutoSize = True
+        Me.cbhraahem.Location = New System.Drawing.Point(9, 74)
+        Me.cbhraahem.Name = "cbhraahem"
+        Me.cbhraahem.Size = New System.Drawing.Size(85, 17)
+        Me.cbhraahem.TabIndex = 71
+        Me.cbhraahem.Text = "Hemorrhoids"
+        Me.cbhraahem.UseVisualStyleBackColor = True
+        'cbhraasw
+        Me.cbhraasw.AutoSize = True
+        Me.cbhraasw.Location = New System.Drawing.Point(9, 51)
+        Me.cbhraasw.Name = "cbhraasw"
+        Me.cbhraasw.Size = New System.Drawing.Size(65, 17)
+        Me.cbhraasw.TabIndex = 67
+        Me.cbhraasw.Text = "Swelling"
+        Me.cbhraasw.UseVisualStyleBackColor = True
+        'GroupBox17
+        Me.GroupBox17.Controls.Add(Me.txthraaoth)
+        Me.GroupBox17.Location = New System.Drawing.Point(9, 106)
+        Me.GroupBox17.Name = "GroupBox17"
+        Me.GroupBox17.Size = New System.Drawing.Size(626, 64)
+        Me.GroupBox17.TabIndex = 75
+        Me.GroupBox17.TabStop = False
+        Me.GroupBox17.Text = "If Other, Specify"
+        'txthraaoth
+        Me.txthraaoth.Location = New System.Drawing.Point(6, 19)
+        Me.txthraaoth.Name = "txthraaoth"
+        Me.txthraaoth.Size = New System.Drawing.Size(614, 33)
+        Me.txthraaoth.TabIndex = 76
+        Me.txthraaoth.Text = ""
+        'rbhraan
+        Me.rbhraan.AutoSize = True
+        Me.rbhraan.Location = New System.Drawing.Point(125, 19)
+        Me.rbhraan.Name = "rbhraan"
+        Me.rbhraan.Size = New System.Drawing.Size(113, 17)
+        Me.rbhraan.TabIndex = 66
+        Me.rbhraan.TabStop = True
+        Me.rbhraan.Text = "No  (If No, specify)"
+        Me.rbhraan.UseVisualStyleBackColor = True
+        'rbhraay
+        Me.rbhraay.AutoSize = True
+        Me.rbhraay.Location = New System.Drawing.Point(9, 19)
+        Me.rbhraay.Name = "rbhraay"
+        Me.rbhraay.Size = New System.Drawing.Size(43, 17)
+        Me.rbhraay.TabIndex = 65
+        Me.rbhraay.TabStop = True
+        Me.rbhraay.Text = "Yes"
+        Me.rbhraay.UseVisualStyleBackColor = True
+        'GroupBox15
+        Me.GroupBox15.Controls.Add(Me.btnLesions)
+        Me.GroupBox15.Location = New System.Drawing.Point(3, 1077)
+        Me.GroupBox15.Name = "GroupBox15"
+        Me.GroupBox15.Size = New System.Drawing.Size(641, 55)
+        Me.GroupBox15.TabIndex = 275
+        Me.GroupBox15.TabStop = False
+        Me.GroupBox15.Text = "9. Lesions / Cytology / Management Plan"
+        'btnLesions
+        Me.btnLesions.Location = New System.Drawing.Point(13, 19)
+        Me.btnLesions.Name = "btnLesions"
+        Me.btnLesions.Size = New System.Drawing.Size(622, 23)
+        Me.btnLesions.TabIndex = 0
+        Me.btnLesions.Text = "Lesions / Cytology / Management Plan"
+        Me.btnLesions.UseVisualStyleBackColor = True
+        'GroupBox14
+        Me.GroupBox14.Controls.Add(Me.rbhrapn)
+        Me.GroupBox14.Controls.Add(Me.rbhrapy)
+        Me.GroupBox14.Location = New System.Drawing.Point(3, 1023)
+        Me.GroupBox14.Name = "GroupBox14"
+        Me.GroupBox14.Size = New System.Drawing.Size(641, 48)
+        Me.GroupBox14.TabIndex = 274
+        Me.GroupBox14.TabStop = False
+        Me.GroupBox14.Text = "8. Was HRA performed?"
+        'rbhrapn
+        Me.rbhrapn.AutoSize = True
+        Me.rbhrapn.Location = New System.Drawing.Point(233, 19)
+        Me.rbhrapn.Name = "rbhrapn"
+        Me.rbhrapn.Size = New System.Drawing.Size(193, 17)
+        Me.rbhrapn.TabIndex = 62
+        Me.rbhrapn.TabStop = True
+        Me.rbhrapn.Text = "No   (Complete 12-14 as applicable)"
+        Me.rbhrapn.UseVisualStyleBackColor = True
+        'rbhrapy
+        Me.rbhrapy.AutoSize = True
+        Me.rbhrapy.Location = New System.Drawing.Point(9, 19)
+        Me.rbhrapy.Name = "rbhrapy"
+        Me.rbhrapy.Size = New System.Drawing.Size(157, 17)
+        Me.rbhrapy.TabIndex = 61
+        Me.rbhrapy.TabStop = True
+        Me.rbhrapy.Text = "Yes   (Complete rest of form)"
+        Me.rbhrapy.UseVisualStyleBackColor = True
+        'GroupBox12
+        Me.GroupBox12.Controls.Add(Me.rbinndnc)
+        Me.GroupBox12.Controls.Add(Me.GroupBox13)
+        Me.GroupBox12.Controls.Add(Me.rbinnn)
+        Me.GroupBox12.Controls.Add(Me.rbinny)
+        Me.GroupBox12.Location = New System.Drawing.Point(3, 900)
+        Me.GroupBox12.Name = "GroupBox12"
+        Me.GroupBox12.Size = New System.Drawing.Size(641, 117)
+        Me.GroupBox12.TabIndex = 273
+        Me.GroupBox12.TabStop = False
+        Me.GroupBox12.Text = "7. Inguinal nodes normal?"
+        'rbinndnc
+        Me.rbinndnc.AutoSize = True
+        Me.rbinndnc.Location = New System.Drawing.Point(233, 19)
+        Me.rbinndnc.Name = "rbinndnc"
+        Me.rbinndnc.Size = New System.Drawing.Size(112, 17)
+        Me.rbinndnc.TabIndex = 57
+        Me.rbinndnc.TabStop = True
+        Me.rbinndnc.Text = "Data not collected"
+        Me.rbinndnc.UseVisualStyleBackColor = True
+        'GroupBox13
+        Me.GroupBox13.Controls.Add(Me.txtinnoth)
+        Me.GroupBox13.Location = New System.Drawing.Point(9, 42)
+        Me.GroupBox13.Name = "GroupBox13"
+        Me.GroupBox13.Size = New System.Drawing.Size(626, 64)
+        Me.GroupBox13.TabIndex = 58
+        Me.GroupBox13.TabStop = False
+        Me.GroupBox13.Text = "If No, data not collected, or there were other significant findings, specifiy"
+        'txtinnoth
+        Me.txtinnoth.Location = New System.Drawing.Point(6, 19)
+        Me.txtinnoth.Name = "txtinnoth"
+        Me.txtinnoth.Size = New System.Drawing.Size(614, 33)
+        Me.txtinnoth.TabIndex = 59
+        Me.txtinnoth.Text = ""
+        'rbinnn
+        Me.rbinnn.AutoSize = True
+        Me.rbinnn.Location = New System.Drawing.Point(125, 19)
+        Me.rbinnn.Name = "rbinnn"
+        Me.rbinnn.Size = New System.Drawing.Size(39, 17)
+        Me.rbinnn.TabIndex = 56
+        Me.rbinnn.TabStop = True
+        Me.rbinnn.Text = "No"
+        Me.rbinnn.UseVisualStyleBackColor = True
+        'rbinny
+        Me.rbinny.AutoSize = True
+        Me.rbinny.Location = New System.Drawing.Point(9, 19)
+        Me.rbinny.Name = "rbinny"
+        Me.rbinny.Size = New System.Drawing.Size(43, 17)
+        Me.rbinny.TabIndex = 55
+        Me.rbinny.TabStop = True
+        Me.rbinny.Text = "Yes"
+        Me.rbinny.UseVisualStyleBackColor = True
+        'GroupBox9
+        Me.GroupBox9.Controls.Add(Me.GroupBox11)
+        Me.GroupBox9.Controls.Add(Me.chdnfpod)
+        Me.GroupBox9.Controls.Add(Me.chdnhm)
+        Me.GroupBox9.Controls.Add(Me.chdngran)
+        Me.GroupBox9.Controls.Add(Me.rbdnna)
+        Me.GroupBox9.Controls.Add(Me.chdnother)
+        Me.GroupBox9.Controls.Add(Me.chdnpabn)
+        Me.GroupBox9.Controls.Add(Me.chdnsfc)
+        Me.GroupBox9.Controls.Add(Me.chdnthick)
+        Me.GroupBox9.Controls.Add(Me.chdnulcfis)
+        Me.GroupBox9.Controls.Add(Me.chdnwn)
+        Me.GroupBox9.Controls.Add(Me.chdnindur)
+        Me.GroupBox9.Controls.Add(Me.chdnap)
+        Me.GroupBox9.Controls.Add(Me.GroupBox10)
+        Me.GroupBox9.Controls.Add(Me.rbdnn)
+        Me.GroupBox9.Controls.Add(Me.rbdny)
+        Me.GroupBox9.Location = New System.Drawing.Point(3, 630)
+        Me.GroupBox9.Name = "GroupBox9"
+        Me.GroupBox9.Size = New System.Drawing.Size(641, 264)
+        Me.GroupBox9.TabIndex = 272
+        Me.GroupBox9.TabStop = False
+        Me.GroupBox9.Text = "6. DARE normal"
+        'GroupBox11
+        Me.GroupBox11.Controls.Add(Me.txtdnfpod)
+        Me.GroupBox11.Location = New System.Drawing.Point(9, 120)
+        Me.GroupBox11.Name = "GroupBox11"
+        Me.GroupBox11.Size = New System.Drawing.Size(626, 64)
+        Me.GroupBox11.TabIndex = 50
+        Me.GroupBox11.TabStop = False
+        Me.GroupBox11.Text = "If Focal pain on DARE, indicate location and describe abnormality"
+        'txtdnfpod
+        Me.txtdnfpod.Location = New System.Drawing.Point(6, 19)
+        Me.txtdnfpod.Name = "txtdnfpod"
+        Me.txtdnfpod.Size = New System.Drawing.Size(614, 33)
+        Me.txtdnfpod.TabIndex = 51
+        Me.txtdnfpod.Text = ""
+        'chdnfpod
+        Me.chdnfpod.AutoSize = True
+        Me.chdnfpod.Location = New System.Drawing.Point(401, 51)
+        Me.chdnfpod.Name = "chdnfpod"
+        Me.chdnfpod.Size = New System.Drawing.Size(123, 17)
+        Me.chdnfpod.TabIndex = 42
+        Me.chdnfpod.Text = "Focal pain on DARE"
+        Me.chdnfpod.UseVisualStyleBackColor = True
+        'chdnhm
+        Me.chdnhm.AutoSize = True
+        Me.chdnhm.Location = New System.Drawing.Point(125, 97)
+        Me.chdnhm.Name = "chdnhm"
+        Me.chdnhm.Size = New System.Drawing.Size(76, 17)
+        Me.chdnhm.TabIndex = 48
+        Me.chdnhm.Text = "Hard mass"
+        Me.chdnhm.UseVisualStyleBackColor = True
+        'chdngran
+        Me.chdngran.AutoSize = True
+        Me.chdngran.Location = New System.Drawing.Point(9, 97)
+        Me.chdngran.Name = "chdngran"
+        Me.chdngran.Size = New System.Drawing.Size(76, 17)
+        Me.chdngran.TabIndex = 47
+        Me.chdngran.Text = "Granularity"
+        Me.chdngran.UseVisualStyleBackColor = True
+        'rbdnna
+        Me.rbdnna.AutoSize = True
+        Me.rbdnna.Location = New System.Drawing.Point(401, 19)
+        Me.rbdnna.Name = "rbdnna"
+        Me.rbdnna.Size = New System.Drawing.Size(45, 17)
+        Me.rbdnna.TabIndex = 38
+        Me.rbdnna.TabStop = True
+        Me.rbdnna.Text = "N/A"
+        Me.rbdnna.UseVisualStyleBackColor = True
+        'chdnother
+        Me.chdnother.AutoSize = True
+        Me.chdnother.Location = New System.Drawing.Point(401, 74)
+        Me.chdnother.Name = "chdnother"
+        Me.chdnother.Size = New System.Drawing.Size(52, 17)
+        Me.chdnother.TabIndex = 46
+        Me.chdnother.Text = "Other"
+        Me.chdnother.UseVisualStyleBackColor = True
+        'chdnpabn
+        Me.chdnpabn.AutoSize = True
+        Me.chdnpabn.Location = New System.Drawing.Point(233, 97)
+        Me.chdnpabn.Name = "chdnpabn"
+        Me.chdnpabn.Size = New System.Drawing.Size(111, 17)
+        Me.chdnpabn.TabIndex = 49
+        Me.chdnpabn.Text = "Prostate abnormal"
+        Me.chdnpabn.UseVisualStyleBackColor = True
+        'chdnsfc
+        Me.chdnsfc.AutoSize = True
+        Me.chdnsfc.Location = New System.Drawing.Point(233, 74)
+        Me.chdnsfc.Name = "chdnsfc"
+        Me.chdnsfc.Size = New System.Drawing.Size(128, 17)
+        Me.chdnsfc.TabIndex = 45
+        Me.chdnsfc.Text = "Suspicious for cancer"
+        Me.chdnsfc.UseVisualStyleBackColor = True
+        'chdnthick
+        Me.chdnthick.AutoSize = True
+        Me.chdnthick.Location = New System.Drawing.Point(233, 51)
+        Me.chdnthick.Name = "chdnthick"
+        Me.chdnthick.Size = New System.Drawing.Size(79, 17)
+        Me.chdnthick.TabIndex = 41
+        Me.chdnthick.Text = "Thickening"
+        Me.chdnthick.UseVisualStyleBackColor = True
+        'chdnulcfis
+        Me.chdnulcfis.AutoSize = True
+        Me.chdnulcfis.Location = New System.Drawing.Point(125, 74)
+        Me.chdnulcfis.Name = "chdnulcfis"
+        Me.chdnulcfis.Size = New System.Drawing.Size(86, 17)
+        Me.chdnulcfis.TabIndex = 44
+        Me.chdnulcfis.Text = "Ulcer/fissure"
+        Me.chdnulcfis.UseVisualStyleBackColor = True
+        'chdnwn
+        Me.chdnwn.AutoSize = True
+        Me.chdnwn.Location = New System.Drawing.Point(125, 51)
+        Me.chdnwn.Name = "chdnwn"
+        Me.chdnwn.Size = New System.Drawing.Size(102, 17)
+        Me.chdnwn.TabIndex = 40
+        Me.chdnwn.Text = "Warty nodularity"
+        Me.chdnwn.UseVisualStyleBackColor = True
+        'chdnindur
+        Me.chdnindur.AutoSize = True
+        Me.chdnindur.Location = New System.Drawing.Point(9, 74)
+        Me.chdnindur.Name = "chdnindur"
+        Me.chdnindur.Size = New System.Drawing.Size(73, 17)
+        Me.chdnindur.TabIndex = 43
+        Me.chdnindur.Text = "Induration"
+        Me.chdnindur.UseVisualStyleBackColor = True
+        'chdnap
+        Me.chdnap.AutoSize = True
+        Me.chdnap.Location = New System.Drawing.Point(9, 51)
+        Me.chdnap.Name = "chdnap"
+        Me.chdnap.Size = New System.Drawing.Size(81, 17)
+        Me.chdnap.TabIndex = 39
+        Me.chdnap.Text = "Anal Papilla"
+        Me.chdnap.UseVisualStyleBackColor = True
+        'GroupBox10
+        Me.GroupBox10.Controls.Add(Me.txtdnother)
+        Me.GroupBox10.Location = New System.Drawing.Point(9, 190)
+        Me.GroupBox10.Name = "GroupBox10"
+        Me.GroupBox10.Size = New System.Drawing.Size(626, 64)
+        Me.GroupBox10.TabIndex = 52
+        Me.GroupBox10.TabStop = False
+        Me.GroupBox10.Text = "If Other, Specify"
+        'txtdnother
+        Me.txtdnother.Location = New System.Drawing.Point(6, 19)
+        Me.txtdnother.Name = "txtdnother"
+        Me.txtdnother.Size = New System.Drawing.Size(614, 33)
+        Me.txtdnother.TabIndex = 53
+        Me.txtdnother.Text = ""
+        'rbdnn
+        Me.rbdnn.AutoSize = True
+        Me.rbdnn.Location = New System.Drawing.Point(125, 19)
+        Me.rbdnn.Name = "rbdnn"
+        Me.rbdnn.Size = New System.Drawing.Size(232, 17)
+        Me.rbdnn.TabIndex = 37
+        Me.rbdnn.TabStop = True
+        Me.rbdnn.Text = "No   (If No, select applicable findings below)"
+        Me.rbdnn.UseVisualStyleBackColor = True
+        'rbdny
+        Me.rbdny.AutoSize = True
+        Me.rbdny.Location = New System.Drawing.Point(9, 19)
+        Me.rbdny.Name = "rbdny"
+        Me.rbdny.Size = New System.Drawing.Size(43, 17)
+        Me.rbdny.TabIndex = 36
+        Me.rbdny.TabStop = True
+        Me.rbdny.Text = "Yes"
+        Me.rbdny.UseVisualStyleBackColor = True
+        'GroupBox7
+        Me.GroupBox7.Controls.Add(Me.rbaspna)
+        Me.GroupBox7.Controls.Add(Me.chaspother)
+        Me.GroupBox7.Controls.Add(Me.chasppdras)
+        Me.GroupBox7.Controls.Add(Me.chasppdbm)
+        Me.GroupBox7.Controls.Add(Me.chasplure)
+        Me.GroupBox7.Controls.Add(Me.chaspbleed)
+        Me.GroupBox7.Controls.Add(Me.chaspitch)
+        Me.GroupBox7.Controls.Add(Me.chaspirrit)
+        Me.GroupBox7.Controls.Add(Me.chasppord)
+        Me.GroupBox7.Controls.Add(Me.GroupBox8)
+        Me.GroupBox7.Controls.Add(Me.rbaspn)
+        Me.GroupBox7.Controls.Add(Me.rbaspy)
+        Me.GroupBox7.Location = New System.Drawing.Point(3, 448)
+        Me.GroupBox7.Name = "GroupBox7"
+        Me.GroupBox7.Size = New System.Drawing.Size(641, 176)
+        Me.GroupBox7.TabIndex = 271
+        Me.GroupBox7.TabStop = False
+        Me.GroupBox7.Text = "5. Anal symptoms present?"
+        'rbaspna
+        Me.rbaspna.AutoSize = True
+        Me.rbaspna.Location = New System.Drawing.Point(321, 19)
+        Me.rbaspna.Name = "rbaspna"
+        Me.rbaspna.Size = New System.Drawing.Size(45, 17)
+        Me.rbaspna.TabIndex = 24
+        Me.rbaspna.TabStop = True
+        Me.rbaspna.Text = "N/A"
+        Me.rbaspna.UseVisualStyleBackColor = True
+        'chaspother
+        Me.chaspother.AutoSize = True
+        Me.chaspother.Location = New System.Drawing.Point(391, 74)
+        Me.chaspother.Name = "chaspother"
+        Me.chaspother.Size = New System.Drawing.Size(52, 17)
+        Me.chaspother.TabIndex = 32
+        Me.chaspother.Text = "Other"
+        Me.chaspother.UseVisualStyleBackColor = True
+        'chasppdras
+        Me.chasppdras.AutoSize = True
+        Me.chasppdras.Location = New System.Drawing.Point(391, 51)
+        Me.chasppdras.Name = "chasppdras"
+        Me.chasppdras.Size = New System.Drawing.Size(168, 17)
+        Me.chasppdras.TabIndex = 28
+        Me.chasppdras.Text = "Pain during receptive anal sex"
+        Me.chasppdras.UseVisualStyleBackColor = True
+        'chasppdbm
+        Me.chasppdbm.AutoSize = True
+        Me.chasppdbm.Location = New System.Drawing.Point(223, 74)
+        Me.chasppdbm.Name = "chasppdbm"
+        Me.chasppdbm.Size = New System.Drawing.Size(162, 17)
+        Me.chasppdbm.TabIndex = 31
+        Me.chasppdbm.Text = "Pain during bowel movement"
+        Me.chasppdbm.UseVisualStyleBackColor = True
+        'chasplure
+        Me.chasplure.AutoSize = True
+        Me.chasplure.Location = New System.Drawing.Point(223, 51)
+        Me.chasplure.Name = "chasplure"
+        Me.chasplure.Size = New System.Drawing.Size(94, 17)
+        Me.chasplure.TabIndex = 27
+        Me.chasplure.Text = "Lump reported"
+        Me.chasplure.UseVisualStyleBackColor = True
+        'chaspbleed
+        Me.chaspbleed.AutoSize = True
+        Me.chaspbleed.Location = New System.Drawing.Point(125, 74)
+        Me.chaspbleed.Name = "chaspbleed"
+        Me.chaspbleed.Size = New System.Drawing.Size(67, 17)
+        Me.chaspbleed.TabIndex = 30
+        Me.chaspbleed.Text = "Bleeding"
+        Me.chaspbleed.UseVisualStyleBackColor = True
+        'chaspitch
+        Me.chaspitch.AutoSize = True
+        Me.chaspitch.Location = New System.Drawing.Point(125, 51)
+        Me.chaspitch.Name = "chaspitch"
+        Me.chaspitch.Size = New System.Drawing.Size(58, 17)
+        Me.chaspitch.TabIndex = 26
+        Me.chaspitch.Text = "Itching"
+        Me.chaspitch.UseVisualStyleBackColor = True
+        'chaspirrit
+        Me.chaspirrit.AutoSize = True
+        Me.chaspirrit.Location = New System.Drawing.Point(9, 74)
+        Me.chaspirrit.Name = "chaspirrit"
+        Me.chaspirrit.Size = New System.Drawing.Size(63, 17)
+        Me.chaspirrit.TabIndex = 29
+        Me.chaspirrit.Text = "Irritation"
+        Me.chaspirrit.UseVisualStyleBackColor = True
+        'chasppord
+        Me.chasppord.AutoSize = True
+        Me.chasppord.Location = New System.Drawing.Point(9, 51)
+        Me.chasppord.Name = "chasppord"
+        Me.chasppord.Size = New System.Drawing.Size(110, 17)
+        Me.chasppord.TabIndex = 25
+        Me.chasppord.Text = "Pain or discomfort"
+        Me.chasppord.UseVisualStyleBackColor = True
+        'GroupBox8
+        Me.GroupBox8.Controls.Add(Me.txtaspoth)
+        Me.GroupBox8.Location = New System.Drawing.Point(9, 106)
+        Me.GroupBox8.Name = "GroupBox8"
+        Me.GroupBox8.Size = New System.Drawing.Size(626, 64)
+        Me.GroupBox8.TabIndex = 33
+        Me.GroupBox8.TabStop = False
+        Me.GroupBox8.Text = "If Other, Specify"
+        'txtaspoth
+        Me.txtaspoth.Location = New System.Drawing.Point(6, 19)
+        Me.txtaspoth.Name = "txtaspoth"
+        Me.txtaspoth.Size = New System.Drawing.Size(614, 33)
+        Me.txtaspoth.TabIndex = 34
+        Me.txtaspoth.Text = ""
+        'rbaspn
+        Me.rbaspn.AutoSize = True
+        Me.rbaspn.Location = New System.Drawing.Point(223, 19)
+        Me.rbaspn.Name = "rbaspn"
+        Me.rbaspn.Size = New System.Drawing.Size(39, 17)
+        Me.rbaspn.TabIndex = 23
+        Me.rbaspn.TabStop = True
+        Me.rbaspn.Text = "No"
+        Me.rbaspn.UseVisualStyleBackColor = True
+        'rbaspy
+        Me.rbaspy.AutoSize = True
+        Me.rbaspy.Location = New System.Drawing.Point(9, 19)
+        Me.rbaspy.Name = "rbaspy"
+        Me.rbaspy.Size = New System.Drawing.Size(199, 17)
+        Me.rbaspy.TabIndex = 22
+        Me.rbaspy.TabStop = True
+        Me.rbaspy.Text = "Yes   (If Yes, select symptoms below)"
+        Me.rbaspy.UseVisualStyleBackColor = True
+        'GroupBox5
+        Me.GroupBox5.Controls.Add(Me.Label3)
+        Me.GroupBox5.Controls.Add(Me.GroupBox6)
+        Me.GroupBox5.Controls.Add(Me.rbanswabn)
+        Me.GroupBox5.Controls.Add(Me.rbanswaby)
+        Me.GroupBox5.Location = New System.Drawing.Point(3, 313)
+        Me.GroupBox5.Name = "GroupBox5"
+        Me.GroupBox5.Size = New System.Drawing.Size(641, 129)
+        Me.GroupBox5.TabIndex = 270
+        Me.GroupBox5.TabStop = False
+        Me.GroupBox5.Text = "4. Were all three anal swabs collected as required?"
+        'Label3
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.Location = New System.Drawing.Point(6, 16)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(298, 13)
+        Me.Label3.TabIndex = 38
+        Me.Label3.Text = "(Swabs may be collected every 6 months from Visit2 to Visit11)"
+        'GroupBox6
+        Me.GroupBox6.Controls.Add(Me.txtanswab)
+        Me.GroupBox6.Location = New System.Drawing.Point(9, 55)
+        Me.GroupBox6.Name = "GroupBox6"
+        Me.GroupBox6.Size = New System.Drawing.Size(626, 64)
+        Me.GroupBox6.TabIndex = 19
+        Me.GroupBox6.TabStop = False
+        Me.GroupBox6.Text = "If No, Specify"
+        'txtanswab
+        Me.txtanswab.Location = New System.Drawing.Point(6, 19)
+        Me.txtanswab.Name = "txtanswab"
+        Me.txtanswab.Size = New System.Drawing.Size(614, 33)
+        Me.txtanswab.TabIndex = 20
+        Me.txtanswab.Text = ""
+        'rbanswabn
+        Me.rbanswabn.AutoSize = True
+        Me.rbanswabn.Location = New System.Drawing.Point(125, 32)
+        Me.rbanswabn.Name = "rbanswabn"
+        Me.rbanswabn.Size = New System.Drawing.Size(39, 17)
+        Me.rbanswabn.TabIndex = 18
+        Me.rbanswabn.TabStop = True
+        Me.rbanswabn.Text = "No"
+        Me.rbanswabn.UseVisualStyleBackColor = True
+        'rbanswaby
+        Me.rbanswaby.AutoSize = True
+        Me.rbanswaby.Location = New System.Drawing.Point(9, 32)
+        Me.rbanswaby.Name = "rbanswaby"
+        Me.rbanswaby.Size = New System.Drawing.Size(43, 17)
+        Me.rbanswaby.TabIndex = 17
+        Me.rbanswaby.TabStop = True
+        Me.rbanswaby.Text = "Yes"
+        Me.rbanswaby.UseVisualStyleBackColor = True
+        'GroupBox4
+        Me.GroupBox4.Controls.Add(Me.rbrhpvvn)
+        Me.GroupBox4.Controls.Add(Me.rbrhpvvy)
+        Me.GroupBox4.Location = New System.Drawing.Point(3, 259)
+        Me.GroupBox4.Name = "GroupBox4"
+        Me.GroupBox4.Size = New System.Drawing.Size(641, 48)
+        Me.GroupBox4.TabIndex = 269
+        Me.GroupBox4.TabStop = False
+        Me.GroupBox4.Text = "3. Did the participant receive a HPV vaccine since the last visit?"
+        'rbrhpvvn
+        Me.rbrhpvvn.AutoSize = True
+        Me.rbrhpvvn.Location = New System.Drawing.Point(431, 19)
+        Me.rbrhpvvn.Name = "rbrhpvvn"
+        Me.rbrhpvvn.Size = New System.Drawing.Size(39, 17)
+        Me.rbrhpvvn.TabIndex = 15
+        Me.rbrhpvvn.TabStop = True
+        Me.rbrhpvvn.Text = "No"
+        Me.rbrhpvvn.UseVisualStyleBackColor = True
+        'rbrhpvvy
+        Me.rbrhpvvy.AutoSize = True
+        Me.rbrhpvvy.Location = New System.Drawing.Point(9, 19)
+        Me.rbrhpvvy.Name = "rbrhpvvy"
+        Me.rbrhpvvy.Size = New System.Drawing.Size(387, 17)
+        Me.rbrhpvvy.TabIndex = 14
+        Me.rbrhpvvy.TabStop = True
+        Me.rbrhpvvy.Text = "Yes   (If Yes, report on the Concomitant Medications Form in AdvantageEDC)"
+        Me.rbrhpvvy.UseVisualStyleBackColor = True
+        'GroupBox3
+        Me.GroupBox3.Controls.Add(Me.rbrtyhsiln)
+        Me.GroupBox3.Controls.Add(Me.rbrtyhsily)
+        Me.GroupBox3.Location = New System.Drawing.Point(3, 205)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(641, 48)
+        Me.GroupBox3.TabIndex = 268
+        Me.GroupBox3.TabStop = False
+        Me.GroupBox3.Text = "2. Did the participant receive treatment for anal HSIL outside of the study proto" & _
+            "col since the prior visit?"
+        'rbrtyhsiln
+        Me.rbrtyhsiln.AutoSize = True
+        Me.rbrtyhsiln.Location = New System.Drawing.Point(431, 19)
+        Me.rbrtyhsiln.Name = "rbrtyhsiln"
+        Me.rbrtyhsiln.Size = New System.Drawing.Size(39, 17)
+        Me.rbrtyhsiln.TabIndex = 12
+        Me.rbrtyhsiln.TabStop = True
+        Me.rbrtyhsiln.Text = "No"
+        Me.rbrtyhsiln.UseVisualStyleBackColor = True
+        'rbrtyhsily
+        Me.rbrtyhsily.AutoSize = True
+        Me.rbrtyhsily.Location = New System.Drawing.Point(9, 19)
+        Me.rbrtyhsily.Name = "rbrtyhsily"
+        Me.rbrtyhsily.Size = New System.Drawing.Size(316, 17)
+        Me.rbrtyhsily.TabIndex = 11
+        Me.rbrtyhsily.TabStop = True
+        Me.rbrtyhsily.Text = "Yes   (If Yes, report on HSIL Therapy Form in AdvantageEDC)"
+        Me.rbrtyhsily.UseVisualStyleBackColor = True
+        'GroupBox1
+        Me.GroupBox1.Controls.Add(Me.GroupBox2)
+        Me.GroupBox1.Controls.Add(Me.rbrtnhsiln)
+        Me.GroupBox1.Controls.Add(Me.rbrtnhsily)
+        Me.GroupBox1.Location = New System.Drawing.Point(3, 86)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(641, 113)
+        Me.GroupBox1.TabIndex = 267
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "1. Did participant receive treatment for any type of non-HSIL HPV related anal dis" & _
+            "ease outside of the protocol since prior visit?"
+        'GroupBox2
+        Me.GroupBox2.Controls.Add(Me.txtrtnhsil)
+        Me.GroupBox2.Location = New System.Drawing.Point(9, 42)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(626, 64)
+        Me.GroupBox2.TabIndex = 8
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = "If Yes, describe"
+        'txtrtnhsil
+        Me.txtrtnhsil.Location = New System.Drawing.Point(6, 19)
+        Me.txtrtnhsil.Name = "txtrtnhsil"
+        Me.txtrtnhsil.Size = New System.Drawing.Size(614, 33)
+        Me.txtrtnhsil.TabIndex = 9
+        Me.txtrtnhsil.Text = ""
+        'rbrtnhsiln
+        Me.rbrtnhsiln.AutoSize = True
+        Me.rbrtnhsiln.Location = New System.Drawing.Point(125, 19)
+        Me.rbrtnhsiln.Name = "rbrtnhsiln"
+        Me.rbrtnhsiln.Size = New System.Drawing.Size(39, 17)
+        Me.rbrtnhsiln.TabIndex = 7
+        Me.rbrtnhsiln.TabStop = True
+        Me.rbrtnhsiln.Text = "No"
+        Me.rbrtnhsiln.UseVisualStyleBackColor = True
+        'rbrtnhsily
+        Me.rbrtnhsily.AutoSize = True
+        Me.rbrtnhsily.Location = New System.Drawing.Point(9, 19)
+        Me.rbrtnhsily.Name = "rbrtnhsily"
+        Me.rbrtnhsily.Size = New System.Drawing.Size(43, 17)
+        Me.rbrtnhsily.TabIndex = 6
+        Me.rbrtnhsily.TabStop = True
+        Me.rbrtnhsily.Text = "Yes"
+        Me.rbrtnhsily.UseVisualStyleBackColor = True
+        'frmASFORM6MMA
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(695, 691)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.btnCancelTop)
+        Me.Controls.Add(Me.btnOKTop)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "frmASFORM6MMA"
+        Me.Text = "6 Month Visit - Monitoring Arm"
+        Me.Panel1.ResumeLayout(False)
+        Me.GroupBox66.ResumeLayout(False)
+        Me.GroupBox32.ResumeLayout(False)
+        Me.GroupBox32.PerformLayout()
+        Me.GroupBox31.ResumeLayout(False)
+        Me.GroupBox31.PerformLayout()
+        Me.GroupBox29.ResumeLayout(False)
+        Me.GroupBox29.PerformLayout()
+        Me.GroupBox30.ResumeLayout(False)
+        Me.GroupBox28.ResumeLayout(False)
+        Me.GroupBox28.PerformLayout()
+        Me.Panel4.ResumeLayout(False)
+        Me.Panel4.PerformLayout()
+        Me.Panel3.ResumeLayout(False)
+        Me.Panel3.PerformLayout()
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel2.PerformLayout()
+        Me.Panel5.ResumeLayout(False)
+        Me.Panel5.PerformLayout()
+        Me.GroupBox18.ResumeLayout(False)
+        Me.GroupBox18.PerformLayout()
+        Me.GroupBox26.ResumeLayout(False)
+        Me.GroupBox26.PerformLayout()
+        Me.GroupBox27.ResumeLayout(False)
+        Me.GroupBox27.PerformLayout()
+        Me.GroupBox19.ResumeLayout(False)
+        Me.GroupBox19.PerformLayout()
+        Me.GroupBox20.ResumeLayout(False)
+        Me.GroupBox20.PerformLayout()
+        Me.GroupBox21.ResumeLayout(False)
+        Me.GroupBox21.PerformLayout()
+        Me.GroupBox22.ResumeLayout(False)
+        Me.GroupBox22.PerformLayout()
+        Me.GroupBox23.ResumeLayout(False)
+        Me.GroupBox23.PerformLayout()
+        Me.GroupBox24.ResumeLayout(False)
+        Me.GroupBox24.PerformLayout()
+        Me.GroupBox25.ResumeLayout(False)
+        Me.GroupBox25.PerformLayout()
+        Me.GroupBox16.ResumeLayout(False)
+        Me.GroupBox16.PerformLayout()
+        Me.GroupBox17.ResumeLayout(False)
+        Me.GroupBox15.ResumeLayout(False)
+        Me.GroupBox14.ResumeLayout(False)
+        Me.GroupBox14.PerformLayout()
+        Me.GroupBox12.ResumeLayout(False)
+        Me.GroupBox12.PerformLayout()
+        Me.GroupBox13.ResumeLayout(False)
+        Me.GroupBox9.ResumeLayout(False)
+        Me.GroupBox9.PerformLayout()
+        Me.GroupBox11.ResumeLayout(False)
+        Me.GroupBox10.ResumeLayout(False)
+        Me.GroupBox7.ResumeLayout(False)
+        Me.GroupBox7.PerformLayout()
+        Me.GroupBox8.ResumeLayout(False)
+        Me.GroupBox5.ResumeLayout(False)
+        Me.GroupBox5.PerformLayout()
+        Me.GroupBox6.ResumeLayout(False)
+        Me.GroupBox4.ResumeLayout(False)
+        Me.GroupBox4.PerformLayout()
+        Me.GroupBox3.ResumeLayout(False)
+        Me.GroupBox3.PerformLayout()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        Me.GroupBox2.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

@@ -1,0 +1,71 @@
+Imports ADODB
+Partial Public Class frmASFORMIVATA
+    Inherits Form
+
+    ''' <summary>
+    ''' Returns False when no folder is open, or after showing any database error.
+    ''' </summary>
+    Public Function AddDoc() As Boolean
+        Dim rsSO As RecordsetClass = New RecordsetClass
+        Dim vDoc As Object
+        Dim vNew As Object
+
+
+        If Not g_ManagerApplication Is Nothing AndAlso g_ManagerApplication.AllFolders.Folder.IsOpen Then
+            vNew = g_ManagerApplication.AllFolders.Folder
+            vDoc = vNew.documents
+            Dim newDoc = vDoc.Add(Key, "ASFORMIVATA", "", "Int Visit Ablation")
+
+            If Not newDoc Is Nothing Then
+                newDoc.flush()
+
+                Try
+                    ' Setting this on the shared connection also makes later recordsets opened on
+                    ' gcn_SO client-side.
+                    gcn_SO.CursorLocation = 3 'ADODB.CursorLocationEnum.adUseClient
+                    rsSO.Open("ASFORMIVATA", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdTable)
+                    rsSO.AddNew()
+                    rsSO.Fields("FLD_ID").Value = newDoc.fld_id
+                    rsSO.Fields("DOC_ID").Value = Key
+                    rsSO.Update()
+
+                    ' After Update the recordset is still on the newly added row.
+                    UpdateDoc(rsSO)
+                Catch ex As Exception
+                    Call MsgBox(ex.ToString)
+                    Return False
+                End Try
+            End If
+
+            AddDoc = True
+        Else
+            AddDoc = False
+        End If
+    End Function
+
+    ''' <summary>
+    ''' Finds the saved row by Key.
+    ''' </summary>
+    Public Function UpdateDoc() As Boolean
+        Dim rsSO As RecordsetClass = New RecordsetClass
+
+        Try
+            gcn_SO.CursorLocation = 3 'ADODB.CursorLocationEnum.adUseClient
+            ' Doubling single quotes keeps a Key containing an apostrophe from ending the SQL
+            ' string literal early.
+            rsSO.Open("select * from ASFORMIVATA where DOC_ID='" & Replace(Key, "'", "''") & "'", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+
+            If Not rsSO.EOF Then
+                Return UpdateDoc(rsSO)
+            Else
+                Call MsgBox("Cannot update")
+            End If
+        Catch ex As Exception
+            Call MsgBox(ex.ToString)
+            Return False
+        End Try
+
+        UpdateDoc = True
+    End Function
+
+End Class
