@@ -177,7 +177,7 @@ Public Class Form1
                     ' extension; appendDBF is the same name without "append_". Example:
                     ' dbPath\Append_Reports.dbf gives baseDBF "append_reports" and appendDBF
                     ' "reports", and the user's table is the one named appendDBF.
-                    Dim baseDBF As String = destinationPath.Replace(destinationFI.Directory.FullName.ToLower, "").TrimStart("\")
+                    Dim baseDBF As String = destinationPath.Replace(destinationFI.Directory.FullName.ToLower, "").TrimStart(Path.DirectorySeparatorChar)
                     Dim appendDBF As String = baseDBF.ToLower.Replace("append_", "")
                     Dim appendPath As String = Path.Combine(destinationFI.Directory.FullName, appendDBF)
                     Dim destinationTempPath As String = Path.Combine(destinationFI.Directory.FullName, baseDBF)
@@ -272,7 +272,7 @@ Public Class Form1
                     'get each.db to get it filelist and list of primary keys
                     Dim csvKeys As String = GetCSVKeys((IO.Path.Combine(fi.Directory.Parent.FullName, fi.Name.ToLower.Replace(extension, ".csvkeys"))))
 
-                    Dim baseDBF As String = destinationPath.Replace(destinationFI.Directory.FullName.ToLower, "").TrimStart("\")
+                    Dim baseDBF As String = destinationPath.Replace(destinationFI.Directory.FullName.ToLower, "").TrimStart(Path.DirectorySeparatorChar)
                     Dim appendDBF As String = baseDBF.ToLower.Replace("append_", "")
                     Dim appendPath As String = Path.Combine(destinationFI.Directory.FullName, appendDBF)
                     Dim destinationTempPath As String = Path.Combine(destinationFI.Directory.FullName, baseDBF)
