@@ -1,0 +1,13 @@
+-- The host document manager's own tables, for its stand-in (the host program is not rebuilt) and for the
+-- tools that read them (003, 005). Plain SQLite, read through the ADODB stand-in: C(n) is VARCHAR(n),
+-- memo TEXT, logical BOOLEAN, date DATE, datetime DATETIME; NOT NULL with blank defaults, as FoxPro's Null=No.
+
+-- Documents: one row per document of a folder; location is the document's file name.
+CREATE TABLE xdoc (
+  doc_id   VARCHAR(24) NOT NULL DEFAULT '',
+  fld_id   VARCHAR(24) NOT NULL DEFAULT '',
+  doctype  VARCHAR(15) NOT NULL DEFAULT '',
+  descript VARCHAR(60) NOT NULL DEFAULT '',
+  source   VARCHAR(60) NOT NULL DEFAULT '',
+  location VARCHAR(25) NOT NULL DEFAULT ''
+);
