@@ -11,3 +11,9 @@ CREATE TABLE xdoc (
   source   VARCHAR(60) NOT NULL DEFAULT '',
   location VARCHAR(25) NOT NULL DEFAULT ''
 );
+
+-- Users: one row per user of the host; password C(35) since 005's upgrade (xuser version 4).
+CREATE TABLE xuser (
+  userid   VARCHAR(10) NOT NULL DEFAULT '',
+  password VARCHAR(35) NOT NULL DEFAULT ''
+);
