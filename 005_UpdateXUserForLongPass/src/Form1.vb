@@ -28,10 +28,10 @@ Public Class Form1
         Dim documentPath As String = ""
 
         Dim locations As ArrayList = xmlReader.GetKeys("Locations")
-        For Each location In locations
-            Select Case LCase(location.Name)
-                Case "databasepath" : databasePath = location.value
-                Case "documentpath" : documentPath = location.value
+        For Each locationKey In locations
+            Select Case LCase(locationKey.Name)
+                Case "databasepath" : databasePath = locationKey.value
+                Case "documentpath" : documentPath = locationKey.value
             End Select
         Next
 
