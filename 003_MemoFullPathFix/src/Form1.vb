@@ -33,7 +33,7 @@ Public Class Form1
                 ' Only entries holding a backslash count as full paths. FileInfo.Name keeps the
                 ' part after the last one, so "C:\docs\scan1.jpg" becomes "scan1.jpg".
                 If NewLoc.Contains("\") Then
-                    Dim fi As New FileInfo(NewLoc)
+                    Dim fi As New FileInfo(NewLoc.Replace("\", Path.DirectorySeparatorChar))
                     Dim FileName As String = fi.Name
                     ' doc_id is converted to text so it can bind as adVarChar.
                     Dim DocId As String = Convert.ToString(rst.Fields("doc_id").Value)
