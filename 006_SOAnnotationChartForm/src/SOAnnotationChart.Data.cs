@@ -63,7 +63,7 @@ public partial class SOAnnotationChart
         public List<RectangleAnnotationData> RectangleAnnotations = new List<RectangleAnnotationData>();
         public IdLists countList = new IdLists();
 
-        /// <summary>IDs handed out so far: lesion IDs, and one lesion ID per biopsy.</summary>
+        /// <summary>IDs handed out so far: lesion and marker IDs, and one lesion ID per biopsy.</summary>
         public class IdLists
         {
             public List<string> markerList = new List<string>();

@@ -16,7 +16,7 @@ public partial class SOAnnotationChart
         {
             string id = m.Annotation.Text ?? "";
             rtfLines(rtf, heading(m.Annotation.Tag, id), m.Descriptors.Descriptors, m.nvPairList, m.Descriptors.Additional);
-            if (list == null) continue;
+            if (list == null || (m.Annotation.Tag as string) != "Lesion") continue;
             foreach (AnnotationList.BiopsyAnnotationData b in list.BiopsyAnnotations.Where(b => b.Tag == id && b.BiopsyAnnotation != null))
                 rtfLines(rtf, "Biopsy " + b.Text, b.BiopsyAnnotation.Descriptors.Descriptors, null, b.BiopsyAnnotation.Descriptors.Additional);
         }

@@ -9,6 +9,8 @@ using System.Windows.Forms.DataVisualization.Charting;
 using Newtonsoft.Json;
 using SOAnnotationChartForm;
 
+[assembly: System.Runtime.CompilerServices.InternalsVisibleTo("SOAnnotationChartForm.Tests")]
+
 /// <summary>
 /// The annotation chart: an exam-position diagram on which lesions and markers (callouts), biopsies
 /// ("X&lt;n&gt;" texts tied to a lesion), outlines, rectangles and texts are placed with the mouse.
@@ -226,16 +228,15 @@ public partial class SOAnnotationChart : Control
         return int.TryParse((id ?? "").TrimStart('X'), out n) ? n : 0;
     }
 
-    private string nextLesionID()
+    /// <summary>
+    /// The next lesion or marker ID: one past the highest handed out, so lesions and markers never
+    /// share an ID (biopsies find their lesion by it); a review's fixed lesion ID goes first.
+    /// </summary>
+    private string nextMarkerID(AnnotationType type)
     {
-        if (!string.IsNullOrEmpty(lesionIDOverride)) return lesionIDOverride;
-        IEnumerable<string> ids = list.countList.markerList.Concat(list.MarkerAnnotations.Where(d => d.Tag == "Lesion").Select(d => d.Text));
+        if (type == AnnotationType.Lesion && !string.IsNullOrEmpty(lesionIDOverride)) return lesionIDOverride;
+        IEnumerable<string> ids = list.countList.markerList.Concat(list.MarkerAnnotations.Select(d => d.Text));
         return (ids.Select(number).DefaultIfEmpty(0).Max() + 1).ToString();
-    }
-
-    private string nextMarkerID()
-    {
-        return (list.MarkerAnnotations.Where(d => d.Tag == "Marker").Select(d => number(d.Text)).DefaultIfEmpty(0).Max() + 1).ToString();
     }
 
     private string nextBiopsyText()
@@ -264,7 +265,7 @@ public partial class SOAnnotationChart : Control
         if (type == AnnotationType.Lesion || type == AnnotationType.Marker)
         {
             string kind = type == AnnotationType.Lesion ? "Lesion" : "Marker";
-            var ma = new MarkerAnnotation { Annotation = new CalloutAnnotation { Text = type == AnnotationType.Lesion ? nextLesionID() : nextMarkerID(), Tag = kind } };
+            var ma = new MarkerAnnotation { Annotation = new CalloutAnnotation { Text = nextMarkerID(type), Tag = kind } };
             ma.Annotation.ResizeToContent();
             var d = new AnnotationList.MarkerAnnotationData
             {
@@ -274,7 +275,7 @@ public partial class SOAnnotationChart : Control
             list.MarkerAnnotations.Add(d);
             if (editMarker(d) == DialogResult.OK)
             {
-                if (type == AnnotationType.Lesion) list.countList.markerList.Add(d.Text);
+                list.countList.markerList.Add(d.Text);
                 placed = d;
             }
             else list.MarkerAnnotations.Remove(d);
@@ -604,11 +605,14 @@ public partial class SOAnnotationChart : Control
             {
                 PointF p = at(r, m.X, m.Y);
                 RectangleF box = labelBox(r, m);
-                g.DrawLine(new Pen(c), p, new PointF(box.X + box.Width / 2, box.Y + box.Height / 2));
-                if (m.Tag == "Lesion") g.FillEllipse(brush, p.X - 4, p.Y - 4, 8, 8);
-                else g.FillRectangle(brush, p.X - 4, p.Y - 4, 8, 8);
-                g.FillRectangle(Brushes.White, box);
-                g.DrawRectangle(new Pen(c), box.X, box.Y, box.Width, box.Height);
+                using (var pen = new Pen(c))
+                {
+                    g.DrawLine(pen, p, new PointF(box.X + box.Width / 2, box.Y + box.Height / 2));
+                    if (m.Tag == "Lesion") g.FillEllipse(brush, p.X - 4, p.Y - 4, 8, 8);
+                    else g.FillRectangle(brush, p.X - 4, p.Y - 4, 8, 8);
+                    g.FillRectangle(Brushes.White, box);
+                    g.DrawRectangle(pen, box.X, box.Y, box.Width, box.Height);
+                }
                 g.DrawString(m.Text, TextFont, brush, box.X + 3, box.Y + 2);
             }
             else if (item is AnnotationList.BiopsyAnnotationData)

@@ -20,7 +20,7 @@ namespace SOAnnotationChartControl
         private readonly ComboBox cboDiagram = new ComboBox { DropDownStyle = ComboBoxStyle.DropDownList, Left = 60, Top = 4, Width = 300 };
         private readonly FlowLayoutPanel toolPanel = new FlowLayoutPanel { Dock = DockStyle.Top, Height = 32, WrapContents = false };
         private readonly Dictionary<SOAnnotationChart.AnnotationType, CheckBox> toolButtons = new Dictionary<SOAnnotationChart.AnnotationType, CheckBox>();
-        private readonly Button btnColor = new Button { Text = "Color...", Width = 60, Height = 24 };
+        private readonly Button btnColor = new Button { Text = "Color...", Width = 56, Height = 24 };
         private readonly Label lblLine = new Label { Text = "Line:", AutoSize = true, Padding = new Padding(0, 6, 0, 0) };
         private readonly NumericUpDown numLine = new NumericUpDown { Minimum = 1, Maximum = 10, Value = 2, Width = 40 };
         private readonly CheckBox chkAutoRevert = new CheckBox { Text = "Auto revert", Checked = true, AutoSize = true, Padding = new Padding(4, 4, 0, 0) };
@@ -89,7 +89,7 @@ namespace SOAnnotationChartControl
 
         private void addTool(string text, SOAnnotationChart.AnnotationType type)
         {
-            var button = new CheckBox { Text = text, Appearance = Appearance.Button, AutoCheck = false, Width = 64, Height = 24, TextAlign = ContentAlignment.MiddleCenter };
+            var button = new CheckBox { Text = text, Appearance = Appearance.Button, AutoCheck = false, Width = 58, Height = 24, TextAlign = ContentAlignment.MiddleCenter };
             button.Click += (s, e) => selectTool(s, type);
             toolButtons[type] = button;
             toolPanel.Controls.Add(button);
@@ -304,8 +304,8 @@ namespace SOAnnotationChartControl
         private void buildCytologyTab(TabPage page)
         {
             int top = 6;
-            top = addResults(page, "Cytology Results", "cbcr", "txtcrother", top, "cancer", "other");
-            top = addResults(page, "Additional Cytology Results", "cbacr", "txtacrothr", top, "cancr", "other");
+            top = addResults(page, "Cytology Results", "cbcr", "txtcrother", top, "cancer");
+            top = addResults(page, "Additional Cytology Results", "cbacr", "txtacrothr", top, "cancr");
 
             var plan = new GroupBox { Text = "Management Plan", Left = 6, Top = top, Width = 640 };
             int y = 20;
@@ -323,16 +323,15 @@ namespace SOAnnotationChartControl
             page.Controls.Add(plan);
         }
 
-        private int addResults(TabPage page, string title, string prefix, string otherText, int top, string cancer, string other)
+        private int addResults(TabPage page, string title, string prefix, string otherText, int top, string cancer)
         {
-            var box = new GroupBox { Text = title, Left = 6, Top = top, Width = 640, Height = 100 };
+            var box = new GroupBox { Text = title, Left = 6, Top = top, Width = 640, Height = 74 };
             for (int i = 0; i < CytologyResults.Length; i++)
             {
                 string key = CytologyResults[i][0] == "cancer" ? cancer : CytologyResults[i][0];
                 addInput(box, new CheckBox { Name = prefix + key, Text = CytologyResults[i][1], Left = 8 + (i % 5) * 125, Top = 20 + (i / 5) * 24, Width = 120 });
             }
             addInput(box, new TextBox { Name = otherText, Left = 258, Top = 44, Width = 370 });
-            box.Height = 74;
             page.Controls.Add(box);
             return top + box.Height + 8;
         }
