@@ -101,6 +101,7 @@ public partial class SOAnnotationChart
 
     private static void plainLines(StringBuilder text, string title, string descriptors, List<SummaryNameValuePair> pairs, string additional)
     {
-        text.Append(title).Append(": ").Append(string.Join("; ", lines(descriptors, pairs, additional))).Append("\r\n");
+        List<string> shown = lines(descriptors, pairs, additional);
+        text.Append(title).Append(shown.Count > 0 ? ": " + string.Join("; ", shown) : "").Append("\r\n");
     }
 }

@@ -89,7 +89,7 @@ namespace SOAnnotationChartControl
 
         private void addTool(string text, SOAnnotationChart.AnnotationType type)
         {
-            var button = new CheckBox { Text = text, Appearance = Appearance.Button, AutoCheck = false, Width = 58, Height = 24, TextAlign = ContentAlignment.MiddleCenter };
+            var button = new CheckBox { Text = text, Appearance = Appearance.Button, AutoCheck = false, AutoSize = true, TextAlign = ContentAlignment.MiddleCenter };
             button.Click += (s, e) => selectTool(s, type);
             toolButtons[type] = button;
             toolPanel.Controls.Add(button);
@@ -331,7 +331,7 @@ namespace SOAnnotationChartControl
                 string key = CytologyResults[i][0] == "cancer" ? cancer : CytologyResults[i][0];
                 addInput(box, new CheckBox { Name = prefix + key, Text = CytologyResults[i][1], Left = 8 + (i % 5) * 125, Top = 20 + (i / 5) * 24, Width = 120 });
             }
-            addInput(box, new TextBox { Name = otherText, Left = 258, Top = 44, Width = 370 });
+            addInput(box, new TextBox { Name = otherText, Left = 508, Top = 44, Width = 124 });
             page.Controls.Add(box);
             return top + box.Height + 8;
         }
