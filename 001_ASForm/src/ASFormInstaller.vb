@@ -194,7 +194,7 @@ Public Class ASFormInstaller
                 ' "\append_patients". The source name is then "append_patients" and the target
                 ' name is "patients". Both sides are lower-cased so the Replace matches.
                 Dim relativePath As String = destPath.Replace(destFI.Directory.FullName.ToLower, "")
-                Dim sourceRelativePath As String = relativePath.TrimStart("\"c)
+                Dim sourceRelativePath As String = relativePath.TrimStart(Path.DirectorySeparatorChar)
                 Dim destRelativePath As String = sourceRelativePath.ToLower.Replace("append_", "")
 
                 'Only migrate if we have something to migrate from
@@ -259,7 +259,7 @@ Public Class ASFormInstaller
                 Dim CSVKeys As String = GetCSVKeys(System.IO.Path.Combine(sourceFI.Directory.Parent.FullName, sourceFI.Name.ToLower.Replace(sourceExtension, ".csvkeys")))
 
                 Dim relativePath As String = destPath.Replace(destFI.Directory.FullName.ToLower, "")
-                Dim sourceRelativePath As String = relativePath.TrimStart("\"c)
+                Dim sourceRelativePath As String = relativePath.TrimStart(Path.DirectorySeparatorChar)
                 Dim destRelativePath As String = sourceRelativePath.ToLower.Replace("append_", "")
 
                 'Only migrate if we have something to migrate from

@@ -226,7 +226,7 @@ Module AllAnnotationsDAL
     ' Deletes all existing biopsy rows for this folder and document before inserting, so a
     ' document never holds rows from an earlier save.
     DeleteByFolderAndDoc("Biopsyannotations", fld_id, doc_id)
-    Dim mySOAnnotationChart As SOAnnotationChart.SOAnnotationChart = _SOAnnotationChartControl1.getSOAnnotationChartInstance()
+    Dim mySOAnnotationChart As SOAnnotationChart = _SOAnnotationChartControl1.getSOAnnotationChartInstance()
     Dim list As SOAnnotationChart.AnnotationList = mySOAnnotationChart.getAnnotationList()
     Dim finalBiopsyFields As List(Of SOAnnotationChartControl.SOAnnotationChartControl.BiopsyFields)
     finalBiopsyFields = _SOAnnotationChartControl1.getBiopsyFields(list)
@@ -267,7 +267,7 @@ Module AllAnnotationsDAL
     ' Same replace-all order as the other helpers: delete this folder and document's rows, then
     ' insert one row per lesion.
     DeleteByFolderAndDoc("Lesionannotationspvs", fld_id, doc_id)
-    Dim mySOAnnotationChart As SOAnnotationChart.SOAnnotationChart = _SOAnnotationChartControl1.getSOAnnotationChartInstance()
+    Dim mySOAnnotationChart As SOAnnotationChart = _SOAnnotationChartControl1.getSOAnnotationChartInstance()
     Dim list As SOAnnotationChart.AnnotationList = mySOAnnotationChart.getAnnotationList()
     Dim finalLesionFields As List(Of SOAnnotationChartControl.SOAnnotationChartControl.LesionTableView)
     finalLesionFields = _SOAnnotationChartControl1.getLesionTableView(list, True)
@@ -301,7 +301,7 @@ Module AllAnnotationsDAL
     ' Same replace-all order: delete this folder and document's rows, then insert one row per
     ' biopsy.
     DeleteByFolderAndDoc("Biopsyannotationspvs", fld_id, doc_id)
-    Dim mySOAnnotationChart As SOAnnotationChart.SOAnnotationChart = _SOAnnotationChartControl1.getSOAnnotationChartInstance()
+    Dim mySOAnnotationChart As SOAnnotationChart = _SOAnnotationChartControl1.getSOAnnotationChartInstance()
     Dim list As SOAnnotationChart.AnnotationList = mySOAnnotationChart.getAnnotationList()
     Dim finalBiopsyFields As List(Of SOAnnotationChartControl.SOAnnotationChartControl.BiopsyTableView)
     finalBiopsyFields = _SOAnnotationChartControl1.getBiopsyTableView(list, True)
@@ -338,7 +338,7 @@ Module AllAnnotationsDAL
     ' Same replace-all order: delete this folder and document's rows, then insert one row per
     ' lesion.
     DeleteByFolderAndDoc("Lesionannotations", fld_id, doc_id)
-    Dim mySOAnnotationChart As SOAnnotationChart.SOAnnotationChart = _SOAnnotationChartControl1.getSOAnnotationChartInstance()
+    Dim mySOAnnotationChart As SOAnnotationChart = _SOAnnotationChartControl1.getSOAnnotationChartInstance()
     Dim list As SOAnnotationChart.AnnotationList = mySOAnnotationChart.getAnnotationList()
     Dim finalLesionFields As List(Of SOAnnotationChartControl.SOAnnotationChartControl.LesionFields)
     finalLesionFields = _SOAnnotationChartControl1.getLesionFields(list)

@@ -3,7 +3,6 @@ Imports ADODB
 Partial Public Class frmASFORM1
     Inherits System.Windows.Forms.Form
 
-    Public Property NewDoc As Boolean
 
     ''' <summary>
     ''' Focusing first and then selecting zero characters at TextLength leaves the caret after any

@@ -3,7 +3,6 @@ Imports SOAnnotationChart
 Partial Public Class frmASFORM6MTA
     Inherits System.Windows.Forms.Form
 
-    Public Property NewDoc As Boolean
 
 
     Private Sub ddlExaminer_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ddlExaminer1.KeyUp

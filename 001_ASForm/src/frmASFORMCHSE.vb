@@ -130,11 +130,11 @@ Public Class frmASFORMCHSE
             RBController.clearDisabledFields(Me.Controls)
             ' The date and time parts are put into the SQL as plain numbers taken from the local
             ' clock. DateTime.Now is read again for each part.
-            QueryString = "UPDATE asform6mma SET changedate=DATE(" & DateTime.Now.Year.ToString & "," & DateTime.Now.Month.ToString & "," & DateTime.Now.Day.ToString & ") WHERE doc_id=?"
+            QueryString = "UPDATE ASFORMCHSE SET changedate=DATE(" & DateTime.Now.Year.ToString & "," & DateTime.Now.Month.ToString & "," & DateTime.Now.Day.ToString & ") WHERE doc_id=?"
             ExecuteQuery(QueryString, Key)
-            QueryString = "UPDATE asform6mma SET changetime='" & DateTime.Now.ToString("HH:mm:ss") & "' WHERE doc_id=?"
+            QueryString = "UPDATE ASFORMCHSE SET changetime='" & DateTime.Now.ToString("HH:mm:ss") & "' WHERE doc_id=?"
             ExecuteQuery(QueryString, Key)
-            QueryString = "UPDATE asform6mma SET createdttm=DATETIME(" & DateTime.Now.Year.ToString & "," & DateTime.Now.Month.ToString & "," & DateTime.Now.Day.ToString & "," & DateTime.Now.Hour.ToString & "," & DateTime.Now.Minute.ToString & "," & DateTime.Now.Second.ToString & ") WHERE doc_id=?"
+            QueryString = "UPDATE ASFORMCHSE SET createdttm=DATETIME(" & DateTime.Now.Year.ToString & "," & DateTime.Now.Month.ToString & "," & DateTime.Now.Day.ToString & "," & DateTime.Now.Hour.ToString & "," & DateTime.Now.Minute.ToString & "," & DateTime.Now.Second.ToString & ") WHERE doc_id=?"
             ExecuteQuery(QueryString, Key)
 
 

@@ -23,11 +23,6 @@ Partial Public Class frmASGenHRA
     ''' </summary>
     Public _diagramIndex As Integer = -1
 
-    ''' <summary>
-    ''' NewDoc chooses AddDoc or UpdateDoc on OK and is also passed to the diagram control as
-    ''' isNewDoc.
-    ''' </summary>
-    Public Property NewDoc As Boolean
 
     ''' <summary>
     ''' Wires buttons and check boxes to the controls they govern through RBController. GroupBox37,

@@ -70,7 +70,7 @@ Namespace ADODB
             Return New List(Of String) From {String.Join(" ", t)}
         End Function
 
-        ' The statement's tokens without blanks; [text] literals come out as 'text', .T./.F. as 1/0.
+        ' The statement's tokens without blanks; [text] literals come out as 'text', .T./.F. as 1/0, {} as ''.
         Private Function Tokens(ByVal sql As String) As List(Of String)
             Dim t As New List(Of String)()
             Dim i As Integer = 0
@@ -86,6 +86,10 @@ Namespace ADODB
                         If j < sql.Length AndAlso sql(j) = c Then j += 1 Else Exit Do
                     Loop
                     t.Add(sql.Substring(i, j - i))
+                ElseIf c = "{"c AndAlso j < sql.Length AndAlso sql(j) = "}"c Then
+                    ' {} is the empty date.
+                    t.Add("''")
+                    j += 1
                 ElseIf c = "["c Then
                     j = sql.IndexOf("]"c, i) + 1
                     t.Add("'" & sql.Substring(i + 1, j - i - 2).Replace("'", "''") & "'")

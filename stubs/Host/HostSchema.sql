@@ -17,3 +17,18 @@ CREATE TABLE xuser (
   userid   VARCHAR(10) NOT NULL DEFAULT '',
   password VARCHAR(35) NOT NULL DEFAULT ''
 );
+
+-- Folders (patients): visible_id is the id the user sees; deleted folders stay as rows.
+CREATE TABLE xfolder (
+  fld_id     VARCHAR(24) NOT NULL DEFAULT '',
+  descript   VARCHAR(60) NOT NULL DEFAULT '',
+  visible_id VARCHAR(24) NOT NULL DEFAULT '',
+  deleted    BOOLEAN NOT NULL DEFAULT 0
+);
+
+-- Pick lists: the values of each category (and scope) that the lookup drop-downs offer.
+CREATE TABLE lookups (
+  category VARCHAR(40) NOT NULL DEFAULT '',
+  scope    VARCHAR(20) NOT NULL DEFAULT '',
+  value    VARCHAR(80) NOT NULL DEFAULT ''
+);
