@@ -17,11 +17,10 @@ Partial Public Class frmASFORMIVTFTA
     End Property
 
     Private Sub defaultDateToToday()
-        ' Checking the picker first makes the default date count as entered. Assigning Text then
+        ' Checking the picker first makes the default date count as entered. Assigning Value then
         ' raises ValueChanged, which rebuilds the chart header.
         mtxtdate.Checked = True
-        ' Formatting with shortDateFormat lets the picker parse the value back from Text.
-        mtxtdate.Text = DateTime.Now.ToString(shortDateFormat)
+        mtxtdate.Value = DateTime.Today
     End Sub
 
     Private Sub txtstudyid_TextChanged(sender As Object, e As EventArgs) Handles txtstudyid.TextChanged

@@ -51,7 +51,7 @@ Partial Public Class frmASFORMPE
     Private Sub defaultDateToToday()
         ' Checked is set first so the picker holds a value instead of reporting none.
         mtxtdate.Checked = True
-        mtxtdate.Text = DateTime.Now.ToString(shortDateFormat)
+        mtxtdate.Value = DateTime.Today
     End Sub
 
 #Region "functions"

@@ -49,6 +49,9 @@ Module mdlMain
         Select Case UCase(Trim(doctype))
             Case "ASFORMCHRR" : Return New frmASFORMCHRR
             Case "ASFORMCHSE" : Return New frmASFORMCHSE
+            Case "ASFORMIVATA" : Return New frmASFORMIVATA
+            Case "ASFORMIVTFTA" : Return New frmASFORMIVTFTA
+            Case "ASFORMPE" : Return New frmASFORMPE
         End Select
         Return Nothing
     End Function
@@ -101,7 +104,7 @@ Module mdlMain
         Return True
     End Function
 
-    Private Sub Execute(ByVal sql As String, ParamArray values() As Object)
+    Public Sub Execute(ByVal sql As String, ParamArray values() As Object)
         Dim cmd As New ADODB.Command
         cmd.ActiveConnection = gcn_SO
         cmd.CommandText = sql
@@ -152,13 +155,18 @@ Module mdlMain
     ''' picks the document; a blank picker gives the empty date.
     ''' </summary>
     Public Function getUpdateDateString(ByVal text As String, ByVal key As String, ByVal withTime As Boolean) As String
+        Return dateLiteral(text, withTime) & " WHERE doc_id=[" & key & "]"
+    End Function
+
+    ''' <summary>The date (or date and time) of a date picker's text as a literal; the empty date when it holds none.</summary>
+    Public Function dateLiteral(ByVal text As String, ByVal withTime As Boolean) As String
         Dim value As Date
         Dim literal As String = "{}"
         If Date.TryParse(text, value) Then
             literal = If(withTime, "DATETIME(" & value.Year & "," & value.Month & "," & value.Day & "," & value.Hour & "," & value.Minute & "," & value.Second & ")",
                                    "DATE(" & value.Year & "," & value.Month & "," & value.Day & ")")
         End If
-        Return literal & " WHERE doc_id=[" & key & "]"
+        Return literal
     End Function
 
     ''' <summary>Text for a [ ] literal: a "]" would end it, so it is joined in as a separate literal.</summary>
@@ -211,6 +219,19 @@ Module mdlMain
         End If
         Return info
     End Function
+
+    ''' <summary>Fills a combo with the values of one of the host's pick lists.</summary>
+    Public Sub fillLookup(ByVal combo As ComboBox, ByVal category As String)
+        combo.Items.Clear()
+        combo.Items.AddRange(CStr(g_ManagerApplication.lookups.getValuesList(category, "", False)).Split(vbLf))
+    End Sub
+
+    ''' <summary>F2 on a lookup combo: the host's pick list, whose choice (which may be new) the combo takes.</summary>
+    Public Sub pickLookup(ByVal combo As ComboBox, ByVal category As String, ByVal caption As String)
+        Dim choice As String = g_ManagerApplication.lookups.UserSelect(category, "", "", False, caption)
+        fillLookup(combo, category)
+        If Not String.IsNullOrEmpty(choice) Then combo.Text = choice
+    End Sub
 
     Public Sub DisposeShapeContainer(ByVal container As Microsoft.VisualBasic.PowerPacks.ShapeContainer)
         If container IsNot Nothing Then container.Dispose()
