@@ -113,4 +113,132 @@ Public Class VisitFormsTests
         Assert.Equal("stopped early", run.Value("select txtpaac from ASFORMIVATA where doc_id=?", key))
         Assert.Equal(1L, run.Value("select count(*) from ASFORMIVATA"))
     End Sub
+
+    <Fact>
+    Public Sub IvtftaDocumentIsSavedAndReopensWithItsValues()
+        Dim started As New Date(2024, 2, 1)
+        Dim key As String = SaveNew(Of frmASFORMIVTFTA)("ASFORMIVTFTA",
+            Sub(f)
+                f.rbwttc16.Checked = True
+                f.exmnr1.Text = "Dr Brown"
+                f.rbosfy.Checked = True
+                f.cbosfer.Checked = True
+                f.cbosferp.Checked = True
+                f.cbosfery.Checked = True
+                f.txtosfer.Text = "mild"
+                f.rbttsdmoy.Checked = True
+                f.txtttsdmoy.Text = "3 doses missed"
+                f.mtxtttsasd.Checked = True
+                f.mtxtttsasd.Value = started
+                f.rbttsad5fu.Checked = True
+                f.rbcssty.Checked = True
+            End Sub)
+        Assert.Equal("Interim Visit Topical Follow-Up - Treatment Arm", run.Value("select descript from xdoc where doc_id=?", key))
+        Assert.Equal(started, CDate(run.Value("select mtxtttsasd from ASFORMIVTFTA where doc_id=?", key)))
+
+        Reopen(Of frmASFORMIVTFTA)(key, Sub(f)
+                                           Assert.True(f.rbwttc16.Checked)
+                                           Assert.Equal("Dr Brown", f.exmnr1.Text)
+                                           Assert.True(f.cbosfer.Checked)
+                                           Assert.True(f.cbosferp.Checked)
+                                           Assert.True(f.cbosfery.Checked)
+                                           Assert.Equal("mild", f.txtosfer.Text)
+                                           Assert.True(f.rbttsdmoy.Checked)
+                                           Assert.Equal("3 doses missed", f.txtttsdmoy.Text)
+                                           Assert.Equal(started, f.mtxtttsasd.Value)
+                                           Assert.False(f.mtxtttsed8w.Checked)
+                                           Assert.True(f.rbttsad5fu.Checked)
+                                           Assert.True(f.rbcssty.Checked)
+                                           Assert.Equal(Date.Today, f.mtxtdate.Value.Date)
+                                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PeDocumentReopensWithItsValuesAndKeepsThemWhenSavedAgain()
+        Dim key As String = SaveNew(Of frmASFORMPE)("ASFORMPE",
+            Sub(f)
+                f.txtVisitNumber.Text = "2"
+                f.ddlExaminer1.Text = "Dr Adams"
+                f.rbpepcom.Checked = True
+                f.rbsknor.Checked = True
+                f.txtskcom.Text = "no rash"
+                f.txtTemp.Text = "98.6"
+                f.rbtempF.Checked = True
+                f.rbpregy.Checked = True
+                f.ddlPregPerfBy.Text = "RN"
+            End Sub)
+
+        Dim check = Sub(f As frmASFORMPE)
+                        Assert.Equal("2", f.txtVisitNumber.Text)
+                        Assert.Equal("Dr Adams", f.ddlExaminer1.Text)
+                        Assert.True(f.rbpepcom.Checked)
+                        Assert.True(f.rbsknor.Checked)
+                        Assert.Equal("no rash", f.txtskcom.Text)
+                        Assert.Equal("98.6", f.txtTemp.Text)
+                        Assert.True(f.rbtempF.Checked)
+                        Assert.True(f.rbpregy.Checked)
+                        Assert.Equal("RN", f.ddlPregPerfBy.Text)
+                    End Sub
+        Reopen(Of frmASFORMPE)(key, check, ok:=True)
+        Reopen(Of frmASFORMPE)(key, check)
+        Assert.Equal("no rash", run.Value("select txtskcom from ASFORMPE where doc_id=?", key))
+    End Sub
+
+    <Fact>
+    Public Sub CancelSavesNothing()
+        For Each doctype In {"ASFORMIVATA", "ASFORMIVTFTA", "ASFORMPE"}
+            Dim form As Form = run.NewDocument(doctype)
+            AddIn.OnForm(form, Sub() CType(form.Controls.Find("btnCancelTop", False)(0), Button).PerformClick())
+            AddIn.WaitClosed(form)
+            Assert.Equal(0L, run.Value("select count(*) from " & doctype))
+        Next
+        Assert.Equal(0L, run.Value("select count(*) from xdoc"))
+    End Sub
+
+    <Fact>
+    Public Sub F2LookupsFillFromTheHostsPickLists()
+        For Each entry In {"ASFORM.Examiner|Dr Adams", "ASFORM.PregPerfBy|RN", "ASFORM.PregTestType|Urine"}
+            run.Value("insert into lookups (category, scope, value) values (?, '', ?)", entry.Split("|"c))
+        Next
+        Dim picks = {Tuple.Create("ASFORMIVATA", "ddlPregTestType", "ASFORM.PregTestType"),
+                     Tuple.Create("ASFORMIVTFTA", "ddlPregPerfBy", "ASFORM.PregPerfBy"),
+                     Tuple.Create("ASFORMPE", "ddlExaminer1", "ASFORM.Examiner")}
+        For Each pick In picks
+            Dim form As Form = run.NewDocument(pick.Item1)
+            Dim find = Function(name As String) CType(form.Controls.Find(name, True)(0), ComboBox)
+            AddIn.OnForm(form, Sub()
+                                   Assert.Contains("Dr Adams", find(If(pick.Item1 = "ASFORMIVTFTA", "exmnr1", "ddlExaminer1")).Items.Cast(Of String))
+                                   Assert.Contains("RN", find("ddlPregPerfBy").Items.Cast(Of String))
+                                   Assert.Contains("Urine", find("ddlPregTestType").Items.Cast(Of String))
+                               End Sub)
+            Dim combo As ComboBox = Nothing
+            AddIn.OnForm(form, Sub() combo = find(pick.Item2))
+            PickInDialog(form, Sub() KeyUp(combo, Keys.F2), "new " & pick.Item1)
+            AddIn.OnForm(form, Sub()
+                                   Assert.Equal("new " & pick.Item1, combo.Text)
+                                   Assert.Contains("new " & pick.Item1, combo.Items.Cast(Of String))
+                               End Sub)
+            Assert.Equal(1L, run.Value("select count(*) from lookups where category=? and value=?", pick.Item3, "new " & pick.Item1))
+            AddIn.OnForm(form, Sub() form.Close())
+            AddIn.WaitClosed(form)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub NonNumericVisitNumberIsRefused()
+        For Each doctype In {"ASFORMIVATA", "ASFORMIVTFTA", "ASFORMPE"}
+            Dim form As Form = run.NewDocument(doctype)
+            Dim visit As TextBox = form.Controls.Find("txtVisitNumber", True)(0)
+            AddIn.OnForm(form, Sub()
+                                   visit.Text = "12"
+                                   KeyUp(visit, Keys.D2)
+                                   Assert.Equal("12", visit.Text)
+                                   visit.Text = "12a"
+                                   KeyUp(visit, Keys.A)
+                                   Assert.Equal("", visit.Text)
+                                   form.Close()
+                               End Sub)
+            AddIn.WaitClosed(form)
+        Next
+    End Sub
 End Class
