@@ -241,4 +241,46 @@ Public Class VisitFormsTests
             AddIn.WaitClosed(form)
         Next
     End Sub
+
+    ''' <summary>Clicks the form's button that opens the lesion editor and returns the editor once shown.</summary>
+    Private Shared Function OpenLesionEditor(ByVal form As Form, ByVal button As String) As frmLesionInput
+        form.BeginInvoke(Sub() CType(form.Controls.Find(button, True)(0), Button).PerformClick())
+        Dim deadline As Date = Now.AddSeconds(30)
+        While Now < deadline
+            Dim editor = mdlMain.Forms.Values.OfType(Of frmLesionInput).FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.Visible)
+            If editor IsNot Nothing Then Return editor
+            Threading.Thread.Sleep(50)
+        End While
+        Throw New TimeoutException("no lesion editor")
+    End Function
+
+    <Fact>
+    Public Sub IvataKeepsTheCytologyOfItsManagementPlan()
+        Dim form As Form = run.NewDocument("ASFORMIVATA")
+        Dim key As String = CObj(form).Key
+        Dim editor = OpenLesionEditor(form, "btnManagementPlan")
+        AddIn.OnForm(editor, Sub()
+                                 CType(editor.Controls.Find("cbcrlsil", True)(0), CheckBox).Checked = True
+                                 editor.btnOKTop.PerformClick()
+                             End Sub)
+        AddIn.WaitClosed(editor)
+        ' The form takes over the editor's chart once ShowDialog has returned.
+        Dim chart As FieldInfo = GetType(frmASFORMIVATA).GetField("SOAnnotationChartControl1", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim deadline As Date = Now.AddSeconds(30)
+        While chart.GetValue(form) IsNot editor.SoAnnotationChartControl1 AndAlso Now < deadline
+            Threading.Thread.Sleep(50)
+        End While
+        AddIn.OnForm(form, Sub() CType(form.Controls.Find("btnOKTop", False)(0), Button).PerformClick())
+        AddIn.WaitClosed(form)
+        Assert.True(CBool(run.Value("select cbcrlsil from AllAnnotations where doc_id=?", key)))
+
+        form = run.OpenDocument(key)
+        editor = OpenLesionEditor(form, "btnLesions")
+        AddIn.OnForm(editor, Sub()
+                                 Assert.True(CType(editor.Controls.Find("cbcrlsil", True)(0), CheckBox).Checked)
+                                 editor.btnCancelTop.PerformClick()
+                             End Sub)
+        AddIn.OnForm(form, Sub() form.Close())
+        AddIn.WaitClosed(form)
+    End Sub
 End Class
