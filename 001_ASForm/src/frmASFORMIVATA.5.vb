@@ -103,6 +103,23 @@ Partial Public Class frmASFORMIVATA
         Me.Tag = New FormTag With {.gotoCytology = False}
     End Sub
 
+    ''' <summary>The controls saved in the columns of their names (see loadControls and saveControls).</summary>
+    Private Function dataControls() As Control()
+        Return {rbrtnhsily, rbrtnhsiln, txtrtnhsil, rbrtyhsily, rbrtyhsiln, rbrhpvvy, rbrhpvvn, rbaspy, rbaspn, _
+            rbaspna, chasppord, chaspitch, chasplure, chasppdras, chaspirrit, chaspbleed, chasppdbm, chaspother, _
+            txtaspoth, rbdny, rbdnn, rbdnna, chdnap, chdnwn, chdnthick, chdnfpod, chdnindur, chdnulcfis, chdnsfc, _
+            chdnother, chdngran, chdnhm, chdnpabn, txtdnfpod, txtdnother, rbinny, rbinnn, rbinndnc, txtinnoth, _
+            rbpregy, rbpregn, rbpregna, rbpregrp, rbpregrn, rbpregri, rbhraay, rbhraan, cbhraasw, cbhraadif, _
+            cbhraaputt, cbhraapro, cbhraahem, cbhraasto, cbhraable, cbhraaoth, txthraaoth, rbosfy, rbosfn, _
+            chosfble, rbosfblei, rbosfblep, txtosfble, cbosfinf, rbosfinfi, rbosfinfp, txtosfinf, cbosfhem, _
+            rbosfhemi, rbosfhemp, txtosfhem, cbosffi, rbosffii, rbosffip, txtosffi, cbosffis, rbosffisi, _
+            rbosffisp, txtosffis, cbosfsc, rbosfsci, rbosfscp, txtosfsc, cbosfhsv, rbosfhsvi, rbosfhsvp, _
+            txtosfhsv, cbosfexc, rbosfexci, rbosfexcp, txtosfexc, cboafih, cboafihi, cboafihp, txtoafih, cbosfoth, _
+            rbosfothi, rbosfothp, txtosfoth, rbcssfcy, rbcssfcn, rbcsbpy, rbcsbpn, rbcsbpna, rbpiy, rbpin, _
+            txtpiwhy, rbcondy, rbcondn, rbpaacy, rbpaacn, txtpaac, rbpaaay, rbpaaan, txtpaaa, rbpahay, rbpahan, _
+            txtpaha, rbpaty, rbpatn, txtpat, rbpacy, rbpacn, txtpac, rbpaaby, rbpaabn, txtpaab, txtpasum}
+    End Function
+
     ''' <summary>
     ''' Fills the form from the ASFORMIVATA row for Key, or sets up a new document: the study id
     ''' prefix, today's date and the last diagram used.
@@ -141,133 +158,7 @@ Partial Public Class frmASFORMIVATA
         rbVisitB.Checked = CmdRst.Fields("visitb").Value
         rbVisitC.Checked = CmdRst.Fields("visitc").Value
         ddlExaminer1.Text = CmdRst.Fields("exmnr1").Value.ToString.Trim
-        rbrtnhsily.Checked = CmdRst.Fields("rbrtnhsily").Value
-        rbrtnhsiln.Checked = CmdRst.Fields("rbrtnhsiln").Value
-        txtrtnhsil.Text = CmdRst.Fields("txtrtnhsil").Value
-        rbrtyhsily.Checked = CmdRst.Fields("rbrtyhsily").Value
-        rbrtyhsiln.Checked = CmdRst.Fields("rbrtyhsiln").Value
-        rbrhpvvy.Checked = CmdRst.Fields("rbrhpvvy").Value
-        rbrhpvvn.Checked = CmdRst.Fields("rbrhpvvn").Value
-        rbaspy.Checked = CmdRst.Fields("rbaspy").Value
-        rbaspn.Checked = CmdRst.Fields("rbaspn").Value
-        rbaspna.Checked = CmdRst.Fields("rbaspna").Value
-        chasppord.Checked = CmdRst.Fields("chasppord").Value
-        chaspitch.Checked = CmdRst.Fields("chaspitch").Value
-        chasplure.Checked = CmdRst.Fields("chasplure").Value
-        chasppdras.Checked = CmdRst.Fields("chasppdras").Value
-        chaspirrit.Checked = CmdRst.Fields("chaspirrit").Value
-        chaspbleed.Checked = CmdRst.Fields("chaspbleed").Value
-        chasppdbm.Checked = CmdRst.Fields("chasppdbm").Value
-        chaspother.Checked = CmdRst.Fields("chaspother").Value
-        txtaspoth.Text = CmdRst.Fields("txtaspoth").Value
-        rbdny.Checked = CmdRst.Fields("rbdny").Value
-        rbdnn.Checked = CmdRst.Fields("rbdnn").Value
-        rbdnna.Checked = CmdRst.Fields("rbdnna").Value
-        chdnap.Checked = CmdRst.Fields("chdnap").Value
-        chdnwn.Checked = CmdRst.Fields("chdnwn").Value
-        chdnthick.Checked = CmdRst.Fields("chdnthick").Value
-        chdnfpod.Checked = CmdRst.Fields("chdnfpod").Value
-        chdnindur.Checked = CmdRst.Fields("chdnindur").Value
-        chdnulcfis.Checked = CmdRst.Fields("chdnulcfis").Value
-        chdnsfc.Checked = CmdRst.Fields("chdnsfc").Value
-        chdnother.Checked = CmdRst.Fields("chdnother").Value
-        chdngran.Checked = CmdRst.Fields("chdngran").Value
-        chdnhm.Checked = CmdRst.Fields("chdnhm").Value
-        chdnpabn.Checked = CmdRst.Fields("chdnpabn").Value
-        txtdnfpod.Text = CmdRst.Fields("txtdnfpod").Value
-        txtdnother.Text = CmdRst.Fields("txtdnother").Value
-        rbinny.Checked = CmdRst.Fields("rbinny").Value
-        rbinnn.Checked = CmdRst.Fields("rbinnn").Value
-        rbinndnc.Checked = CmdRst.Fields("rbinndnc").Value
-        txtinnoth.Text = CmdRst.Fields("txtinnoth").Value
-        rbpregy.Checked = CmdRst.Fields("rbpregy").Value
-        rbpregn.Checked = CmdRst.Fields("rbpregn").Value
-        rbpregna.Checked = CmdRst.Fields("rbpregna").Value
-        rbpregrp.Checked = CmdRst.Fields("rbpregrp").Value
-        rbpregrn.Checked = CmdRst.Fields("rbpregrn").Value
-        rbpregri.Checked = CmdRst.Fields("rbpregri").Value
-        rbhraay.Checked = CmdRst.Fields("rbhraay").Value
-        rbhraan.Checked = CmdRst.Fields("rbhraan").Value
-        cbhraasw.Checked = CmdRst.Fields("cbhraasw").Value
-        cbhraadif.Checked = CmdRst.Fields("cbhraadif").Value
-        cbhraaputt.Checked = CmdRst.Fields("cbhraaputt").Value
-        cbhraapro.Checked = CmdRst.Fields("cbhraapro").Value
-        cbhraahem.Checked = CmdRst.Fields("cbhraahem").Value
-        cbhraasto.Checked = CmdRst.Fields("cbhraasto").Value
-        cbhraable.Checked = CmdRst.Fields("cbhraable").Value
-        cbhraaoth.Checked = CmdRst.Fields("cbhraaoth").Value
-        txthraaoth.Text = CmdRst.Fields("txthraaoth").Value
-        rbosfy.Checked = CmdRst.Fields("rbosfy").Value
-        rbosfn.Checked = CmdRst.Fields("rbosfn").Value
-        chosfble.Checked = CmdRst.Fields("chosfble").Value
-        rbosfblei.Checked = CmdRst.Fields("rbosfblei").Value
-        rbosfblep.Checked = CmdRst.Fields("rbosfblep").Value
-        txtosfble.Text = CmdRst.Fields("txtosfble").Value
-        cbosfinf.Checked = CmdRst.Fields("cbosfinf").Value
-        rbosfinfi.Checked = CmdRst.Fields("rbosfinfi").Value
-        rbosfinfp.Checked = CmdRst.Fields("rbosfinfp").Value
-        txtosfinf.Text = CmdRst.Fields("txtosfinf").Value
-        cbosfhem.Checked = CmdRst.Fields("cbosfhem").Value
-        rbosfhemi.Checked = CmdRst.Fields("rbosfhemi").Value
-        rbosfhemp.Checked = CmdRst.Fields("rbosfhemp").Value
-        txtosfhem.Text = CmdRst.Fields("txtosfhem").Value
-        cbosffi.Checked = CmdRst.Fields("cbosffi").Value
-        rbosffii.Checked = CmdRst.Fields("rbosffii").Value
-        rbosffip.Checked = CmdRst.Fields("rbosffip").Value
-        txtosffi.Text = CmdRst.Fields("txtosffi").Value
-        cbosffis.Checked = CmdRst.Fields("cbosffis").Value
-        rbosffisi.Checked = CmdRst.Fields("rbosffisi").Value
-        rbosffisp.Checked = CmdRst.Fields("rbosffisp").Value
-        txtosffis.Text = CmdRst.Fields("txtosffis").Value
-        cbosfsc.Checked = CmdRst.Fields("cbosfsc").Value
-        rbosfsci.Checked = CmdRst.Fields("rbosfsci").Value
-        rbosfscp.Checked = CmdRst.Fields("rbosfscp").Value
-        txtosfsc.Text = CmdRst.Fields("txtosfsc").Value
-        cbosfhsv.Checked = CmdRst.Fields("cbosfhsv").Value
-        rbosfhsvi.Checked = CmdRst.Fields("rbosfhsvi").Value
-        rbosfhsvp.Checked = CmdRst.Fields("rbosfhsvp").Value
-        txtosfhsv.Text = CmdRst.Fields("txtosfhsv").Value
-        cbosfexc.Checked = CmdRst.Fields("cbosfexc").Value
-        rbosfexci.Checked = CmdRst.Fields("rbosfexci").Value
-        rbosfexcp.Checked = CmdRst.Fields("rbosfexcp").Value
-        txtosfexc.Text = CmdRst.Fields("txtosfexc").Value
-        cboafih.Checked = CmdRst.Fields("cboafih").Value
-        cboafihi.Checked = CmdRst.Fields("cboafihi").Value
-        cboafihp.Checked = CmdRst.Fields("cboafihp").Value
-        txtoafih.Text = CmdRst.Fields("txtoafih").Value
-        cbosfoth.Checked = CmdRst.Fields("cbosfoth").Value
-        rbosfothi.Checked = CmdRst.Fields("rbosfothi").Value
-        rbosfothp.Checked = CmdRst.Fields("rbosfothp").Value
-        txtosfoth.Text = CmdRst.Fields("txtosfoth").Value
-        rbcssfcy.Checked = CmdRst.Fields("rbcssfcy").Value
-        rbcssfcn.Checked = CmdRst.Fields("rbcssfcn").Value
-        rbcsbpy.Checked = CmdRst.Fields("rbcsbpy").Value
-        rbcsbpn.Checked = CmdRst.Fields("rbcsbpn").Value
-        rbcsbpna.Checked = CmdRst.Fields("rbcsbpna").Value
-        rbpiy.Checked = CmdRst.Fields("rbpiy").Value
-        rbpin.Checked = CmdRst.Fields("rbpin").Value
-        txtpiwhy.Text = CmdRst.Fields("txtpiwhy").Value
-        rbcondy.Checked = CmdRst.Fields("rbcondy").Value
-        rbcondn.Checked = CmdRst.Fields("rbcondn").Value
-        rbpaacy.Checked = CmdRst.Fields("rbpaacy").Value
-        rbpaacn.Checked = CmdRst.Fields("rbpaacn").Value
-        txtpaac.Text = CmdRst.Fields("txtpaac").Value
-        rbpaaay.Checked = CmdRst.Fields("rbpaaay").Value
-        rbpaaan.Checked = CmdRst.Fields("rbpaaan").Value
-        txtpaaa.Text = CmdRst.Fields("txtpaaa").Value
-        rbpahay.Checked = CmdRst.Fields("rbpahay").Value
-        rbpahan.Checked = CmdRst.Fields("rbpahan").Value
-        txtpaha.Text = CmdRst.Fields("txtpaha").Value
-        rbpaty.Checked = CmdRst.Fields("rbpaty").Value
-        rbpatn.Checked = CmdRst.Fields("rbpatn").Value
-        txtpat.Text = CmdRst.Fields("txtpat").Value
-        rbpacy.Checked = CmdRst.Fields("rbpacy").Value
-        rbpacn.Checked = CmdRst.Fields("rbpacn").Value
-        txtpac.Text = CmdRst.Fields("txtpac").Value
-        rbpaaby.Checked = CmdRst.Fields("rbpaaby").Value
-        rbpaabn.Checked = CmdRst.Fields("rbpaabn").Value
-        txtpaab.Text = CmdRst.Fields("txtpaab").Value
-        txtpasum.Text = CmdRst.Fields("txtpasum").Value
+        loadControls(CmdRst, dataControls())
         If DateNull(CmdRst.Fields("pregtmperf").Value) <> "" Then mtxtpregtmperf.Checked = True : mtxtpregtmperf.Value = CmdRst.Fields("pregtmperf").Value
         ddlPregTestType.Text = CmdRst.Fields("pregtsttyp").Value.ToString.Trim
         ddlPregPerfBy.Text = CmdRst.Fields("pregperfby").Value.ToString.Trim
@@ -300,133 +191,7 @@ Partial Public Class frmASFORMIVATA
             Execute("UPDATE ASFORMIVATA SET visitb = (." & rbVisitB.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
             Execute("UPDATE ASFORMIVATA SET visitc = (." & rbVisitC.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
             Execute("UPDATE ASFORMIVATA SET exmnr1 = ? WHERE doc_id=?", ddlExaminer1.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET rbrtnhsily = (." & rbrtnhsily.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbrtnhsiln = (." & rbrtnhsiln.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtrtnhsil = ? WHERE doc_id=?", txtrtnhsil.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET rbrtyhsily = (." & rbrtyhsily.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbrtyhsiln = (." & rbrtyhsiln.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbrhpvvy = (." & rbrhpvvy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbrhpvvn = (." & rbrhpvvn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbaspy = (." & rbaspy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbaspn = (." & rbaspn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbaspna = (." & rbaspna.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chasppord = (." & chasppord.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chaspitch = (." & chaspitch.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chasplure = (." & chasplure.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chasppdras = (." & chasppdras.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chaspirrit = (." & chaspirrit.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chaspbleed = (." & chaspbleed.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chasppdbm = (." & chasppdbm.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chaspother = (." & chaspother.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtaspoth = ? WHERE doc_id=?", txtaspoth.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET rbdny = (." & rbdny.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbdnn = (." & rbdnn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbdnna = (." & rbdnna.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chdnap = (." & chdnap.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chdnwn = (." & chdnwn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chdnthick = (." & chdnthick.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chdnfpod = (." & chdnfpod.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chdnindur = (." & chdnindur.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chdnulcfis = (." & chdnulcfis.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chdnsfc = (." & chdnsfc.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chdnother = (." & chdnother.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chdngran = (." & chdngran.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chdnhm = (." & chdnhm.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chdnpabn = (." & chdnpabn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtdnfpod = ? WHERE doc_id=?", txtdnfpod.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET txtdnother = ? WHERE doc_id=?", txtdnother.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET rbinny = (." & rbinny.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbinnn = (." & rbinnn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbinndnc = (." & rbinndnc.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtinnoth = ? WHERE doc_id=?", txtinnoth.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET rbpregy = (." & rbpregy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbpregn = (." & rbpregn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbpregna = (." & rbpregna.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbpregrp = (." & rbpregrp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbpregrn = (." & rbpregrn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbpregri = (." & rbpregri.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbhraay = (." & rbhraay.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbhraan = (." & rbhraan.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET cbhraasw = (." & cbhraasw.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET cbhraadif = (." & cbhraadif.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET cbhraaputt = (." & cbhraaputt.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET cbhraapro = (." & cbhraapro.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET cbhraahem = (." & cbhraahem.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET cbhraasto = (." & cbhraasto.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET cbhraable = (." & cbhraable.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET cbhraaoth = (." & cbhraaoth.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txthraaoth = ? WHERE doc_id=?", txthraaoth.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfy = (." & rbosfy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfn = (." & rbosfn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET chosfble = (." & chosfble.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfblei = (." & rbosfblei.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfblep = (." & rbosfblep.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtosfble = ? WHERE doc_id=?", txtosfble.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET cbosfinf = (." & cbosfinf.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfinfi = (." & rbosfinfi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfinfp = (." & rbosfinfp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtosfinf = ? WHERE doc_id=?", txtosfinf.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET cbosfhem = (." & cbosfhem.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfhemi = (." & rbosfhemi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfhemp = (." & rbosfhemp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtosfhem = ? WHERE doc_id=?", txtosfhem.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET cbosffi = (." & cbosffi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosffii = (." & rbosffii.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosffip = (." & rbosffip.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtosffi = ? WHERE doc_id=?", txtosffi.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET cbosffis = (." & cbosffis.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosffisi = (." & rbosffisi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosffisp = (." & rbosffisp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtosffis = ? WHERE doc_id=?", txtosffis.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET cbosfsc = (." & cbosfsc.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfsci = (." & rbosfsci.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfscp = (." & rbosfscp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtosfsc = ? WHERE doc_id=?", txtosfsc.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET cbosfhsv = (." & cbosfhsv.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfhsvi = (." & rbosfhsvi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfhsvp = (." & rbosfhsvp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtosfhsv = ? WHERE doc_id=?", txtosfhsv.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET cbosfexc = (." & cbosfexc.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfexci = (." & rbosfexci.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfexcp = (." & rbosfexcp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtosfexc = ? WHERE doc_id=?", txtosfexc.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET cboafih = (." & cboafih.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET cboafihi = (." & cboafihi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET cboafihp = (." & cboafihp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtoafih = ? WHERE doc_id=?", txtoafih.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET cbosfoth = (." & cbosfoth.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfothi = (." & rbosfothi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbosfothp = (." & rbosfothp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtosfoth = ? WHERE doc_id=?", txtosfoth.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET rbcssfcy = (." & rbcssfcy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbcssfcn = (." & rbcssfcn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbcsbpy = (." & rbcsbpy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbcsbpn = (." & rbcsbpn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbcsbpna = (." & rbcsbpna.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbpiy = (." & rbpiy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbpin = (." & rbpin.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtpiwhy = ? WHERE doc_id=?", txtpiwhy.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET rbcondy = (." & rbcondy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbcondn = (." & rbcondn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbpaacy = (." & rbpaacy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbpaacn = (." & rbpaacn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtpaac = ? WHERE doc_id=?", txtpaac.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET rbpaaay = (." & rbpaaay.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbpaaan = (." & rbpaaan.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtpaaa = ? WHERE doc_id=?", txtpaaa.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET rbpahay = (." & rbpahay.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbpahan = (." & rbpahan.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtpaha = ? WHERE doc_id=?", txtpaha.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET rbpaty = (." & rbpaty.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbpatn = (." & rbpatn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtpat = ? WHERE doc_id=?", txtpat.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET rbpacy = (." & rbpacy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbpacn = (." & rbpacn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtpac = ? WHERE doc_id=?", txtpac.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET rbpaaby = (." & rbpaaby.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET rbpaabn = (." & rbpaabn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORMIVATA SET txtpaab = ? WHERE doc_id=?", txtpaab.Text, Key)
-            Execute("UPDATE ASFORMIVATA SET txtpasum = ? WHERE doc_id=?", txtpasum.Text, Key)
+            saveControls("ASFORMIVATA", Key, dataControls())
             Execute("UPDATE ASFORMIVATA SET pregtmperf = " & dateLiteral(mtxtpregtmperf.Text, True) & " WHERE doc_id=?", Key)
             Execute("UPDATE ASFORMIVATA SET pregtsttyp = ? WHERE doc_id=?", ddlPregTestType.Text, Key)
             Execute("UPDATE ASFORMIVATA SET pregperfby = ? WHERE doc_id=?", ddlPregPerfBy.Text, Key)

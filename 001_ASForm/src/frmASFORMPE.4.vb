@@ -74,61 +74,12 @@ Partial Public Class frmASFORMPE
         If DateNull(CmdRst.Fields("mdate").Value) <> "" Then mtxtdate.Checked = True : mtxtdate.Value = CmdRst.Fields("mdate").Value
         txtVisitNumber.Text = StrNull(CmdRst.Fields("visitnum").Value, "")
         ddlExaminer1.Text = CmdRst.Fields("exmnr1").Value.ToString.Trim
-        rbpepcom.Checked = CmdRst.Fields("rbpepcom").Value
-        rbpeptarg.Checked = CmdRst.Fields("rbpeptarg").Value
-        rbpepno.Checked = CmdRst.Fields("rbpepno").Value
-        rbsknor.Checked = CmdRst.Fields("rbsknor").Value
-        rbskna.Checked = CmdRst.Fields("rbskna").Value
-        txtskcom.Text = CmdRst.Fields("txtskcom").Value
-        rbheadnor.Checked = CmdRst.Fields("rbheadnor").Value
-        rbheadna.Checked = CmdRst.Fields("rbheadna").Value
-        txtheadcom.Text = CmdRst.Fields("txtheadcom").Value
-        rbmounor.Checked = CmdRst.Fields("rbmounor").Value
-        rbmouna.Checked = CmdRst.Fields("rbmouna").Value
-        txtmoucom.Text = CmdRst.Fields("txtmoucom").Value
-        rbnecnor.Checked = CmdRst.Fields("rbnecnor").Value
-        rbnecna.Checked = CmdRst.Fields("rbnecna").Value
-        txtneccom.Text = CmdRst.Fields("txtneccom").Value
-        rbausnor.Checked = CmdRst.Fields("rbausnor").Value
-        rbausna.Checked = CmdRst.Fields("rbausna").Value
-        txtauscom.Text = CmdRst.Fields("txtauscom").Value
-        rbcarnor.Checked = CmdRst.Fields("rbcarnor").Value
-        rbcarna.Checked = CmdRst.Fields("rbcarna").Value
-        txtcarcom.Text = CmdRst.Fields("txtcarcom").Value
-        rbabnnor.Checked = CmdRst.Fields("rbabnnor").Value
-        rbabnna.Checked = CmdRst.Fields("rbabnna").Value
-        txtabncom.Text = CmdRst.Fields("txtabncom").Value
-        rbextnor.Checked = CmdRst.Fields("rbextnor").Value
-        rbextna.Checked = CmdRst.Fields("rbextna").Value
-        txtextcom.Text = CmdRst.Fields("txtextcom").Value
-        rbanonor.Checked = CmdRst.Fields("rbanonor").Value
-        rbanona.Checked = CmdRst.Fields("rbanona").Value
-        txtanocom.Text = CmdRst.Fields("txtanocom").Value
-        rblymnor.Checked = CmdRst.Fields("rblymnor").Value
-        rblymna.Checked = CmdRst.Fields("rblymna").Value
-        txtlymcom.Text = CmdRst.Fields("txtlymcom").Value
-        txtdisad.Text = CmdRst.Fields("txtdisad").Value
-        rbadvyes.Checked = CmdRst.Fields("rbadvyes").Value
-        rbadvno.Checked = CmdRst.Fields("rbadvno").Value
-        txtadvrep.Text = CmdRst.Fields("txtadvrep").Value
-        txtcom.Text = CmdRst.Fields("txtcom").Value
-        txtHeight.Text = CmdRst.Fields("txtheight").Value
-        txtTemp.Text = CmdRst.Fields("txttemp").Value
-        txtWeight.Text = CmdRst.Fields("txtweight").Value
-        txtPuls.Text = CmdRst.Fields("txtpuls").Value
-        txtRespR.Text = CmdRst.Fields("txtrespr").Value
-        txtBldPsys.Text = CmdRst.Fields("txtbldpsys").Value
-        txtBldPdia.Text = CmdRst.Fields("txtbldpdia").Value
-        rbtempF.Checked = CmdRst.Fields("rbtempf").Value
-        rbtempC.Checked = CmdRst.Fields("rbtempc").Value
-        rbwkg.Checked = CmdRst.Fields("rbwkg").Value
-        rbwlb.Checked = CmdRst.Fields("rbwlb").Value
-        rbpregy.Checked = CmdRst.Fields("rbpregy").Value
-        rbpregn.Checked = CmdRst.Fields("rbpregn").Value
-        rbpregna.Checked = CmdRst.Fields("rbpregna").Value
-        rbpregrp.Checked = CmdRst.Fields("rbpregrp").Value
-        rbpregrn.Checked = CmdRst.Fields("rbpregrn").Value
-        rbpregri.Checked = CmdRst.Fields("rbpregri").Value
+        loadControls(CmdRst, {rbpepcom, rbpeptarg, rbpepno, rbsknor, rbskna, txtskcom, rbheadnor, rbheadna, txtheadcom, rbmounor, _
+            rbmouna, txtmoucom, rbnecnor, rbnecna, txtneccom, rbausnor, rbausna, txtauscom, rbcarnor, rbcarna, _
+            txtcarcom, rbabnnor, rbabnna, txtabncom, rbextnor, rbextna, txtextcom, rbanonor, rbanona, txtanocom, _
+            rblymnor, rblymna, txtlymcom, txtdisad, rbadvyes, rbadvno, txtadvrep, txtcom, txtHeight, txtTemp, _
+            txtWeight, txtPuls, txtRespR, txtBldPsys, txtBldPdia, rbtempF, rbtempC, rbwkg, rbwlb, rbpregy, _
+            rbpregn, rbpregna, rbpregrp, rbpregrn, rbpregri})
         RichTextBox1.Text = CmdRst.Fields("peperf").Value
         If DateNull(CmdRst.Fields("pregtmperf").Value) <> "" Then pregtmperf.Checked = True : pregtmperf.Value = CmdRst.Fields("pregtmperf").Value
         ddlPregTestType.Text = CmdRst.Fields("pregtsttyp").Value.ToString.Trim

@@ -220,6 +220,34 @@ Module mdlMain
         Return info
     End Function
 
+    ''' <summary>
+    ''' Fills each control from the column of its name in a document's row: a check box or radio
+    ''' button from a logical, any other control from text.
+    ''' </summary>
+    Public Sub loadControls(ByVal rs As Object, ByVal controls() As Control)
+        For Each c As Control In controls
+            If TypeOf c Is CheckBox OrElse TypeOf c Is RadioButton Then
+                CObj(c).Checked = CBool(rs.Fields(c.Name).Value)
+            Else
+                c.Text = CStr(rs.Fields(c.Name).Value)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Writes each control into the column of its name in the document's row, one UPDATE a column:
+    ''' a check box or radio button as a logical, any other control its text.
+    ''' </summary>
+    Public Sub saveControls(ByVal table As String, ByVal key As String, ByVal controls() As Control)
+        For Each c As Control In controls
+            If TypeOf c Is CheckBox OrElse TypeOf c Is RadioButton Then
+                Execute("UPDATE " & table & " SET " & c.Name & " = (." & CObj(c).Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", key)
+            Else
+                Execute("UPDATE " & table & " SET " & c.Name & " = ? WHERE doc_id=?", c.Text, key)
+            End If
+        Next
+    End Sub
+
     ''' <summary>Fills a combo with the values of one of the host's pick lists.</summary>
     Public Sub fillLookup(ByVal combo As ComboBox, ByVal category As String)
         combo.Items.Clear()
