@@ -263,13 +263,7 @@ Public Class VisitFormsTests
                                  CType(editor.Controls.Find("cbcrlsil", True)(0), CheckBox).Checked = True
                                  editor.btnOKTop.PerformClick()
                              End Sub)
-        AddIn.WaitClosed(editor)
-        ' The form takes over the editor's chart once ShowDialog has returned.
-        Dim chart As FieldInfo = GetType(frmASFORMIVATA).GetField("SOAnnotationChartControl1", BindingFlags.Instance Or BindingFlags.NonPublic)
-        Dim deadline As Date = Now.AddSeconds(30)
-        While chart.GetValue(form) IsNot editor.SoAnnotationChartControl1 AndAlso Now < deadline
-            Threading.Thread.Sleep(50)
-        End While
+        WaitChartTaken(form, editor)
         AddIn.OnForm(form, Sub() CType(form.Controls.Find("btnOKTop", False)(0), Button).PerformClick())
         AddIn.WaitClosed(form)
         Assert.True(CBool(run.Value("select cbcrlsil from AllAnnotations where doc_id=?", key)))
@@ -280,6 +274,51 @@ Public Class VisitFormsTests
                                  Assert.True(CType(editor.Controls.Find("cbcrlsil", True)(0), CheckBox).Checked)
                                  editor.btnCancelTop.PerformClick()
                              End Sub)
+        AddIn.OnForm(form, Sub() form.Close())
+        AddIn.WaitClosed(form)
+    End Sub
+
+    ''' <summary>Waits until the form has taken over the lesion editor's chart (once ShowDialog has returned).</summary>
+    Private Shared Sub WaitChartTaken(ByVal form As Form, ByVal editor As frmLesionInput)
+        AddIn.WaitClosed(editor)
+        Dim chart As FieldInfo = form.GetType().GetField("SOAnnotationChartControl1", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim deadline As Date = Now.AddSeconds(30)
+        While chart.GetValue(form) IsNot editor.SoAnnotationChartControl1 AndAlso Now < deadline
+            Threading.Thread.Sleep(50)
+        End While
+    End Sub
+
+    <Fact>
+    Public Sub IvtftaLesionsAreSavedBesideTheDocumentAndReopen()
+        Dim form As Form = run.NewDocument("ASFORMIVTFTA")
+        Dim key As String = CObj(form).Key
+        Dim editor = OpenLesionEditor(form, "btnLesions")
+        AddIn.OnForm(editor, Sub()
+                                 editor.SoAnnotationChartControl1.setSerializedAnnotations("{""MarkerAnnotations"":[{""X"":40,""Y"":40,""Text"":""1"",""Tag"":""Lesion"",""MarkerAnnotation"":{""Descriptors"":{""Descriptors"":""Left Posterior, HSIL, Flat""}}}]}", False, False)
+                                 editor.btnOKTop.PerformClick()
+                             End Sub)
+        WaitChartTaken(form, editor)
+        Dim title As String = Nothing
+        WithMessageBox(Function()
+                           AddIn.OnForm(form, Sub() CType(form.Controls.Find("btnOKTop", False)(0), Button).PerformClick())
+                           Return True
+                       End Function, title)
+        AddIn.WaitClosed(form)
+        Assert.Equal("Summary Image", title)
+
+        Dim file As String = CStr(run.Value("select annotation from ASFORMIVTFTA where doc_id=?", key))
+        Assert.Equal("ASFORMIVTFTA_" & key & ".soa2", file)
+        Assert.True(IO.File.Exists(Path.Combine(run.Folder.documents.Locate(key, 0).AbsLocation, file)))
+        Assert.Contains("Left Posterior", CStr(run.Value("select annsummary from ASFORMIVTFTA where doc_id=?", key)))
+        Assert.Equal(1L, run.Value("select count(*) from Lesionannotations where doc_id=?", key))
+
+        form = run.OpenDocument(key)
+        editor = OpenLesionEditor(form, "btnLesions")
+        AddIn.OnForm(editor, Sub()
+                                 Assert.Equal("Left Posterior, HSIL, Flat", editor.SoAnnotationChartControl1.getAnnotationList().MarkerAnnotations.Single().MarkerAnnotation.Descriptors.Descriptors)
+                                 editor.btnCancelTop.PerformClick()
+                             End Sub)
+        AddIn.WaitClosed(editor)
         AddIn.OnForm(form, Sub() form.Close())
         AddIn.WaitClosed(form)
     End Sub
