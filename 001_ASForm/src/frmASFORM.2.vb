@@ -121,7 +121,8 @@ Partial Public Class frmASFORM
 	End Sub
 	Private Sub defaultDateToToday()
 		Me.mtxtdate.Checked = True
-		Me.mtxtdate.Text = Date.Now.ToString(mdlMain.shortDateFormat)
+		' Value rather than Text: Mono parses a picker's Text in its current (blank) custom format.
+		Me.mtxtdate.Value = Date.Today
 	End Sub
 
 #End Region

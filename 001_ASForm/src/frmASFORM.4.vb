@@ -22,12 +22,14 @@ Partial Public Class frmASFORM
     Dim SOAnnotationChartControl1 As New SOAnnotationChartControl.SOAnnotationChartControl
 
     ''' <summary>
-    ''' Anchor runs the diagram editor outside the treatment arm; every other value, here HRA, runs
-    ''' it inside it.
+    ''' Anchor runs the diagram editor outside the treatment arm; every other value (HRA, Screen,
+    ''' Exam) runs it inside it. Variation lays the form out for Screen and Exam.
     ''' </summary>
     Public Enum VariationType
         Anchor
         HRA
+        Screen
+        Exam
     End Enum
 
     ''' <summary>
@@ -329,6 +331,148 @@ Partial Public Class frmASFORM
             txtVisitNumber.Text = ""
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' As in the other visit forms: size and position, the blankable date picker, the radio-button
+    ''' links (which end by laying out the variation), the examiner list, then the document.
+    ''' </summary>
+    Private Sub frmASFORM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        AlnoRix.SizePositionRetainer.loadSizePosition(Me)
+        DateTimePickerControlFix.dateTimePickerFix(Me, mtxtdate, mdlMain.shortDateFormat)
+        buildRBControls()
+        initDropDowns()
+        loadForm()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the form from the ASFORM row for Key; a new document starts on the last diagram, today's
+    ''' date and the study-id prefix.
+    ''' </summary>
+    Private Sub loadForm()
+        Dim command As New ADODB.Command
+        Dim CmdRst As ADODB.Recordset
+        Dim Visible_id As String = ""
+
+        If Not (g_ManagerApplication Is Nothing) _
+                AndAlso g_ManagerApplication.AllFolders.Folder.IsOpen Then
+            Visible_id = g_ManagerApplication.AllFolders.Folder.Visible_id
+            txtstudyid.Text = Visible_id
+        End If
+
+        If NewDoc = True Then
+            setDiagramsOnChartControl(getLastDiagramIndex(3, "ASFORM"))
+            defaultDateToToday()
+            txtstudyid.Text = mdlMain.studyIDPrefix
+        Else
+            command.ActiveConnection = gcn_SO
+            command.Parameters.Append(command.CreateParameter("DOC_ID", ADODB.DataTypeEnum.adChar, ADODB.ParameterDirectionEnum.adParamInput, 24, Key))
+            command.CommandText = "select * from ASFORM where DOC_ID=?"
+            CmdRst = command.Execute
+            If Not CmdRst.EOF Then
+                txtstudyid.Text = StrNull(CmdRst.Fields("studyid").Value, Visible_id)
+                Dim datestring As String
+                datestring = DateNull(CmdRst.Fields("mdate").Value)
+                If Not String.IsNullOrEmpty(datestring) Then
+                    mtxtdate.Checked = True
+                    mtxtdate.Value = CDate(datestring)
+                End If
+                txtVisitNumber.Text = StrNull(CmdRst.Fields("visitnum").Value, "")
+                ddlExaminer1.Text = CmdRst.Fields("exmnr1").Value.ToString.Trim
+                checkByText(CmdRst.Fields("answ").Value, rbanswy, rbanswn)
+                txtansspec.Text = CmdRst.Fields("ansspec").Value
+                checkByText(CmdRst.Fields("asp").Value, rbaspyes, rbaspno, rbaspna)
+                cbasppainord.Checked = CmdRst.Fields("asppainord").Value
+                cbasplumprep.Checked = CmdRst.Fields("asplumprep").Value
+                cbaspirritat.Checked = CmdRst.Fields("aspirritat").Value
+                cbasppainbow.Checked = CmdRst.Fields("asppainbow").Value
+                cbaspitching.Checked = CmdRst.Fields("aspitching").Value
+                cbaspbleedin.Checked = CmdRst.Fields("aspbleedin").Value
+                cbasppainras.Checked = CmdRst.Fields("asppainras").Value
+                txtaspother.Text = CmdRst.Fields("aspother").Value
+                checkByText(CmdRst.Fields("respros").Value, rbresprosnor, rbresprosina, rbresprosabn, rbresprosabs)
+                txtresprosspe.Text = CmdRst.Fields("resprosspe").Value
+                checkByText(CmdRst.Fields("darenrml").Value, rbdarenrmlye, rbdarenrmlno, rbdarenrmlna)
+                cbdareanalpa.Checked = CmdRst.Fields("dareanalpa").Value
+                cbdareindura.Checked = CmdRst.Fields("dareindura").Value
+                cbdarewarty.Checked = CmdRst.Fields("darewarty").Value
+                cbdareulcer.Checked = CmdRst.Fields("dareulcer").Value
+                cbdaregranul.Checked = CmdRst.Fields("daregranul").Value
+                cbdarehardma.Checked = CmdRst.Fields("darehardma").Value
+                cbdarethicke.Checked = CmdRst.Fields("darethicke").Value
+                cbdaresuspca.Checked = CmdRst.Fields("daresuspca").Value
+                txtdaredescri.Text = CmdRst.Fields("daredescri").Value
+                txtdareother.Text = CmdRst.Fields("dareother").Value
+                checkByText(CmdRst.Fields("ingnn").Value, rbingnnyes, rbingnnno, rbingnndnc)
+                txtingnnspeci.Text = CmdRst.Fields("ingnnspeci").Value
+                checkByText(CmdRst.Fields("hraad").Value, rbhraadyes, rbhraadno)
+                cbhraadswell.Checked = CmdRst.Fields("hraadswell").Value
+                cbhraadstool.Checked = CmdRst.Fields("hraadstool").Value
+                cbhraadbleed.Checked = CmdRst.Fields("hraadbleed").Value
+                cbhraadhemor.Checked = CmdRst.Fields("hraadhemor").Value
+                cbhraadpaint.Checked = CmdRst.Fields("hraadpaint").Value
+                cbhraadprola.Checked = CmdRst.Fields("hraadprola").Value
+                cbhraaddiffu.Checked = CmdRst.Fields("hraaddiffu").Value
+                txthraadother.Text = CmdRst.Fields("hraadother").Value
+                checkByText(CmdRst.Fields("osigcf").Value, rbosigcfyes, rbosigcfno)
+                cbosigcfbl.Checked = CmdRst.Fields("cbosigcfbl").Value
+                checkByText(CmdRst.Fields("rbosigcfbl").Value, rbosigcfbli, rbosigcfblp)
+                txtosigcfbl.Text = CmdRst.Fields("txtosigcfb").Value
+                cbosigcfhem.Checked = CmdRst.Fields("osigcfhem").Value
+                checkByText(CmdRst.Fields("osigcfhemq").Value, rbosigcfhemi, rbosigcfhemp)
+                txtosigcfhemd.Text = CmdRst.Fields("osigcfhemd").Value
+                cbosigcffis.Checked = CmdRst.Fields("osigcffis").Value
+                checkByText(CmdRst.Fields("osigcffisq").Value, rbosigcffisi, rbosigcffisp)
+                txtosigcffisd.Text = CmdRst.Fields("osigcffisd").Value
+                cbosigcffst.Checked = CmdRst.Fields("osigcffst").Value
+                checkByText(CmdRst.Fields("osigcffstq").Value, rbosigcffsti, rbosigcffstp)
+                txtosigcffstd.Text = CmdRst.Fields("osigcffstd").Value
+                cbosigcfscr.Checked = CmdRst.Fields("osigcfscr").Value
+                checkByText(CmdRst.Fields("osigcfscrq").Value, rbosigcfscri, rbosigcfscrp)
+                txtosigcfscrd.Text = CmdRst.Fields("osigcfscrd").Value
+                cbosigcfhsv.Checked = CmdRst.Fields("osigcfhsv").Value
+                checkByText(CmdRst.Fields("osigcfhsvq").Value, rbosigcfhsvi, rbosigcfhsvp)
+                txtosigcfhsvd.Text = CmdRst.Fields("osigcfhsvd").Value
+                cbosigcfexc.Checked = CmdRst.Fields("osigcfexc").Value
+                checkByText(CmdRst.Fields("osigcfexcq").Value, rbosigcfexci, rbosigcfexcp)
+                txtosigcfexcd.Text = CmdRst.Fields("osigcfexcd").Value
+                cbosigcfoth.Checked = CmdRst.Fields("osigcfoth").Value
+                checkByText(CmdRst.Fields("osigcfothq").Value, rbosigcfothi, rbosigcfothp)
+                txtosigcfothd.Text = CmdRst.Fields("osigcfothd").Value
+                checkByText(CmdRst.Fields("csse5year").Value, rbcsse5yeary, rbcsse5yearn)
+                checkByText(CmdRst.Fields("cssesusca").Value, rbcssesuscay, rbcssesuscan)
+                checkByText(CmdRst.Fields("cssepoths").Value, rbcssepothsy, rbcssepothsn)
+                checkByText(CmdRst.Fields("csseabltr").Value, rbcsseabltry, rbcsseabltrn)
+                txtcomments.Text = CmdRst.Fields("comments").Value
+                Dim dgindex As Integer = StrNull(CmdRst.Fields("idiagram").Value, "3").ToString.Trim
+                setDiagramsOnChartControl(dgindex)
+                Dim serilizedAnnotations As soa2Info
+                serilizedAnnotations = LoadAndFixAnnotationsFromDBToFile(CmdRst, "ASFORM", Key, "annotation")
+                SOAnnotationChartControl1.setSerializedAnnotations(serilizedAnnotations.JSONAnnotations, False, False)
+                SOAnnotationChartControl1.setCytologyFields(AllAnnotationsDAL.getCytologyFields(Key))
+            Else
+                MsgBox("Record cannot be found!", MsgBoxStyle.Exclamation)
+                Me.Close()
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A new document is added, an existing one updated; on failure the form stays open.
+    ''' </summary>
+    Private Sub btnOKTop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOKTop.Click
+        If NewDoc Then
+            If Not AddDoc() Then Exit Sub
+        Else
+            If Not UpdateDoc() Then Exit Sub
+        End If
+        Saved = True
+        Me.Close()
+    End Sub
+
+    Private Sub btnCancelTop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancelTop.Click
+        Cancel = True
+        Me.Close()
     End Sub
 
 End Class

@@ -14,14 +14,6 @@ Partial Public Class frmASFORM
     ''' </summary>
     Dim mvar_NewDoc As Boolean
     Public Quit As Boolean
-    Enum VariationType
-        ''' <summary>
-        ''' Member values are taken from Is3 and EndoClinical, so the two variation types stay
-        ''' distinguishable only while those two values differ.
-        ''' </summary>
-        GastroVariation = Is3
-        ClinicalVariation = EndoClinical
-    End Enum
 
 
     'Form overrides dispose to clean up the component list.

@@ -74,8 +74,8 @@ Partial Public Class frmASFORM1
     Private Sub defaultDateToToday()
         ' The picker is marked checked before the text is set, so the date counts as entered.
         mtxtdate.Checked = True
-        ' The text is written with shortDateFormat, so today's date is shown in that format.
-        mtxtdate.Text = DateTime.Now.ToString(shortDateFormat)
+        ' Value rather than Text: Mono parses a picker's Text in its current (blank) custom format.
+        mtxtdate.Value = DateTime.Today
     End Sub
     ''' <summary>
     ''' Lesion rows are rebuilt whenever the annotation type changes, so they follow the current

@@ -187,6 +187,6 @@ Partial Public Class frmASFORM1
     ''' Being Private, it is also out of reach of other code in the assembly, which can reach the
     ''' Friend controls.
     ''' </summary>
-    Private SOAnnotationChartControl1 As SOAnnotationChartControl.SOAnnotationChartControl
+    Private SOAnnotationChartControl1 As New SOAnnotationChartControl.SOAnnotationChartControl
 
 End Class

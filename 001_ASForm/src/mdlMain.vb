@@ -49,6 +49,8 @@ Module mdlMain
         Select Case UCase(Trim(doctype))
             Case "ASFORMCHRR" : Return New frmASFORMCHRR
             Case "ASFORMCHSE" : Return New frmASFORMCHSE
+            Case "ASFORM" : Return New frmASFORM
+            Case "ASFORM1" : Return New frmASFORM1
         End Select
         Return Nothing
     End Function
@@ -59,6 +61,8 @@ Module mdlMain
         If frm Is Nothing Then Return
         frm.Key = CStr(g_ManagerApplication.SystemUtility.CreateGRI())
         frm.NewDoc = True
+        ' frmASFORM serves two visits: the host's params "Exam" asks for the exam form.
+        If TypeOf frm Is frmASFORM Then frm.Variation(If(Trim(params) = "Exam", frmASFORM.VariationType.Exam, frmASFORM.VariationType.Screen), doctype)
         ShowDocument(frm)
     End Sub
 
@@ -68,6 +72,7 @@ Module mdlMain
         If frm Is Nothing Then Return
         frm.Key = CStr(doc.GetField("doc_id")).Trim()
         frm.NewDoc = False
+        If TypeOf frm Is frmASFORM Then frm.Variation(If(CStr(doc.GetField("descript")).Trim() = "HRA Exam Form", frmASFORM.VariationType.Exam, frmASFORM.VariationType.Screen), CStr(doc.Type).Trim())
         ShowDocument(frm)
     End Sub
 
