@@ -149,6 +149,10 @@ Public Class VisitFormTests
                                              Assert.Equal("", box.Text)
                                          End Sub)
         Next
+        AddIn.OnForm(exam, Sub() exam.btnCancelTop.PerformClick())
+        AddIn.OnForm(randomization, Sub() randomization.btnCancelTop.PerformClick())
+        AddIn.WaitClosed(exam)
+        AddIn.WaitClosed(randomization)
     End Sub
 
     <Fact>
