@@ -52,6 +52,8 @@ Module mdlMain
             Case "ASFORMIVATA" : Return New frmASFORMIVATA
             Case "ASFORMIVTFTA" : Return New frmASFORMIVTFTA
             Case "ASFORMPE" : Return New frmASFORMPE
+            Case "ASFORM" : Return New frmASFORM
+            Case "ASFORM1" : Return New frmASFORM1
         End Select
         Return Nothing
     End Function
@@ -62,6 +64,8 @@ Module mdlMain
         If frm Is Nothing Then Return
         frm.Key = CStr(g_ManagerApplication.SystemUtility.CreateGRI())
         frm.NewDoc = True
+        ' frmASFORM serves two visits: the host's params "Exam" asks for the exam form.
+        If TypeOf frm Is frmASFORM Then frm.Variation(If(Trim(params) = "Exam", frmASFORM.VariationType.Exam, frmASFORM.VariationType.Screen), doctype)
         ShowDocument(frm)
     End Sub
 
@@ -71,6 +75,7 @@ Module mdlMain
         If frm Is Nothing Then Return
         frm.Key = CStr(doc.GetField("doc_id")).Trim()
         frm.NewDoc = False
+        If TypeOf frm Is frmASFORM Then frm.Variation(If(CStr(doc.GetField("descript")).Trim() = "HRA Exam Form", frmASFORM.VariationType.Exam, frmASFORM.VariationType.Screen), CStr(doc.Type).Trim())
         ShowDocument(frm)
     End Sub
 
