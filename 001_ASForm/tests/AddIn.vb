@@ -92,6 +92,7 @@ Public Class AddIn
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f In New List(Of Form)(mdlMain.Forms.Values)
             f.BeginInvoke(Sub() f.Close())
+            WaitClosed(f)
         Next
         Directory.Delete(Root, True)
         File.Delete(Root & "\second opinion\settings.ini")
