@@ -19,6 +19,7 @@ Public Class frmReviewLesionDraw
 
         AlnoRix.SizePositionRetainer.loadSizePosition(Me)
 
+        SoAnnotationChartControl1.g_ManagerApplication = g_ManagerApplication
         SoAnnotationChartControl1.setParentForm(Me)
         SoAnnotationChartControl1.hideAllTools()
         SoAnnotationChartControl1.hideDiagramSelection()

@@ -182,9 +182,10 @@ Public Class frmReviewLesionHistory
         'if no prior forms are found, exit with no visible changes
         If (String.IsNullOrEmpty(lf.DocID)) Then Return False
 
-        'look for json data in the form table's annotation column
+        'look for json data in the file the form table's annotation column names
+        Dim table As String = System.Enum.GetName(GetType(lastForm.formDatabase), lf.DatabaseName)
         Dim cmd As New ADODB.Command With {.ActiveConnection = gcn_SO, _
-            .CommandText = "SELECT idiagram, annotation FROM " & System.Enum.GetName(GetType(lastForm.formDatabase), lf.DatabaseName) & " WHERE doc_id=?"}
+            .CommandText = "SELECT idiagram, annotation FROM " & table & " WHERE doc_id=?"}
         ' The table name comes from the enum, so it can only be ASFORM or ASFORM1; the doc id goes
         ' in as a parameter.
         cmd.Parameters.Append(cmd.CreateParameter("doc_id", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, lf.DocID))
@@ -198,7 +199,7 @@ Public Class frmReviewLesionHistory
         If Not rs.EOF Then
             ' A null idiagram falls back to "3", and the string converts implicitly to Integer.
             idiagram = mdlMain.StrNull(rs.Fields("idiagram").Value, "3").ToString().Trim()
-            jsonBuilder = rs.Fields("annotation").Value
+            jsonBuilder = LoadAndFixAnnotationsFromDBToFile(rs, table, lf.DocID, "annotation").JSONAnnotations
 
         End If
 
