@@ -49,6 +49,7 @@ Module mdlMain
         Select Case UCase(Trim(doctype))
             Case "ASFORMCHRR" : Return New frmASFORMCHRR
             Case "ASFORMCHSE" : Return New frmASFORMCHSE
+            Case "ASGENHRA" : Return New frmASGenHRA
         End Select
         Return Nothing
     End Function
