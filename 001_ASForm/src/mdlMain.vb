@@ -54,6 +54,7 @@ Module mdlMain
             Case "ASFORMPE" : Return New frmASFORMPE
             Case "ASFORM" : Return New frmASFORM
             Case "ASFORM1" : Return New frmASFORM1
+            Case "ASGENHRA" : Return New frmASGenHRA
         End Select
         Return Nothing
     End Function
