@@ -126,7 +126,7 @@ Partial Public Class frmASFORM6MMA
                 ' leaves it unchecked.
                 If Not String.IsNullOrEmpty(datestring) Then
                     mtxtdate.Checked = True
-                    mtxtdate.Text = datestring
+                    mtxtdate.Value = CDate(datestring)
                 End If
 
                 txtVisitNumber.Text = StrNull(CmdRst.Fields("visitnum").Value, "")

@@ -366,9 +366,10 @@ Partial Public Class frmASFORM6MTA
         ' The picker is checked before its text is set, so it holds a value rather than staying
         ' unchecked.
         Me.mtxtdate.Checked = True
-        ' The date is written in shortDateFormat. This fires mtxtdate's ValueChanged handler,
-        ' which refreshes the diagram headers.
-        Me.mtxtdate.Text = Date.Now.ToString(shortDateFormat)
+        ' Setting Value fires mtxtdate's ValueChanged handler, which shows the date in
+        ' shortDateFormat and refreshes the diagram headers (Mono reads a Text in the blank format
+        ' of an unchecked picker and fails).
+        Me.mtxtdate.Value = Date.Today
     End Sub
 
     ''' <summary>

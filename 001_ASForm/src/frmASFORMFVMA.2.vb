@@ -495,4 +495,159 @@ Partial Public Class frmASFORMFVMA
 
     End Function
 
+    ''' <summary>
+    ''' Writes every field into the form's ASFORMFVMA row through the recordset AddDoc or UpdateDoc
+    ''' found (its values go in as the row's typed fields, not as SQL text), then the annotations:
+    ''' their file, the summary text, the lesion and biopsy rows and, when there are any, a Summary
+    ''' Image. An error is shown and gives False.
+    ''' </summary>
+    Public Function UpdateDoc(ByVal rsData As ADODB.RecordsetClass) As Boolean
+        Try
+            setLastDiagramIndex(SOAnnotationChartControl1.getDiagramIndex(), "ASFORMFVMA")
+            RBController.clearDisabledFields(Me.Controls)
+            Dim mdate As Date
+            With rsData
+                .Fields("changedate").Value = Now.Date
+                .Fields("changetime").Value = Now.ToString("HH:mm:ss")
+                .Fields("createdttm").Value = Now
+                .Fields("studyid").Value = txtstudyid.Text
+                ' A blank date picker stores the empty date.
+                .Fields("mdate").Value = If(Date.TryParse(mtxtdate.Text, mdate), CObj(mdate), DBNull.Value)
+                .Fields("visitnum").Value = Val(txtVisitNumber.Text)
+                .Fields("exmnr1").Value = exmnr1.Text
+                .Fields("rbrvpp").Value = rbrvpp.Checked
+                .Fields("rbrvrp").Value = rbrvrp.Checked
+                .Fields("rbrvsc").Value = rbrvsc.Checked
+                .Fields("rbrvmu").Value = rbrvmu.Checked
+                .Fields("rbrvprwe").Value = rbrvprwe.Checked
+                .Fields("rbrvpawe").Value = rbrvpawe.Checked
+                .Fields("rbrvoth").Value = rbrvoth.Checked
+                .Fields("txtrbrvoth").Value = txtrbrvoth.Text
+                .Fields("rbrtnhsily").Value = rbrtnhsily.Checked
+                .Fields("rbrtnhsiln").Value = rbrtnhsiln.Checked
+                .Fields("txtrtnhsil").Value = txtrtnhsil.Text
+                .Fields("rbrtyhsily").Value = rbrtyhsily.Checked
+                .Fields("rbrtyhsiln").Value = rbrtyhsiln.Checked
+                .Fields("rbrhpvvy").Value = rbrhpvvy.Checked
+                .Fields("rbrhpvvn").Value = rbrhpvvn.Checked
+                .Fields("rbaspy").Value = rbaspy.Checked
+                .Fields("rbaspn").Value = rbaspn.Checked
+                .Fields("rbaspna").Value = rbaspna.Checked
+                .Fields("chasppord").Value = chasppord.Checked
+                .Fields("chaspitch").Value = chaspitch.Checked
+                .Fields("chasplure").Value = chasplure.Checked
+                .Fields("chasppdras").Value = chasppdras.Checked
+                .Fields("chaspirrit").Value = chaspirrit.Checked
+                .Fields("chaspbleed").Value = chaspbleed.Checked
+                .Fields("chasppdbm").Value = chasppdbm.Checked
+                .Fields("chaspother").Value = chaspother.Checked
+                .Fields("txtaspoth").Value = txtaspoth.Text
+                .Fields("rbdny").Value = rbdny.Checked
+                .Fields("rbdnn").Value = rbdnn.Checked
+                .Fields("rbdnna").Value = rbdnna.Checked
+                .Fields("chdnap").Value = chdnap.Checked
+                .Fields("chdnwn").Value = chdnwn.Checked
+                .Fields("chdnthick").Value = chdnthick.Checked
+                .Fields("chdnfpod").Value = chdnfpod.Checked
+                .Fields("chdnindur").Value = chdnindur.Checked
+                .Fields("chdnulcfis").Value = chdnulcfis.Checked
+                .Fields("chdnsfc").Value = chdnsfc.Checked
+                .Fields("chdnother").Value = chdnother.Checked
+                .Fields("chdngran").Value = chdngran.Checked
+                .Fields("chdnhm").Value = chdnhm.Checked
+                .Fields("chdnpabn").Value = chdnpabn.Checked
+                .Fields("txtdnfpod").Value = txtdnfpod.Text
+                .Fields("txtdnother").Value = txtdnother.Text
+                .Fields("rbinny").Value = rbinny.Checked
+                .Fields("rbinnn").Value = rbinnn.Checked
+                .Fields("rbinndnc").Value = rbinndnc.Checked
+                .Fields("txtinnoth").Value = txtinnoth.Text
+                .Fields("rbhrapy").Value = rbhrapy.Checked
+                .Fields("rbhrapn").Value = rbhrapn.Checked
+                .Fields("rbhraay").Value = rbhraay.Checked
+                .Fields("rbhraan").Value = rbhraan.Checked
+                .Fields("cbhraasw").Value = cbhraasw.Checked
+                .Fields("cbhraadif").Value = cbhraadif.Checked
+                .Fields("cbhraaputt").Value = cbhraaputt.Checked
+                .Fields("cbhraapro").Value = cbhraapro.Checked
+                .Fields("cbhraahem").Value = cbhraahem.Checked
+                .Fields("cbhraasto").Value = cbhraasto.Checked
+                .Fields("cbhraable").Value = cbhraable.Checked
+                .Fields("cbhraaoth").Value = cbhraaoth.Checked
+                .Fields("txthraaoth").Value = txthraaoth.Text
+                .Fields("rbosfy").Value = rbosfy.Checked
+                .Fields("rbosfn").Value = rbosfn.Checked
+                .Fields("chosfble").Value = chosfble.Checked
+                .Fields("rbosfblei").Value = rbosfblei.Checked
+                .Fields("rbosfblep").Value = rbosfblep.Checked
+                .Fields("txtosfble").Value = txtosfble.Text
+                .Fields("cbosfinf").Value = cbosfinf.Checked
+                .Fields("rbosfinfi").Value = rbosfinfi.Checked
+                .Fields("rbosfinfp").Value = rbosfinfp.Checked
+                .Fields("txtosfinf").Value = txtosfinf.Text
+                .Fields("cbosfhem").Value = cbosfhem.Checked
+                .Fields("rbosfhemi").Value = rbosfhemi.Checked
+                .Fields("rbosfhemp").Value = rbosfhemp.Checked
+                .Fields("txtosfhem").Value = txtosfhem.Text
+                .Fields("cbosffi").Value = cbosffi.Checked
+                .Fields("rbosffii").Value = rbosffii.Checked
+                .Fields("rbosffip").Value = rbosffip.Checked
+                .Fields("txtosffi").Value = txtosffi.Text
+                .Fields("cbosffis").Value = cbosffis.Checked
+                .Fields("rbosffisi").Value = rbosffisi.Checked
+                .Fields("rbosffisp").Value = rbosffisp.Checked
+                .Fields("txtosffis").Value = txtosffis.Text
+                .Fields("cbosfsc").Value = cbosfsc.Checked
+                .Fields("rbosfsci").Value = rbosfsci.Checked
+                .Fields("rbosfscp").Value = rbosfscp.Checked
+                .Fields("txtosfsc").Value = txtosfsc.Text
+                .Fields("cbosfhsv").Value = cbosfhsv.Checked
+                .Fields("rbosfhsvi").Value = rbosfhsvi.Checked
+                .Fields("rbosfhsvp").Value = rbosfhsvp.Checked
+                .Fields("txtosfhsv").Value = txtosfhsv.Text
+                .Fields("cbosfexc").Value = cbosfexc.Checked
+                .Fields("rbosfexci").Value = rbosfexci.Checked
+                .Fields("rbosfexcp").Value = rbosfexcp.Checked
+                .Fields("txtosfexc").Value = txtosfexc.Text
+                .Fields("cbosfoth").Value = cbosfoth.Checked
+                .Fields("rbosfothi").Value = rbosfothi.Checked
+                .Fields("rbosfothp").Value = rbosfothp.Checked
+                .Fields("txtosfoth").Value = txtosfoth.Text
+                .Fields("rbcsscy").Value = rbcsscy.Checked
+                .Fields("rbcsscn").Value = rbcsscn.Checked
+                .Fields("rbcsbpy").Value = rbcsbpy.Checked
+                .Fields("rbcsbpn").Value = rbcsbpn.Checked
+                .Fields("rbcsbpna").Value = rbcsbpna.Checked
+                .Fields("rbcsshsily").Value = rbcsshsily.Checked
+                .Fields("rbcsshsiln").Value = rbcsshsiln.Checked
+                .Fields("rbcsnhsily").Value = rbcsnhsily.Checked
+                .Fields("rbcsnhsiln").Value = rbcsnhsiln.Checked
+                .Fields("rbpiy").Value = rbpiy.Checked
+                .Fields("rbpin").Value = rbpin.Checked
+                .Fields("txtpiwhy").Value = txtpiwhy.Text
+                .Fields("rbcondy").Value = rbcondy.Checked
+                .Fields("rbcondn").Value = rbcondn.Checked
+                .Fields("visita").Value = rbVisitA.Checked
+                .Fields("visitb").Value = rbVisitB.Checked
+                .Fields("visitc").Value = rbVisitC.Checked
+                .Fields("idiagram").Value = SOAnnotationChartControl1.getDiagramIndex()
+                .Fields("annsummary").Value = SOAnnotationChartControl1.getClinicalDescriptors()
+                .Update()
+            End With
+            SaveAnnotationsToFile(rsData, SOAnnotationChartControl1.getSerializedAnnotations(), "ASFORMFVMA", Key, "annotation")
+            AllAnnotationsDAL.AddDoc(Key, "ASFORMFVMA", SOAnnotationChartControl1, True)
+            Dim annotationList As SOAnnotationChart.AnnotationList = SOAnnotationChartControl1.getAnnotationList()
+            If annotationList.BiopsyAnnotations.Count > 0 OrElse annotationList.CalloutAnnotations.Count > 0 _
+                OrElse annotationList.MarkerAnnotations.Count > 0 OrElse annotationList.PolylineAnnotations.Count > 0 _
+                OrElse annotationList.RectangleAnnotations.Count > 0 Then
+                AddNewImage(SOAnnotationChartControl1.getChartImage())
+            End If
+            Saved = True
+        Catch ex As Exception
+            MsgBox(ex.StackTrace & vbCrLf & ex.ToString())
+            Return False
+        End Try
+        Return True
+    End Function
+
 End Class

@@ -53,7 +53,7 @@ Partial Class frmASFORMFVMA
                 ' record without one.
                 If Not String.IsNullOrEmpty(theMinDate) Then
                     mtxtdate.Checked = True
-                    mtxtdate.Text = theMinDate
+                    mtxtdate.Value = CDate(theMinDate)
                 End If
 
                 txtVisitNumber.Text = StrNull(dbSO("visitnum").Value, "")
@@ -234,7 +234,7 @@ Partial Class frmASFORMFVMA
 
     Private Sub defaultDateToToday()
         mtxtdate.Checked = True
-        mtxtdate.Text = DateTime.Now.ToString(shortDateFormat)
+        mtxtdate.Value = DateTime.Today
     End Sub
 
     ''' <summary>

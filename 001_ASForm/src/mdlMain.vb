@@ -49,6 +49,9 @@ Module mdlMain
         Select Case UCase(Trim(doctype))
             Case "ASFORMCHRR" : Return New frmASFORMCHRR
             Case "ASFORMCHSE" : Return New frmASFORMCHSE
+            Case "ASFORM6MMA" : Return New frmASFORM6MMA
+            Case "ASFORM6MTA" : Return New frmASFORM6MTA
+            Case "ASFORMFVMA" : Return New frmASFORMFVMA
         End Select
         Return Nothing
     End Function

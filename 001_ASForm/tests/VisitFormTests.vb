@@ -1,0 +1,166 @@
+' The 6 month visits (monitoring, treatment) and the interim monitoring visit as AddDocument and
+' OpenDocument open them: their fields saved and loaded, Cancel, a radio-button link, and a lesion
+' drawn through Lesions saved with its file, summary, rows and Summary Image.
+Public Class VisitFormTests
+    Implements IDisposable
+
+    ReadOnly run As New AddIn()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        run.Dispose()
+    End Sub
+
+    ''' <summary>The form's control of that name (the column it is saved in has the same name).</summary>
+    Private Shared Function Ctl(ByVal form As Form, ByVal name As String) As Object
+        Return form.Controls.Find(name, True).Single()
+    End Function
+
+    ''' <summary>The first visible form of type T (a modal dialog, popup or message box) once it shows.</summary>
+    Private Shared Function Shown(Of T As Form)(Optional ByVal title As String = Nothing) As T
+        Dim deadline As Date = Now.AddSeconds(30)
+        While Now < deadline
+            For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                If TypeOf f Is T AndAlso f.Visible AndAlso f.IsHandleCreated AndAlso Not f.IsDisposed AndAlso (title Is Nothing OrElse f.Text = title) Then Return f
+            Next
+            Threading.Thread.Sleep(50)
+        End While
+        Throw New TimeoutException(If(title, GetType(T).Name) & " did not show")
+    End Function
+
+    ''' <summary>Clicks the button of a shown form that has this caption (without its access key).</summary>
+    Private Shared Sub Press(ByVal form As Form, ByVal caption As String)
+        Dim button As Button = Descendants(form).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = caption)
+        form.Invoke(Sub() button.PerformClick())
+    End Sub
+
+    Private Shared Function Descendants(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Descendants(x)))
+    End Function
+
+    <Theory>
+    <InlineData("ASFORM6MMA", "ddlExaminer1", "rbcsbpy")>
+    <InlineData("ASFORM6MTA", "ddlExaminer1", "rbpaaby")>
+    <InlineData("ASFORMFVMA", "exmnr1", "rbrvsc")>
+    Public Sub ANewVisitIsSavedAndReopensWithItsValues(ByVal doctype As String, ByVal examiner As String, ByVal ownRadio As String)
+        Dim form As Form = run.NewDocument(doctype)
+        Dim key As String = CObj(form).Key
+        AddIn.OnForm(form, Sub()
+                               Ctl(form, "txtstudyid").Text = "S-017"
+                               Ctl(form, "txtVisitNumber").Text = "3"
+                               Ctl(form, "mtxtdate").Value = New Date(2024, 3, 14)
+                               Ctl(form, "rbaspy").Checked = True
+                               Ctl(form, "chaspitch").Checked = True
+                               Ctl(form, "chaspother").Checked = True
+                               Ctl(form, "txtaspoth").Text = "burning [after] meals"
+                               Ctl(form, ownRadio).Checked = True
+                               Ctl(form, examiner).Text = "Dr. Lee"
+                               Ctl(form, "btnOKTop").PerformClick()
+                           End Sub)
+        AddIn.WaitClosed(form)
+        Assert.Equal(doctype, run.Value("select doctype from xdoc where doc_id=?", key))
+        Assert.Equal("F1", run.Value("select fld_id from " & doctype & " where doc_id=?", key))
+
+        form = run.OpenDocument(key)
+        AddIn.OnForm(form, Sub()
+                               Assert.Equal("S-017", Ctl(form, "txtstudyid").Text)
+                               Assert.Equal("3", Ctl(form, "txtVisitNumber").Text)
+                               Assert.Equal(New Date(2024, 3, 14), CDate(Ctl(form, "mtxtdate").Value).Date)
+                               Assert.True(Ctl(form, "rbaspy").Checked)
+                               Assert.False(Ctl(form, "rbaspn").Checked)
+                               Assert.True(Ctl(form, "chaspitch").Checked)
+                               Assert.False(Ctl(form, "chasplure").Checked)
+                               Assert.Equal("burning [after] meals", Ctl(form, "txtaspoth").Text)
+                               Assert.True(Ctl(form, ownRadio).Checked)
+                               Assert.Equal("Dr. Lee", Ctl(form, examiner).Text)
+                               Ctl(form, "btnCancelTop").PerformClick()
+                           End Sub)
+        AddIn.WaitClosed(form)
+    End Sub
+
+    <Theory>
+    <InlineData("ASFORM6MMA")>
+    <InlineData("ASFORM6MTA")>
+    <InlineData("ASFORMFVMA")>
+    Public Sub CancelSavesNothing(ByVal doctype As String)
+        Dim form As Form = run.NewDocument(doctype)
+        AddIn.OnForm(form, Sub()
+                               Ctl(form, "txtstudyid").Text = "S-018"
+                               Ctl(form, "btnCancelTop").PerformClick()
+                           End Sub)
+        AddIn.WaitClosed(form)
+        Assert.Equal(0L, run.Value("select count(*) from " & doctype))
+        Assert.Equal(0L, run.Value("select count(*) from xdoc"))
+    End Sub
+
+    <Fact>
+    Public Sub ARadioButtonLinkDisablesItsControlsAndTheSaveClearsThem()
+        Dim form As frmASFORM6MTA = run.NewDocument("ASFORM6MTA")
+        Dim key As String = form.Key
+        AddIn.OnForm(form, Sub()
+                               Assert.False(form.txtpaac.Enabled)
+                               form.rbpaacn.Checked = True
+                               Assert.True(form.txtpaac.Enabled)
+                               form.txtpaac.Text = "not yet healed"
+                               form.rbpaacy.Checked = True
+                               Assert.False(form.txtpaac.Enabled)
+                               form.btnOKTop.PerformClick()
+                           End Sub)
+        AddIn.WaitClosed(form)
+        Assert.True(CBool(run.Value("select rbpaacy from ASFORM6MTA where doc_id=?", key)))
+        Assert.Equal("", run.Value("select txtpaac from ASFORM6MTA where doc_id=?", key))
+    End Sub
+
+    ''' <summary>Clicks Lesions, draws a lesion (Left Posterior) in the lesion editor and keeps it with OK.</summary>
+    Private Shared Sub DrawLesion(ByVal form As Form)
+        form.BeginInvoke(Sub() Ctl(form, "btnLesions").PerformClick())
+        Dim editor As frmLesionInput = Shown(Of frmLesionInput)()
+        Dim chart As SOAnnotationChart = editor.SoAnnotationChartControl1.getSOAnnotationChartInstance()
+        AddIn.OnForm(editor, Sub()
+                               chart.setCurrentAnnotationType(Nothing, SOAnnotationChart.AnnotationType.Lesion)
+                               Dim mouse As New MouseEventArgs(MouseButtons.Left, 1, chart.Width \ 3, chart.Height \ 2, 0)
+                               GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(chart, {mouse})
+                           End Sub)
+        Dim popup As Form = Shown(Of SOAnnotationChartForm.frmLesionPopup)()
+        popup.Invoke(Sub() CType(Descendants(popup).First(Function(c) c.Text = "Left Posterior"), CheckBox).Checked = True)
+        Press(popup, "OK")
+        Press(editor, "OK")
+        WaitHidden(editor)
+    End Sub
+
+    ''' <summary>Waits until a modal dialog is gone, so that what its opener does after it has run.</summary>
+    Private Shared Sub WaitHidden(ByVal dialog As Form)
+        Dim deadline As Date = Now.AddSeconds(30)
+        While dialog.Visible AndAlso Now < deadline
+            Threading.Thread.Sleep(50)
+        End While
+    End Sub
+
+    <Theory>
+    <InlineData("ASFORM6MMA")>
+    <InlineData("ASFORM6MTA")>
+    <InlineData("ASFORMFVMA")>
+    Public Sub ALesionDrawnThroughLesionsIsSavedAndReopens(ByVal doctype As String)
+        Dim form As Form = run.NewDocument(doctype)
+        Dim key As String = CObj(form).Key
+        DrawLesion(form)
+        form.BeginInvoke(Sub() Ctl(form, "btnOKTop").PerformClick())
+        Press(Shown(Of Form)("Summary Image"), "Yes")
+        AddIn.WaitClosed(form)
+
+        Dim file As String = run.Value("select annotation from " & doctype & " where doc_id=?", key)
+        Assert.Equal(doctype & "_" & key & ".soa2", file)
+        Assert.Contains("Lesion", IO.File.ReadAllText(Path.Combine(run.Folder.documents.Locate(key, 0).AbsLocation, file)))
+        Assert.Contains("Lesion 1: Left Posterior", CStr(run.Value("select annsummary from " & doctype & " where doc_id=?", key)))
+        Assert.Equal(1L, run.Value("select count(*) from Lesionannotations where doc_id=?", key))
+        Assert.Equal(doctype & " Doc ID: " & key, run.Value("select source from xdoc where doctype='IMAGE'"))
+
+        form = run.OpenDocument(key)
+        form.BeginInvoke(Sub() Ctl(form, "btnLesions").PerformClick())
+        Dim editor As frmLesionInput = Shown(Of frmLesionInput)()
+        AddIn.OnForm(editor, Sub() Assert.Single(editor.SoAnnotationChartControl1.getAnnotationList().MarkerAnnotations))
+        Press(editor, "Cancel")
+        WaitHidden(editor)
+        AddIn.OnForm(form, Sub() Ctl(form, "btnCancelTop").PerformClick())
+        AddIn.WaitClosed(form)
+    End Sub
+End Class
