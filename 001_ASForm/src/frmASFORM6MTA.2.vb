@@ -363,7 +363,7 @@ Partial Public Class frmASFORM6MTA
 #End Region
 
     Private Sub defaultDateToToday()
-        ' The picker is checked before its text is set, so it holds a value rather than staying
+        ' The picker is checked before its value is set, so it holds a value rather than staying
         ' unchecked.
         Me.mtxtdate.Checked = True
         ' Setting Value fires mtxtdate's ValueChanged handler, which shows the date in
