@@ -93,6 +93,25 @@ Public Class VisitFormTests
     End Sub
 
     <Fact>
+    Public Sub AClearedDateIsSavedAsNoDate()
+        Dim form As frmASFORMFVMA = run.NewDocument("ASFORMFVMA")
+        Dim key As String = form.Key
+        AddIn.OnForm(form, Sub()
+                               Descendants(form).OfType(Of Button)().First(Function(b) b.Text = "Clear Date").PerformClick()
+                               form.btnOKTop.PerformClick()
+                           End Sub)
+        AddIn.WaitClosed(form)
+        Assert.Equal(1L, run.Value("select mdate = '' from ASFORMFVMA where doc_id=?", key))
+
+        form = run.OpenDocument(key)
+        AddIn.OnForm(form, Sub()
+                               Assert.False(form.mtxtdate.Checked)
+                               form.btnCancelTop.PerformClick()
+                           End Sub)
+        AddIn.WaitClosed(form)
+    End Sub
+
+    <Fact>
     Public Sub ARadioButtonLinkDisablesItsControlsAndTheSaveClearsThem()
         Dim form As frmASFORM6MTA = run.NewDocument("ASFORM6MTA")
         Dim key As String = form.Key
