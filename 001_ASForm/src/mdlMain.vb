@@ -55,6 +55,9 @@ Module mdlMain
             Case "ASFORM" : Return New frmASFORM
             Case "ASFORM1" : Return New frmASFORM1
             Case "ASGENHRA" : Return New frmASGenHRA
+            Case "ASFORM6MMA" : Return New frmASFORM6MMA
+            Case "ASFORM6MTA" : Return New frmASFORM6MTA
+            Case "ASFORMFVMA" : Return New frmASFORMFVMA
         End Select
         Return Nothing
     End Function

@@ -33,6 +33,9 @@ Public Class AddIn
         Manager.SetCallback(Events, Host)
     End Sub
 
+    ''' <summary>The thread each form opened by Open runs on.</summary>
+    Private Shared ReadOnly threads As New Dictionary(Of Form, Threading.Thread)
+
     ''' <summary>Runs start (which shows a form and waits) on its own STA thread and returns the form once shown.</summary>
     Public Function Open(ByVal start As Action) As Form
         Dim before As New List(Of Form)(mdlMain.Forms.Values)
@@ -43,7 +46,10 @@ Public Class AddIn
         Dim deadline As Date = Now.AddSeconds(60)
         While Now < deadline
             For Each f In New List(Of Form)(mdlMain.Forms.Values)
-                If Not before.Contains(f) AndAlso f.IsHandleCreated AndAlso f.Visible Then Return f
+                If Not before.Contains(f) AndAlso f.IsHandleCreated AndAlso f.Visible Then
+                    threads(f) = th
+                    Return f
+                End If
             Next
             Threading.Thread.Sleep(50)
         End While
@@ -66,13 +72,21 @@ Public Class AddIn
         form.EndInvoke(r)
     End Sub
 
-    ''' <summary>Waits until the form is closed and gone from mdlMain.Forms.</summary>
+    ''' <summary>
+    ''' Waits until the form is closed and gone from mdlMain.Forms, and its thread has ended (Mono's
+    ''' X11 driver can hang when a finished form's thread still reads the display).
+    ''' </summary>
     Public Shared Sub WaitClosed(ByVal form As Form)
         Dim deadline As Date = Now.AddSeconds(30)
         While mdlMain.Forms.ContainsValue(form) AndAlso Now < deadline
             Threading.Thread.Sleep(50)
         End While
         Assert.False(mdlMain.Forms.ContainsValue(form), "form still open")
+        Dim th As Threading.Thread = Nothing
+        If threads.TryGetValue(form, th) Then
+            Assert.True(th.Join(30000), "the form's thread still runs")
+            threads.Remove(form)
+        End If
     End Sub
 
     ''' <summary>One value of a table's row, through SQLite itself.</summary>

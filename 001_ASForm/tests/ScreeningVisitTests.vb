@@ -1,6 +1,6 @@
 ' The screening/exam visit (frmASFORM, table ASFORM) and the randomization visit (frmASFORM1, table
 ' ASFORM1) as AddDocument/OpenDocument open them: saved by OK, reopened with their values.
-Public Class VisitFormTests
+Public Class ScreeningVisitTests
     Implements IDisposable
 
     ReadOnly run As New AddIn()

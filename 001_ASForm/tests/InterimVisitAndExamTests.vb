@@ -3,7 +3,7 @@ Imports System.Reflection
 ' The visit forms of the interim ablation visit (IVATA), the interim topical follow-up (IVTFTA) and the
 ' physical exam (PE), as AddDocument/OpenDocument open them: saved, reopened, cancelled, their F2 lookups
 ' and the visit number check.
-Public Class VisitFormsTests
+Public Class InterimVisitAndExamTests
     Implements IDisposable
 
     ReadOnly run As New AddIn()
