@@ -3,9 +3,9 @@ using System.Windows.Forms;
 
 /// <summary>
 /// Gives a DateTimePicker an empty look while unchecked, plus a "Clear Date" button beside it that
-/// unchecks and blanks it.
+/// unchecks and blanks it. The add-in's VB forms use it too.
 /// </summary>
-static class DateTimePickerControlFix
+public static class DateTimePickerControlFix
 {
     public static void dateTimePickerFix(Form aForm, DateTimePicker aDateTimePickerControl, string CustomFormat)
     {
