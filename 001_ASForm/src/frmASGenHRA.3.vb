@@ -167,10 +167,7 @@ Partial Public Class frmASGenHRA
 
     Private Sub defaultDateToToday()
         mtxtdate.Checked = True
-        ' Mono's picker reads Text in the format it shows, which stays blank until the checked
-        ' picker is given its date format again.
-        DateTimePickerControlFix.dateTimePickerFix(Me, mtxtdate, shortDateFormat)
-        mtxtdate.Text = DateTime.Now.ToString(shortDateFormat)
+        mtxtdate.Value = DateTime.Today
         ' The handler is called directly because ValueChanged does not fire when the picker
         ' already holds today's value. The diagram header would then miss the date.
         mtxtdate_TextChanged(mtxtdate, New System.EventArgs)

@@ -105,8 +105,7 @@ Partial Public Class frmASGenHRA
         Dim datestring As String = DateNull(CmdRst.Fields("mdate").Value)
         If Not String.IsNullOrEmpty(datestring) Then
           mtxtdate.Checked = True
-          DateTimePickerControlFix.dateTimePickerFix(Me, mtxtdate, shortDateFormat)
-          mtxtdate.Text = datestring
+          mtxtdate.Value = CDate(datestring)
         End If
         ddlExaminer1.Text = StrNull(CmdRst.Fields("exmnr1").Value, "")
         CheckBox10.Checked = CmdRst.Fields("rffhimmunc").Value
