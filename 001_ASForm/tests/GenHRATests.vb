@@ -11,22 +11,6 @@ Public Class GenHRATests
         run.Dispose()
     End Sub
 
-    ''' <summary>Clicks the form's Lesions button and, in the lesion editor it opens, runs work and presses OK or Cancel.</summary>
-    Private Shared Sub InLesionEditor(ByVal form As frmASGenHRA, ByVal work As Action(Of frmLesionInput), ByVal ok As Boolean)
-        form.BeginInvoke(Sub() form.Button1.PerformClick())
-        Dim editor As frmLesionInput = Nothing
-        Dim deadline As Date = Now.AddSeconds(30)
-        While editor Is Nothing AndAlso Now < deadline
-            Threading.Thread.Sleep(50)
-            editor = New List(Of Form)(mdlMain.Forms.Values).OfType(Of frmLesionInput)().FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.Visible)
-        End While
-        Assert.NotNull(editor)
-        AddIn.OnForm(editor, Sub()
-                                 work(editor)
-                                 If ok Then editor.btnOKTop.PerformClick() Else editor.btnCancelTop.PerformClick()
-                             End Sub)
-    End Sub
-
     <Fact>
     Public Sub NewDocumentIsSavedWithItsFieldsASegmentAndALesionAndReopensWithThem()
         run.Value("insert into lookups (category, scope, value) values ('ASFORM.AbnorCyt', 'RR', 'ASCUS')")
@@ -55,13 +39,8 @@ Public Class GenHRATests
                                form.ComboBox31.SelectedIndex = 1
                                Assert.Equal(0, form.ComboBox31.SelectedIndex)
                            End Sub)
-        InLesionEditor(form, Sub(editor) editor.SoAnnotationChartControl1.setSerializedAnnotations(JsonConvert.SerializeObject(lesion), False, False), True)
-        Dim title As String = Nothing
-        WithMessageBox(Function()
-                           AddIn.OnForm(form, Sub() form.btnOKTop.PerformClick())
-                           Return True
-                       End Function, title)
-        Assert.Equal("Summary Image", title)
+        AddIn.InDialog(Of frmLesionInput)(form, "Button1", Sub(editor) editor.SoAnnotationChartControl1.setSerializedAnnotations(JsonConvert.SerializeObject(lesion), False, False), "btnOKTop")
+        AddIn.Answer(AddIn.OpenDialog(Of Form)(form, "btnOKTop", "Summary Image"), "No")
         AddIn.WaitClosed(form)
 
         Assert.Equal("ASGENHRA", run.Value("select doctype from xdoc where doc_id=?", key))
@@ -87,11 +66,11 @@ Public Class GenHRATests
                                Assert.False(form.rbosigcfhemi.Checked)
                                Assert.Equal("High grade lesion at 3 o'clock." & Environment.NewLine, form.RichTextBox3.Text)
                            End Sub)
-        InLesionEditor(form, Sub(editor)
-                                 Dim marker = editor.SoAnnotationChartControl1.getAnnotationList().MarkerAnnotations.Single()
-                                 Assert.Equal("Lesion", marker.Tag)
-                                 Assert.Equal("Left Posterior, HSIL", marker.MarkerAnnotation.Descriptors.Descriptors)
-                             End Sub, False)
+        AddIn.InDialog(Of frmLesionInput)(form, "Button1", Sub(editor)
+                                                            Dim marker = editor.SoAnnotationChartControl1.getAnnotationList().MarkerAnnotations.Single()
+                                                            Assert.Equal("Lesion", marker.Tag)
+                                                            Assert.Equal("Left Posterior, HSIL", marker.MarkerAnnotation.Descriptors.Descriptors)
+                                                        End Sub, "btnCancelTop")
         AddIn.OnForm(form, Sub() form.btnCancelTop.PerformClick())
         AddIn.WaitClosed(form)
     End Sub

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' The visit forms of the interim ablation visit (IVATA), the interim topical follow-up (IVTFTA) and the
 ' physical exam (PE), as AddDocument/OpenDocument open them: saved, reopened, cancelled, their F2 lookups
 ' and the visit number check.
@@ -32,37 +30,6 @@ Public Class InterimVisitAndExamTests
                                CType(form.Controls.Find(If(ok, "btnOKTop", "btnCancelTop"), False)(0), Button).PerformClick()
                            End Sub)
         AddIn.WaitClosed(form)
-    End Sub
-
-    ''' <summary>A key released on the control, as the keyboard raises it.</summary>
-    Private Shared Sub KeyUp(ByVal control As Control, ByVal key As Keys)
-        GetType(Control).GetMethod("OnKeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {New KeyEventArgs(key)})
-    End Sub
-
-    ''' <summary>Runs work on the form's thread while answering the host's pick-list dialog with entry.</summary>
-    Private Shared Sub PickInDialog(ByVal form As Form, ByVal work As Action, ByVal entry As String)
-        Dim done As Boolean = False
-        Dim watcher As New Threading.Thread(
-            Sub()
-                While Not done
-                    For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
-                        If f.Name = "UserSelect" AndAlso f.Visible Then
-                            f.Invoke(Sub()
-                                         f.Controls("Entry").Text = entry
-                                         CType(f.Controls("OK"), Button).PerformClick()
-                                     End Sub)
-                        End If
-                    Next
-                    Threading.Thread.Sleep(50)
-                End While
-            End Sub)
-        watcher.Start()
-        Try
-            AddIn.OnForm(form, work)
-        Finally
-            done = True
-            watcher.Join()
-        End Try
     End Sub
 
     <Fact>
@@ -213,7 +180,9 @@ Public Class InterimVisitAndExamTests
                                End Sub)
             Dim combo As ComboBox = Nothing
             AddIn.OnForm(form, Sub() combo = find(pick.Item2))
-            PickInDialog(form, Sub() KeyUp(combo, Keys.F2), "new " & pick.Item1)
+            Dim picker As Form = AddIn.OpenDialog(Of Form)(form, Sub() AddIn.KeyUp(combo, Keys.F2), "UserSelect")
+            AddIn.OnForm(picker, Sub() picker.Controls("Entry").Text = "new " & pick.Item1)
+            AddIn.Answer(picker, "OK")
             AddIn.OnForm(form, Sub()
                                    Assert.Equal("new " & pick.Item1, combo.Text)
                                    Assert.Contains("new " & pick.Item1, combo.Items.Cast(Of String))
@@ -231,10 +200,10 @@ Public Class InterimVisitAndExamTests
             Dim visit As TextBox = form.Controls.Find("txtVisitNumber", True)(0)
             AddIn.OnForm(form, Sub()
                                    visit.Text = "12"
-                                   KeyUp(visit, Keys.D2)
+                                   AddIn.KeyUp(visit, Keys.D2)
                                    Assert.Equal("12", visit.Text)
                                    visit.Text = "12a"
-                                   KeyUp(visit, Keys.A)
+                                   AddIn.KeyUp(visit, Keys.A)
                                    Assert.Equal("", visit.Text)
                                    form.Close()
                                End Sub)
@@ -242,69 +211,28 @@ Public Class InterimVisitAndExamTests
         Next
     End Sub
 
-    ''' <summary>Clicks the form's button that opens the lesion editor and returns the editor once shown.</summary>
-    Private Shared Function OpenLesionEditor(ByVal form As Form, ByVal button As String) As frmLesionInput
-        form.BeginInvoke(Sub() CType(form.Controls.Find(button, True)(0), Button).PerformClick())
-        Dim deadline As Date = Now.AddSeconds(30)
-        While Now < deadline
-            Dim editor = mdlMain.Forms.Values.OfType(Of frmLesionInput).FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.Visible)
-            If editor IsNot Nothing Then Return editor
-            Threading.Thread.Sleep(50)
-        End While
-        Throw New TimeoutException("no lesion editor")
-    End Function
-
     <Fact>
     Public Sub IvataKeepsTheCytologyOfItsManagementPlan()
         Dim form As Form = run.NewDocument("ASFORMIVATA")
         Dim key As String = CObj(form).Key
-        Dim editor = OpenLesionEditor(form, "btnManagementPlan")
-        AddIn.OnForm(editor, Sub()
-                                 CType(editor.Controls.Find("cbcrlsil", True)(0), CheckBox).Checked = True
-                                 editor.btnOKTop.PerformClick()
-                             End Sub)
-        WaitChartTaken(form, editor)
-        AddIn.OnForm(form, Sub() CType(form.Controls.Find("btnOKTop", False)(0), Button).PerformClick())
+        AddIn.InDialog(Of frmLesionInput)(form, "btnManagementPlan", Sub(editor) CType(editor.Controls.Find("cbcrlsil", True)(0), CheckBox).Checked = True, "btnOKTop")
+        AddIn.Press(form, "btnOKTop")
         AddIn.WaitClosed(form)
         Assert.True(CBool(run.Value("select cbcrlsil from AllAnnotations where doc_id=?", key)))
 
         form = run.OpenDocument(key)
-        editor = OpenLesionEditor(form, "btnLesions")
-        AddIn.OnForm(editor, Sub()
-                                 Assert.True(CType(editor.Controls.Find("cbcrlsil", True)(0), CheckBox).Checked)
-                                 editor.btnCancelTop.PerformClick()
-                             End Sub)
+        AddIn.InDialog(Of frmLesionInput)(form, "btnLesions", Sub(editor) Assert.True(CType(editor.Controls.Find("cbcrlsil", True)(0), CheckBox).Checked), "btnCancelTop")
         AddIn.OnForm(form, Sub() form.Close())
         AddIn.WaitClosed(form)
-    End Sub
-
-    ''' <summary>Waits until the form has taken over the lesion editor's chart (once ShowDialog has returned).</summary>
-    Private Shared Sub WaitChartTaken(ByVal form As Form, ByVal editor As frmLesionInput)
-        AddIn.WaitClosed(editor)
-        Dim chart As FieldInfo = form.GetType().GetField("SOAnnotationChartControl1", BindingFlags.Instance Or BindingFlags.NonPublic)
-        Dim deadline As Date = Now.AddSeconds(30)
-        While chart.GetValue(form) IsNot editor.SoAnnotationChartControl1 AndAlso Now < deadline
-            Threading.Thread.Sleep(50)
-        End While
     End Sub
 
     <Fact>
     Public Sub IvtftaLesionsAreSavedBesideTheDocumentAndReopen()
         Dim form As Form = run.NewDocument("ASFORMIVTFTA")
         Dim key As String = CObj(form).Key
-        Dim editor = OpenLesionEditor(form, "btnLesions")
-        AddIn.OnForm(editor, Sub()
-                                 editor.SoAnnotationChartControl1.setSerializedAnnotations("{""MarkerAnnotations"":[{""X"":40,""Y"":40,""Text"":""1"",""Tag"":""Lesion"",""MarkerAnnotation"":{""Descriptors"":{""Descriptors"":""Left Posterior, HSIL, Flat""}}}]}", False, False)
-                                 editor.btnOKTop.PerformClick()
-                             End Sub)
-        WaitChartTaken(form, editor)
-        Dim title As String = Nothing
-        WithMessageBox(Function()
-                           AddIn.OnForm(form, Sub() CType(form.Controls.Find("btnOKTop", False)(0), Button).PerformClick())
-                           Return True
-                       End Function, title)
+        AddIn.InDialog(Of frmLesionInput)(form, "btnLesions", Sub(editor) editor.SoAnnotationChartControl1.setSerializedAnnotations("{""MarkerAnnotations"":[{""X"":40,""Y"":40,""Text"":""1"",""Tag"":""Lesion"",""MarkerAnnotation"":{""Descriptors"":{""Descriptors"":""Left Posterior, HSIL, Flat""}}}]}", False, False), "btnOKTop")
+        AddIn.Answer(AddIn.OpenDialog(Of Form)(form, "btnOKTop", "Summary Image"), "No")
         AddIn.WaitClosed(form)
-        Assert.Equal("Summary Image", title)
 
         Dim file As String = CStr(run.Value("select annotation from ASFORMIVTFTA where doc_id=?", key))
         Assert.Equal("ASFORMIVTFTA_" & key & ".soa2", file)
@@ -313,12 +241,7 @@ Public Class InterimVisitAndExamTests
         Assert.Equal(1L, run.Value("select count(*) from Lesionannotations where doc_id=?", key))
 
         form = run.OpenDocument(key)
-        editor = OpenLesionEditor(form, "btnLesions")
-        AddIn.OnForm(editor, Sub()
-                                 Assert.Equal("Left Posterior, HSIL, Flat", editor.SoAnnotationChartControl1.getAnnotationList().MarkerAnnotations.Single().MarkerAnnotation.Descriptors.Descriptors)
-                                 editor.btnCancelTop.PerformClick()
-                             End Sub)
-        AddIn.WaitClosed(editor)
+        AddIn.InDialog(Of frmLesionInput)(form, "btnLesions", Sub(editor) Assert.Equal("Left Posterior, HSIL, Flat", editor.SoAnnotationChartControl1.getAnnotationList().MarkerAnnotations.Single().MarkerAnnotation.Descriptors.Descriptors), "btnCancelTop")
         AddIn.OnForm(form, Sub() form.Close())
         AddIn.WaitClosed(form)
     End Sub

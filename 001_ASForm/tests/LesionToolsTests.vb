@@ -1,8 +1,9 @@
 Imports Newtonsoft.Json
 
-' The lesion tools as the visit forms use them: frmLesionInput opened by a visit form's Lesions /
-' Management Plan button, the annotation rows AllAnnotationsDAL writes for a saved document, the
-' folder's lesion sets (frmAnnManager, Show Previous Lesions), the lesion history review, frmTest.
+' The lesion tools as the visit forms use them: frmLesionInput opened by the 6 month monitoring
+' visit's Lesions / Management Plan buttons, the annotation rows and Ann Manager document a saved visit
+' writes, the folder's lesion sets (frmAnnManager, Show Previous Lesions), the lesion history review
+' of the newest screening visit, frmTest.
 Public Class LesionToolsTests
     Implements IDisposable
 
@@ -11,87 +12,6 @@ Public Class LesionToolsTests
     Public Sub Dispose() Implements IDisposable.Dispose
         run.Dispose()
     End Sub
-
-    ''' <summary>
-    ''' What a visit form does around the lesion editor (ASForm.6MMA.vb btnLesions_Click and
-    ''' btnManagementPlan_Click): hands its annotations and cytology to frmLesionInput and, on OK,
-    ''' adopts the dialog's chart control.
-    ''' </summary>
-    Private Class VisitForm
-        Inherits Form
-        Public Key As String
-        Public SOAnnotationChartControl1 As New SOAnnotationChartControl.SOAnnotationChartControl
-
-        Public Sub Lesions()
-            Dim frmLI As New frmLesionInput
-            Dim FormKey As String = g_ManagerApplication.SystemUtility.CreateGRI
-            frmLI.Key = FormKey
-            frmLI.LaunchingDocID = Key
-            AddHandler frmLI.Closing, AddressOf mdlMain.Closing
-            With frmLI.soannOptions.Options
-                .ShowSelectTool = True
-                .ShowLesionTool = True
-                .ShowBiopsyTool = True
-                .ShowDrawTool = True
-                .ShowMarkerTool = True
-            End With
-            Forms.Add(FormKey, frmLI)
-            Dim returnInfo As String = SOAnnotationChartControl1.getSerializedAnnotations()
-            If Not String.IsNullOrEmpty(returnInfo) Then frmLI.SoAnnotationChartControl1.setSerializedAnnotations(returnInfo, False, False)
-            frmLI.SoAnnotationChartControl1.setCytologyFields(SOAnnotationChartControl1.getCytologyFields())
-            If frmLI.ShowDialog(Me) = DialogResult.OK Then
-                frmLI.SoAnnotationChartControl1.getSOAnnotationChartInstance.DeleteAllLockedAndOrangeRedAnnotations()
-                SOAnnotationChartControl1 = frmLI.SoAnnotationChartControl1
-            End If
-        End Sub
-
-        Public Sub ManagementPlan()
-            Me.Tag = New FormTag With {.gotoCytology = True}
-            Lesions()
-            Me.Tag = New FormTag With {.gotoCytology = False}
-        End Sub
-    End Class
-
-    ''' <summary>Creates a form on an STA thread of its own, runs it there and returns it once shown.</summary>
-    Private Shared Function Start(Of T As Form)(ByVal create As Func(Of T)) As T
-        Dim form As T = Nothing
-        Dim failure As Exception = Nothing
-        Dim th As New Threading.Thread(Sub()
-                                           Try
-                                               form = create()
-                                               Application.Run(form)
-                                           Catch ex As Exception
-                                               failure = ex
-                                           End Try
-                                       End Sub)
-        th.SetApartmentState(Threading.ApartmentState.STA)
-        th.IsBackground = True
-        th.Start()
-        Return WaitFor(Function()
-                           If failure IsNot Nothing Then Throw New Exception("start failed", failure)
-                           Return If(form IsNot Nothing AndAlso form.IsHandleCreated AndAlso form.Visible, form, Nothing)
-                       End Function)
-    End Function
-
-    Private Shared Function WaitFor(Of T As Class)(ByVal find As Func(Of T)) As T
-        Dim deadline As Date = Now.AddSeconds(30)
-        While Now < deadline
-            Dim found As T = find()
-            If found IsNot Nothing Then Return found
-            Threading.Thread.Sleep(50)
-        End While
-        Throw New TimeoutException("not shown")
-    End Function
-
-    Private Function OpenVisit() As VisitForm
-        Return Start(Function() New VisitForm With {.Key = run.Host.SystemUtility.CreateGRI()})
-    End Function
-
-    ''' <summary>Starts the visit form's button on its thread and returns the lesion editor it opens.</summary>
-    Private Shared Function OpenEditor(ByVal visit As VisitForm, ByVal button As Action) As frmLesionInput
-        visit.BeginInvoke(button)
-        Return WaitFor(Function() mdlMain.Forms.Values.OfType(Of frmLesionInput)().FirstOrDefault(Function(f) f.Visible))
-    End Function
 
     ''' <summary>A lesion set as the chart keeps it: lesions {id, descriptors} and biopsies {id, lesion id, histology}.</summary>
     Private Shared Function LesionSet(ByVal lesions As String(,), ByVal biopsies As String(,)) As String
@@ -116,28 +36,38 @@ Public Class LesionToolsTests
         Return JsonConvert.SerializeObject(list)
     End Function
 
-    Private Shared Function Chart(ByVal json As String) As SOAnnotationChartControl.SOAnnotationChartControl
-        Dim control As New SOAnnotationChartControl.SOAnnotationChartControl
-        control.setSerializedAnnotations(json, False, False)
-        Return control
+    Private Shared ReadOnly NoBiopsies As String(,) = New String(-1, 2) {}
+
+    Private Shared Function Chart(ByVal editor As frmLesionInput) As SOAnnotationChartControl.SOAnnotationChartControl
+        Return editor.SoAnnotationChartControl1
     End Function
 
     ''' <summary>
-    ''' A visit document saved as the visit forms save one (frmASFORM6MTA.4.vb): the host document,
-    ''' its row, the annotations in their file (SaveAnnotationsToFile) and AllAnnotationsDAL.AddDoc.
+    ''' A new visit (6 month monitoring) whose lesion editor is given the annotations on the diagram
+    ''' (Right Lateral unless said) and what more does; saved by OK, its Summary Image declined.
     ''' </summary>
-    Private Function SaveVisit(ByVal control As SOAnnotationChartControl.SOAnnotationChartControl, Optional ByVal key As String = Nothing) As String
-        If key Is Nothing Then
-            key = run.Host.SystemUtility.CreateGRI()
-            run.Folder.documents.Add(key, "ASFORM", "", "HRA Exam Form").Flush()
-            run.Value("insert into ASFORM (fld_id, doc_id, createdttm, idiagram) values ('F1', ?, ?, 2)", key, Now.ToString("yyyy-MM-dd HH:mm:ss"))
-        End If
-        Dim rs As New ADODB.Recordset
-        rs.Open("select * from ASFORM where doc_id=[" & key & "]", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
-        SaveAnnotationsToFile(rs, control.getSerializedAnnotations(), "ASFORM", key, "annotation")
-        AllAnnotationsDAL.AddDoc(key, "ASFORM", control, True)
+    Private Function SaveVisit(ByVal annotations As String, Optional ByVal more As Action(Of frmLesionInput) = Nothing, Optional ByVal doctype As String = "ASFORM6MMA", Optional ByVal lesions As String = "btnLesions") As String
+        Dim visit As Form = run.NewDocument(doctype)
+        Dim key As String = CObj(visit).Key
+        AddIn.InDialog(Of frmLesionInput)(visit, lesions, Sub(editor)
+                                                              AddIn.Descendants(Chart(editor)).OfType(Of ComboBox)().Single().SelectedIndex = 2
+                                                              Chart(editor).setSerializedAnnotations(annotations, False, False)
+                                                              If more IsNot Nothing Then more(editor)
+                                                          End Sub, "btnOKTop")
+        Save(visit)
         Return key
     End Function
+
+    ''' <summary>Presses the visit's OK, declines the Summary Image and waits until the visit is closed.</summary>
+    Private Shared Sub Save(ByVal visit As Form)
+        AddIn.Answer(AddIn.OpenDialog(Of Form)(visit, "btnOKTop", "Summary Image"), "No")
+        AddIn.WaitClosed(visit)
+    End Sub
+
+    Private Shared Sub CloseVisit(ByVal visit As Form)
+        AddIn.Press(visit, "btnCancelTop")
+        AddIn.WaitClosed(visit)
+    End Sub
 
     ''' <summary>Sets the date a lesion set was saved, written as AllAnnotationsDAL writes it.</summary>
     Private Shared Sub SetSaved(ByVal key As String, ByVal saved As Date)
@@ -148,7 +78,7 @@ Public Class LesionToolsTests
     End Sub
 
     Private Shared Function SelectedTab(ByVal editor As frmLesionInput) As Integer
-        Return editor.SoAnnotationChartControl1.Controls.OfType(Of TabControl)().First().SelectedIndex
+        Return Chart(editor).Controls.OfType(Of TabControl)().First().SelectedIndex
     End Function
 
     Private Shared Function Box(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
@@ -157,63 +87,52 @@ Public Class LesionToolsTests
 
     <Fact>
     Public Sub LesionsOkHandsTheEditsBackAndCancelDiscardsThem()
-        Dim visit As VisitForm = OpenVisit()
-        Dim original = visit.SOAnnotationChartControl1
-        Dim lesion As String = LesionSet({{"1", "Left Posterior, SCJ, HSIL"}}, New String(-1, 2) {})
+        Dim visit As Form = run.NewDocument("ASFORM6MMA")
+        Dim lesion As String = LesionSet({{"1", "Left Posterior, SCJ, HSIL"}}, NoBiopsies)
+        Dim edit = Sub(editor As frmLesionInput)
+                       Chart(editor).setSerializedAnnotations(lesion, False, False)
+                       Box(Of CheckBox)(Chart(editor), "cbcrlsil").Checked = True
+                   End Sub
 
-        Dim editor As frmLesionInput = OpenEditor(visit, AddressOf visit.Lesions)
-        AddIn.OnForm(editor, Sub()
-                                 Assert.Equal(0, SelectedTab(editor))
-                                 editor.SoAnnotationChartControl1.setSerializedAnnotations(lesion, False, False)
-                                 Box(Of CheckBox)(editor.SoAnnotationChartControl1, "cbcrlsil").Checked = True
-                                 editor.btnCancelTop.PerformClick()
-                             End Sub)
-        AddIn.WaitClosed(editor)
-        AddIn.OnForm(visit, Sub()
-                                Assert.Same(original, visit.SOAnnotationChartControl1)
-                                Assert.Equal("", visit.SOAnnotationChartControl1.getSerializedAnnotations())
-                                Assert.False(visit.SOAnnotationChartControl1.getCytologyFields().cbcrlsil)
-                            End Sub)
-
-        editor = OpenEditor(visit, AddressOf visit.Lesions)
-        AddIn.OnForm(editor, Sub()
-                                 editor.SoAnnotationChartControl1.setSerializedAnnotations(lesion, False, False)
-                                 Box(Of CheckBox)(editor.SoAnnotationChartControl1, "cbcrlsil").Checked = True
-                                 editor.btnOKTop.PerformClick()
-                             End Sub)
-        AddIn.WaitClosed(editor)
-        AddIn.OnForm(visit, Sub()
-                                Dim list = visit.SOAnnotationChartControl1.getAnnotationList()
-                                Assert.Equal("1", list.MarkerAnnotations.Single().Text)
-                                Assert.Equal("Left Posterior, SCJ, HSIL", list.MarkerAnnotations.Single().MarkerAnnotation.Descriptors.Descriptors)
-                                Assert.True(visit.SOAnnotationChartControl1.getCytologyFields().cbcrlsil)
-                                visit.Close()
-                            End Sub)
+        AddIn.InDialog(Of frmLesionInput)(visit, "btnLesions", Sub(editor)
+                                                                   Assert.Equal(0, SelectedTab(editor))
+                                                                   edit(editor)
+                                                               End Sub, "btnCancelTop")
+        ' The next editor starts from what the visit holds: nothing after Cancel, the edits after OK.
+        AddIn.InDialog(Of frmLesionInput)(visit, "btnLesions", Sub(editor)
+                                                                   Assert.Equal("", Chart(editor).getSerializedAnnotations())
+                                                                   Assert.False(Chart(editor).getCytologyFields().cbcrlsil)
+                                                                   edit(editor)
+                                                               End Sub, "btnOKTop")
+        AddIn.InDialog(Of frmLesionInput)(visit, "btnLesions", Sub(editor)
+                                                                   Dim list = Chart(editor).getAnnotationList()
+                                                                   Assert.Equal("1", list.MarkerAnnotations.Single().Text)
+                                                                   Assert.Equal("Left Posterior, SCJ, HSIL", list.MarkerAnnotations.Single().MarkerAnnotation.Descriptors.Descriptors)
+                                                                   Assert.True(Chart(editor).getCytologyFields().cbcrlsil)
+                                                               End Sub, "btnCancelTop")
+        CloseVisit(visit)
     End Sub
 
     <Fact>
     Public Sub ManagementPlanOpensTheEditorOnTheCytologyTab()
-        Dim visit As VisitForm = OpenVisit()
-        Dim editor As frmLesionInput = OpenEditor(visit, AddressOf visit.ManagementPlan)
-        AddIn.OnForm(editor, Sub()
-                                 Assert.Equal(1, SelectedTab(editor))
-                                 editor.btnCancelTop.PerformClick()
-                             End Sub)
-        AddIn.WaitClosed(editor)
-        AddIn.OnForm(visit, Sub() visit.Close())
+        Dim visit As Form = run.NewDocument("ASFORM6MMA")
+        AddIn.InDialog(Of frmLesionInput)(visit, "btnManagementPlan", Sub(editor) Assert.Equal(1, SelectedTab(editor)), "btnCancelTop")
+        CloseVisit(visit)
     End Sub
 
     <Fact>
     Public Sub SavedDocumentWritesItsAnnotationRowsOnceAndOneAnnManagerDocument()
-        Dim control = Chart(LesionSet({{"1", "Left Posterior, SCJ, HSIL, Raised"}}, {{"X1", "1", "HSIL (AIN 2 P16+; AIN 2/3; AIN 3)"}}))
-        Box(Of CheckBox)(control, "cbmpr6mhra").Checked = True
-        Box(Of TextBox)(control, "txtmpcom").Text = "see in 6 months"
-        Dim key As String = SaveVisit(control)
-        SaveVisit(control, key)
+        Dim key As String = SaveVisit(LesionSet({{"1", "Left Posterior, SCJ, HSIL, Raised"}}, {{"X1", "1", "HSIL (AIN 2 P16+; AIN 2/3; AIN 3)"}}),
+                                      Sub(editor)
+                                          Box(Of CheckBox)(Chart(editor), "cbmpr6mhra").Checked = True
+                                          Box(Of TextBox)(Chart(editor), "txtmpcom").Text = "see in 6 months"
+                                      End Sub)
+        ' Saved again: reopened and OK.
+        Save(run.OpenDocument(key))
 
         Assert.Equal(1L, run.Value("select count(*) from xdoc where doctype='ANNMANAGER' and descript='Ann Manager' and fld_id='F1'"))
         Assert.Equal(1L, run.Value("select count(*) from AllAnnotations where doc_id=?", key))
-        Assert.Equal("ASFORM", run.Value("select doctype from AllAnnotations where doc_id=? and fld_id='F1'", key))
+        Assert.Equal("ASFORM6MMA", run.Value("select doctype from AllAnnotations where doc_id=? and fld_id='F1'", key))
         Assert.True(CBool(run.Value("select cbmpr6mhra from AllAnnotations where doc_id=?", key)))
         Assert.Equal("see in 6 months", run.Value("select txtmpcom from AllAnnotations where doc_id=?", key))
         For Each table In {"Lesionannotations", "Lesionannotationspvs", "Biopsyannotations", "Biopsyannotationspvs"}
@@ -227,18 +146,18 @@ Public Class LesionToolsTests
 
     <Fact>
     Public Sub LesionSetsListNewestFirstAndAnnManagerLoadsTheChosenOne()
-        Dim older As String = SaveVisit(Chart(LesionSet({{"1", "Anterior"}}, New String(-1, 2) {})))
-        Dim newest As String = SaveVisit(Chart(LesionSet({{"1", "Posterior"}, {"2", "Verge"}}, New String(-1, 2) {})))
-        Dim oldest As String = SaveVisit(Chart(LesionSet({{"1", "Right Lateral"}}, New String(-1, 2) {})))
+        Dim older As String = SaveVisit(LesionSet({{"1", "Anterior"}}, NoBiopsies))
+        Dim newest As String = SaveVisit(LesionSet({{"1", "Posterior"}, {"2", "Verge"}}, NoBiopsies))
+        Dim oldest As String = SaveVisit(LesionSet({{"1", "Right Lateral"}}, NoBiopsies))
         SetSaved(older, New Date(2023, 12, 5, 9, 0, 0))
         SetSaved(newest, New Date(2024, 1, 10, 9, 0, 0))
         SetSaved(oldest, New Date(2023, 11, 30, 9, 0, 0))
 
         Dim sets = AllAnnotationsDAL.getAllLesionSets()
         Assert.Equal({newest, older, oldest}, sets.Select(Function(s) s.values.doc_id))
-        Assert.Equal(New Date(2024, 1, 10).ToString(shortDateFormat) & " - ASFORM", sets(0).display)
+        Assert.Equal(New Date(2024, 1, 10).ToString(shortDateFormat) & " - ASFORM6MMA", sets(0).display)
 
-        Dim manager As frmAnnManager = Start(Function() New frmAnnManager)
+        Dim manager As frmAnnManager = run.Show(Function() New frmAnnManager)
         AddIn.OnForm(manager, Sub()
                                   Assert.Equal(sets.Select(Function(s) s.display), manager.ListBox1.Items.Cast(Of String)())
                                   manager.ListBox1.SelectedIndex = 0
@@ -246,61 +165,59 @@ Public Class LesionToolsTests
                                   Assert.Equal(2, manager.SoAnnotationChartControl1.getDiagramIndex())
                                   manager.Close()
                               End Sub)
+        AddIn.WaitClosed(manager)
     End Sub
 
     <Fact>
     Public Sub ShowPreviousLesionsOverlaysTheSetBeforeTheLaunchingVisitAndHideRemovesIt()
-        Dim first As String = SaveVisit(Chart(LesionSet({{"1", "Anterior"}}, New String(-1, 2) {})))
-        Dim second As String = SaveVisit(Chart(LesionSet({{"1", "Posterior"}, {"2", "Verge"}}, New String(-1, 2) {})))
+        Dim first As String = SaveVisit(LesionSet({{"1", "Anterior"}}, NoBiopsies))
+        Dim second As String = SaveVisit(LesionSet({{"1", "Posterior"}, {"2", "Verge"}}, NoBiopsies))
         SetSaved(first, New Date(2023, 12, 5, 9, 0, 0))
         SetSaved(second, New Date(2024, 1, 10, 9, 0, 0))
-        Dim visit As VisitForm = OpenVisit()
-        Dim button As Button = Nothing
 
-        ' A new visit is laid over the newest set; an edit of the newest over the one before it.
-        For Each launch In {New With {.Doc = visit.Key, .Shown = "Posterior"}, New With {.Doc = second, .Shown = "Anterior"}}
-            visit.Key = launch.Doc
-            Dim editor As frmLesionInput = OpenEditor(visit, AddressOf visit.Lesions)
-            AddIn.OnForm(editor, Sub()
-                                     button = editor.btnShowPreviousLesions
-                                     button.PerformClick()
-                                     Assert.Equal("Hide Previous Lesions", button.Text)
-                                     Dim list = editor.SoAnnotationChartControl1.getAnnotationList()
-                                     Dim shown = list.MarkerAnnotations.Single(Function(m) m.Text = "1")
-                                     Assert.Equal(launch.Shown, shown.MarkerAnnotation.Descriptors.Descriptors)
-                                     Assert.True(shown.Locked)
-                                     Assert.Equal("OrangeRed", shown.Color)
-                                     Assert.Equal("Exam Position: Right Lateral", list.CalloutAnnotations.Single().Text)
-                                     button.PerformClick()
-                                     Assert.Equal("Show Previous Lesions", button.Text)
-                                     Assert.Equal("", editor.SoAnnotationChartControl1.getSerializedAnnotations())
-                                     editor.btnCancelTop.PerformClick()
-                                 End Sub)
-            AddIn.WaitClosed(editor)
+        ' A new visit is laid over the newest set; the newest, reopened, over the one before it.
+        For Each launch In {New With {.Doc = "", .Shown = "Posterior"}, New With {.Doc = second, .Shown = "Anterior"}}
+            Dim visit As Form = If(launch.Doc = "", run.NewDocument("ASFORM6MMA"), run.OpenDocument(launch.Doc))
+            AddIn.InDialog(Of frmLesionInput)(visit, "btnLesions",
+                Sub(editor)
+                    Dim own As String = Chart(editor).getSerializedAnnotations()
+                    Dim button As Button = editor.btnShowPreviousLesions
+                    button.PerformClick()
+                    Assert.Equal("Hide Previous Lesions", button.Text)
+                    Dim list = Chart(editor).getAnnotationList()
+                    Dim shown = list.MarkerAnnotations.Single(Function(m) m.Text = "1" AndAlso m.Locked)
+                    Assert.Equal(launch.Shown, shown.MarkerAnnotation.Descriptors.Descriptors)
+                    Assert.Equal("OrangeRed", shown.Color)
+                    Assert.Equal("Exam Position: Right Lateral", list.CalloutAnnotations.Single().Text)
+                    button.PerformClick()
+                    Assert.Equal("Show Previous Lesions", button.Text)
+                    Assert.Equal(own, Chart(editor).getSerializedAnnotations())
+                End Sub, "btnCancelTop")
+            CloseVisit(visit)
         Next
 
         ' Launched from the oldest set there is nothing before it.
-        visit.Key = first
-        Dim last As frmLesionInput = OpenEditor(visit, AddressOf visit.Lesions)
-        AddIn.OnForm(last, Sub()
-                               last.btnShowPreviousLesions.PerformClick()
-                               Assert.Equal("Show Previous Lesions", last.btnShowPreviousLesions.Text)
-                               Assert.Equal("", last.SoAnnotationChartControl1.getSerializedAnnotations())
-                               last.btnCancelTop.PerformClick()
-                           End Sub)
-        AddIn.WaitClosed(last)
-        AddIn.OnForm(visit, Sub() visit.Close())
+        Dim oldest As Form = run.OpenDocument(first)
+        AddIn.InDialog(Of frmLesionInput)(oldest, "btnLesions",
+            Sub(editor)
+                Dim own As String = Chart(editor).getSerializedAnnotations()
+                editor.btnShowPreviousLesions.PerformClick()
+                Assert.Equal("Show Previous Lesions", editor.btnShowPreviousLesions.Text)
+                Assert.Equal(own, Chart(editor).getSerializedAnnotations())
+            End Sub, "btnCancelTop")
+        CloseVisit(oldest)
     End Sub
 
     <Fact>
     Public Sub HistoryReviewWalksTheStoredLesionsWithOneYesAndOneNo()
-        SaveVisit(Chart(LesionSet({{"1", "Left Posterior, SCJ, HSIL"}, {"2", "Anterior, Verge, LSIL"}}, {{"X1", "1", "Benign"}})))
-        Dim review As frmReviewLesionHistory = Start(Function()
-                                                         Dim f As New frmReviewLesionHistory
-                                                         Assert.True(f.buildLesionHistoryChart(run.Host.SystemUtility.CreateGRI()))
-                                                         f.setCurrentLesionList(New SOAnnotationChart.AnnotationList)
-                                                         Return f
-                                                     End Function)
+        SaveVisit(LesionSet({{"1", "Left Posterior, SCJ, HSIL"}, {"2", "Anterior, Verge, LSIL"}}, {{"X1", "1", "Benign"}}), doctype:="ASFORM", lesions:="Button1")
+        ' Started as a form of the larger program starts it (see the lesion history example).
+        Dim review As frmReviewLesionHistory = run.Show(Function()
+                                                            Dim f As New frmReviewLesionHistory
+                                                            Assert.True(f.buildLesionHistoryChart(run.Host.SystemUtility.CreateGRI()))
+                                                            f.setCurrentLesionList(New SOAnnotationChart.AnnotationList)
+                                                            Return f
+                                                        End Function)
         Dim draw As frmReviewLesionDraw = Nothing
         AddIn.OnForm(review, Sub()
                                  Assert.Equal("1", Box(Of TextBox)(review, "txtLesionID").Text)
@@ -318,7 +235,7 @@ Public Class LesionToolsTests
                                  Assert.Equal("2", Box(Of TextBox)(review, "txtLesionID").Text)
                                  Box(Of RadioButton)(review, "rbLesionPresentNo").Checked = True
                              End Sub)
-        WaitFor(Function() If(review.IsDisposed, review, Nothing))
+        AddIn.WaitClosed(review)
         Assert.Equal("1", review.currentLesionList.MarkerAnnotations.Single().Text)
         Assert.Equal("Left Posterior, SCJ, LSIL", review.currentLesionList.MarkerAnnotations.Single().MarkerAnnotation.Descriptors.Descriptors)
         Assert.Equal("X2", review.currentLesionList.BiopsyAnnotations.Single().Text)
@@ -326,10 +243,11 @@ Public Class LesionToolsTests
 
     <Fact>
     Public Sub TestFormOpensWithTheChart()
-        Dim form As frmTest = Start(Function() New frmTest)
+        Dim form As frmTest = run.Show(Function() New frmTest)
         AddIn.OnForm(form, Sub()
                                Assert.True(form.SoAnnotationChartControl1.Visible)
                                form.Close()
                            End Sub)
+        AddIn.WaitClosed(form)
     End Sub
 End Class

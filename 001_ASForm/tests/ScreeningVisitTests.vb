@@ -9,10 +9,6 @@ Public Class ScreeningVisitTests
         run.Dispose()
     End Sub
 
-    Private Shared Sub PressKey(ByVal box As TextBox)
-        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.X)})
-    End Sub
-
     <Fact>
     Public Sub ScreeningVisitIsSavedAndReopensWithItsValues()
         Dim form As frmASFORM = run.NewDocument("ASFORM")
@@ -137,38 +133,28 @@ Public Class ScreeningVisitTests
 
     <Fact>
     Public Sub VisitNumberCheckRejectsANonNumber()
-        Dim exam As frmASFORM = run.Open(Sub() mdlMain.AddDocument("ASFORM", "Exam", run.Folder))
-        Dim randomization As frmASFORM1 = run.NewDocument("ASFORM1")
-        For Each box In {exam.txtVisitNumber, randomization.txtVisitNumber}
-            AddIn.OnForm(box.FindForm(), Sub()
-                                             box.Text = "12"
-                                             PressKey(box)
-                                             Assert.Equal("12", box.Text)
-                                             box.Text = "1a"
-                                             PressKey(box)
-                                             Assert.Equal("", box.Text)
-                                         End Sub)
+        For Each start As Func(Of Form) In {Function() run.Open(Sub() mdlMain.AddDocument("ASFORM", "Exam", run.Folder)), Function() run.NewDocument("ASFORM1")}
+            Dim form As Form = start()
+            Dim box As TextBox = form.Controls.Find("txtVisitNumber", True).Single()
+            AddIn.OnForm(form, Sub()
+                                   box.Text = "12"
+                                   AddIn.KeyUp(box, Keys.X)
+                                   Assert.Equal("12", box.Text)
+                                   box.Text = "1a"
+                                   AddIn.KeyUp(box, Keys.X)
+                                   Assert.Equal("", box.Text)
+                               End Sub)
+            AddIn.Press(form, "btnCancelTop")
+            AddIn.WaitClosed(form)
         Next
-        AddIn.OnForm(exam, Sub() exam.btnCancelTop.PerformClick())
-        AddIn.OnForm(randomization, Sub() randomization.btnCancelTop.PerformClick())
-        AddIn.WaitClosed(exam)
-        AddIn.WaitClosed(randomization)
     End Sub
 
     <Fact>
     Public Sub RandomizationLesionsOpensTheLesionEditor()
         Dim form As frmASFORM1 = run.NewDocument("ASFORM1")
-        form.BeginInvoke(Sub() form.Button1.PerformClick())
-        Dim editor As frmLesionInput = Nothing
-        Dim deadline As Date = Now.AddSeconds(30)
-        While editor Is Nothing AndAlso Now < deadline
-            editor = mdlMain.Forms.Values.OfType(Of frmLesionInput)().FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.Visible)
-            Threading.Thread.Sleep(50)
-        End While
-        Assert.NotNull(editor)
+        Dim editor As frmLesionInput = AddIn.OpenDialog(Of frmLesionInput)(form, "Button1")
         Assert.Equal(form.Key, editor.LaunchingDocID)
-        editor.Invoke(Sub() editor.btnCancelTop.PerformClick())
-        AddIn.WaitClosed(editor)
+        AddIn.Answer(editor, "btnCancelTop")
         AddIn.OnForm(form, Sub() form.btnCancelTop.PerformClick())
         AddIn.WaitClosed(form)
     End Sub

@@ -15,28 +15,6 @@ Public Class SixMonthVisitTests
         Return form.Controls.Find(name, True).Single()
     End Function
 
-    ''' <summary>The first visible form of type T (a modal dialog, popup or message box) once it shows.</summary>
-    Private Shared Function Shown(Of T As Form)(Optional ByVal title As String = Nothing) As T
-        Dim deadline As Date = Now.AddSeconds(30)
-        While Now < deadline
-            For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-                If TypeOf f Is T AndAlso f.Visible AndAlso f.IsHandleCreated AndAlso Not f.IsDisposed AndAlso (title Is Nothing OrElse f.Text = title) Then Return f
-            Next
-            Threading.Thread.Sleep(50)
-        End While
-        Throw New TimeoutException(If(title, GetType(T).Name) & " did not show")
-    End Function
-
-    ''' <summary>Clicks the button of a shown form that has this caption (without its access key).</summary>
-    Private Shared Sub Press(ByVal form As Form, ByVal caption As String)
-        Dim button As Button = Descendants(form).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = caption)
-        form.Invoke(Sub() button.PerformClick())
-    End Sub
-
-    Private Shared Function Descendants(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Descendants(x)))
-    End Function
-
     <Theory>
     <InlineData("ASFORM6MMA", "ddlExaminer1", "rbcsbpy")>
     <InlineData("ASFORM6MTA", "ddlExaminer1", "rbpaaby")>
@@ -97,7 +75,7 @@ Public Class SixMonthVisitTests
         Dim form As frmASFORMFVMA = run.NewDocument("ASFORMFVMA")
         Dim key As String = form.Key
         AddIn.OnForm(form, Sub()
-                               Descendants(form).OfType(Of Button)().First(Function(b) b.Text = "Clear Date").PerformClick()
+                               AddIn.Descendants(form).OfType(Of Button)().First(Function(b) b.Text = "Clear Date").PerformClick()
                                form.btnOKTop.PerformClick()
                            End Sub)
         AddIn.WaitClosed(form)
@@ -131,27 +109,17 @@ Public Class SixMonthVisitTests
 
     ''' <summary>Clicks Lesions, draws a lesion (Left Posterior) in the lesion editor and keeps it with OK.</summary>
     Private Shared Sub DrawLesion(ByVal form As Form)
-        form.BeginInvoke(Sub() Ctl(form, "btnLesions").PerformClick())
-        Dim editor As frmLesionInput = Shown(Of frmLesionInput)()
+        Dim editor As frmLesionInput = AddIn.OpenDialog(Of frmLesionInput)(form, "btnLesions")
         Dim chart As SOAnnotationChart = editor.SoAnnotationChartControl1.getSOAnnotationChartInstance()
-        AddIn.OnForm(editor, Sub()
-                               chart.setCurrentAnnotationType(Nothing, SOAnnotationChart.AnnotationType.Lesion)
-                               Dim mouse As New MouseEventArgs(MouseButtons.Left, 1, chart.Width \ 3, chart.Height \ 2, 0)
-                               GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(chart, {mouse})
-                           End Sub)
-        Dim popup As Form = Shown(Of SOAnnotationChartForm.frmLesionPopup)()
-        popup.Invoke(Sub() CType(Descendants(popup).First(Function(c) c.Text = "Left Posterior"), CheckBox).Checked = True)
-        Press(popup, "OK")
-        Press(editor, "OK")
-        WaitHidden(editor)
-    End Sub
-
-    ''' <summary>Waits until a modal dialog is gone, so that what its opener does after it has run.</summary>
-    Private Shared Sub WaitHidden(ByVal dialog As Form)
-        Dim deadline As Date = Now.AddSeconds(30)
-        While dialog.Visible AndAlso Now < deadline
-            Threading.Thread.Sleep(50)
-        End While
+        Dim popup As Form = AddIn.OpenDialog(Of SOAnnotationChartForm.frmLesionPopup)(editor,
+            Sub()
+                chart.setCurrentAnnotationType(Nothing, SOAnnotationChart.AnnotationType.Lesion)
+                Dim mouse As New MouseEventArgs(MouseButtons.Left, 1, chart.Width \ 3, chart.Height \ 2, 0)
+                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(chart, {mouse})
+            End Sub)
+        AddIn.OnForm(popup, Sub() CType(AddIn.Descendants(popup).First(Function(c) c.Text = "Left Posterior"), CheckBox).Checked = True)
+        AddIn.Answer(popup, "OK")
+        AddIn.Answer(editor, "OK")
     End Sub
 
     <Theory>
@@ -162,8 +130,7 @@ Public Class SixMonthVisitTests
         Dim form As Form = run.NewDocument(doctype)
         Dim key As String = CObj(form).Key
         DrawLesion(form)
-        form.BeginInvoke(Sub() Ctl(form, "btnOKTop").PerformClick())
-        Press(Shown(Of Form)("Summary Image"), "Yes")
+        AddIn.Answer(AddIn.OpenDialog(Of Form)(form, "btnOKTop", "Summary Image"), "Yes")
         AddIn.WaitClosed(form)
 
         Dim file As String = run.Value("select annotation from " & doctype & " where doc_id=?", key)
@@ -174,11 +141,7 @@ Public Class SixMonthVisitTests
         Assert.Equal(doctype & " Doc ID: " & key, run.Value("select source from xdoc where doctype='IMAGE'"))
 
         form = run.OpenDocument(key)
-        form.BeginInvoke(Sub() Ctl(form, "btnLesions").PerformClick())
-        Dim editor As frmLesionInput = Shown(Of frmLesionInput)()
-        AddIn.OnForm(editor, Sub() Assert.Single(editor.SoAnnotationChartControl1.getAnnotationList().MarkerAnnotations))
-        Press(editor, "Cancel")
-        WaitHidden(editor)
+        AddIn.InDialog(Of frmLesionInput)(form, "btnLesions", Sub(editor) Assert.Single(editor.SoAnnotationChartControl1.getAnnotationList().MarkerAnnotations), "Cancel")
         AddIn.OnForm(form, Sub() Ctl(form, "btnCancelTop").PerformClick())
         AddIn.WaitClosed(form)
     End Sub
