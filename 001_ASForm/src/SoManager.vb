@@ -248,7 +248,7 @@ Public Class SoManager
             MsgBox("This add-in must be registered. Please contact Northwind Imaging, inc.", MsgBoxStyle.Exclamation, docType)
             If Forms.Count > 0 Then
 
-                For Each entry In Forms
+                For Each entry In Forms.Values
                     entry.Quit = True
                 Next
 

@@ -49,6 +49,9 @@ Partial Class frmASFORMCHSE
         Me.rbcssfy = New System.Windows.Forms.RadioButton()
         Me.rbcshsiln = New System.Windows.Forms.RadioButton()
         Me.rbcshsily = New System.Windows.Forms.RadioButton()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.Panel3 = New System.Windows.Forms.Panel()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.txtcscom = New System.Windows.Forms.RichTextBox()
         Me.Label3 = New System.Windows.Forms.Label()
@@ -257,12 +260,9 @@ Partial Class frmASFORMCHSE
         '
         'GroupBox17
         '
-        Me.GroupBox17.Controls.Add(Me.rbcstg50)
-        Me.GroupBox17.Controls.Add(Me.rbcstl50)
-        Me.GroupBox17.Controls.Add(Me.rbcssfn)
-        Me.GroupBox17.Controls.Add(Me.rbcssfy)
-        Me.GroupBox17.Controls.Add(Me.rbcshsiln)
-        Me.GroupBox17.Controls.Add(Me.rbcshsily)
+        Me.GroupBox17.Controls.Add(Me.Panel3)
+        Me.GroupBox17.Controls.Add(Me.Panel2)
+        Me.GroupBox17.Controls.Add(Me.Panel1)
         Me.GroupBox17.Controls.Add(Me.GroupBox3)
         Me.GroupBox17.Controls.Add(Me.Label3)
         Me.GroupBox17.Controls.Add(Me.Label2)
@@ -274,10 +274,37 @@ Partial Class frmASFORMCHSE
         Me.GroupBox17.TabIndex = 31
         Me.GroupBox17.TabStop = False
         '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.rbcshsiln)
+        Me.Panel1.Controls.Add(Me.rbcshsily)
+        Me.Panel1.Location = New System.Drawing.Point(380, 26)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(170, 19)
+        Me.Panel1.TabIndex = 30
+        '
+        'Panel2
+        '
+        Me.Panel2.Controls.Add(Me.rbcssfn)
+        Me.Panel2.Controls.Add(Me.rbcssfy)
+        Me.Panel2.Location = New System.Drawing.Point(380, 74)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(170, 19)
+        Me.Panel2.TabIndex = 32
+        '
+        'Panel3
+        '
+        Me.Panel3.Controls.Add(Me.rbcstg50)
+        Me.Panel3.Controls.Add(Me.rbcstl50)
+        Me.Panel3.Location = New System.Drawing.Point(380, 116)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(170, 19)
+        Me.Panel3.TabIndex = 34
+        '
         'rbcstg50
         '
         Me.rbcstg50.AutoSize = True
-        Me.rbcstg50.Location = New System.Drawing.Point(482, 117)
+        Me.rbcstg50.Location = New System.Drawing.Point(102, 1)
         Me.rbcstg50.Name = "rbcstg50"
         Me.rbcstg50.Size = New System.Drawing.Size(51, 17)
         Me.rbcstg50.TabIndex = 35
@@ -288,7 +315,7 @@ Partial Class frmASFORMCHSE
         'rbcstl50
         '
         Me.rbcstl50.AutoSize = True
-        Me.rbcstl50.Location = New System.Drawing.Point(386, 117)
+        Me.rbcstl50.Location = New System.Drawing.Point(6, 1)
         Me.rbcstl50.Name = "rbcstl50"
         Me.rbcstl50.Size = New System.Drawing.Size(57, 17)
         Me.rbcstl50.TabIndex = 34
@@ -299,7 +326,7 @@ Partial Class frmASFORMCHSE
         'rbcssfn
         '
         Me.rbcssfn.AutoSize = True
-        Me.rbcssfn.Location = New System.Drawing.Point(482, 75)
+        Me.rbcssfn.Location = New System.Drawing.Point(102, 1)
         Me.rbcssfn.Name = "rbcssfn"
         Me.rbcssfn.Size = New System.Drawing.Size(39, 17)
         Me.rbcssfn.TabIndex = 33
@@ -310,7 +337,7 @@ Partial Class frmASFORMCHSE
         'rbcssfy
         '
         Me.rbcssfy.AutoSize = True
-        Me.rbcssfy.Location = New System.Drawing.Point(386, 75)
+        Me.rbcssfy.Location = New System.Drawing.Point(6, 1)
         Me.rbcssfy.Name = "rbcssfy"
         Me.rbcssfy.Size = New System.Drawing.Size(43, 17)
         Me.rbcssfy.TabIndex = 32
@@ -321,7 +348,7 @@ Partial Class frmASFORMCHSE
         'rbcshsiln
         '
         Me.rbcshsiln.AutoSize = True
-        Me.rbcshsiln.Location = New System.Drawing.Point(482, 27)
+        Me.rbcshsiln.Location = New System.Drawing.Point(102, 1)
         Me.rbcshsiln.Name = "rbcshsiln"
         Me.rbcshsiln.Size = New System.Drawing.Size(39, 17)
         Me.rbcshsiln.TabIndex = 31
@@ -332,7 +359,7 @@ Partial Class frmASFORMCHSE
         'rbcshsily
         '
         Me.rbcshsily.AutoSize = True
-        Me.rbcshsily.Location = New System.Drawing.Point(386, 27)
+        Me.rbcshsily.Location = New System.Drawing.Point(6, 1)
         Me.rbcshsily.Name = "rbcshsily"
         Me.rbcshsily.Size = New System.Drawing.Size(43, 17)
         Me.rbcshsily.TabIndex = 30
@@ -728,6 +755,9 @@ Partial Class frmASFORMCHSE
     Friend WithEvents rbcssfy As System.Windows.Forms.RadioButton
     Friend WithEvents rbcstg50 As System.Windows.Forms.RadioButton
     Friend WithEvents rbcstl50 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox

@@ -207,6 +207,8 @@ Public Class frmReviewLesionHistory
         setDiagramsOnChartControl(theDiagram)
 
         annList = JsonConvert.DeserializeObject(Of AnnotationList)(jsonBuilder)
+        ' A document saved without annotations has no lesions to review.
+        If annList Is Nothing Then Return False
 
         Return drawAnnotation(_currentAnnIndex)
 

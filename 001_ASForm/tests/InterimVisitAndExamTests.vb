@@ -152,6 +152,18 @@ Public Class InterimVisitAndExamTests
     End Sub
 
     <Fact>
+    Public Sub PeSavesNoPregnancyTestTimeOnceTheTestIsAnsweredNo()
+        Dim key As String = SaveNew(Of frmASFORMPE)("ASFORMPE",
+            Sub(f)
+                f.rbpregy.Checked = True
+                f.pregtmperf.Checked = True
+                f.pregtmperf.Value = New Date(2024, 3, 5, 8, 45, 0)
+                f.rbpregn.Checked = True
+            End Sub)
+        Assert.Equal(1L, run.Value("select pregtmperf = '' from ASFORMPE where doc_id=?", key))
+    End Sub
+
+    <Fact>
     Public Sub CancelSavesNothing()
         For Each doctype In {"ASFORMIVATA", "ASFORMIVTFTA", "ASFORMPE"}
             Dim form As Form = run.NewDocument(doctype)

@@ -242,6 +242,16 @@ Public Class LesionToolsTests
     End Sub
 
     <Fact>
+    Public Sub HistoryReviewOfAVisitSavedWithoutLesionsHasNothingToReview()
+        Dim visit As Form = run.NewDocument("ASFORM")
+        AddIn.Press(visit, "btnOKTop")
+        AddIn.WaitClosed(visit)
+        Using review As New frmReviewLesionHistory
+            Assert.False(review.buildLesionHistoryChart(""))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TestFormOpensWithTheChart()
         Dim form As frmTest = run.Show(Function() New frmTest)
         AddIn.OnForm(form, Sub()

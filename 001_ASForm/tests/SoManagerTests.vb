@@ -29,6 +29,15 @@ Public Class SoManagerTests
         Assert.Empty(mdlMain.Forms)
     End Sub
 
+    <Fact>
+    Public Sub RefusedNewDocFlagsTheOpenFormsToQuit()
+        Dim form As frmASFORMCHRR = run.NewDocument("ASFORMCHRR")
+        Dim title As String = Nothing
+        Assert.False(WithMessageBox(Function() run.Manager.NewDoc("ASFORMCHSE", run.Folder, ""), title))
+        Assert.Equal("ASFORMCHSE", title)
+        Assert.True(form.Quit)
+    End Sub
+
     Private Function SaveNewChrr() As String
         Dim form As frmASFORMCHRR = run.NewDocument("ASFORMCHRR")
         Dim key As String = form.Key
@@ -58,11 +67,13 @@ Public Class SoManagerTests
     End Sub
 
     <Fact>
-    Public Sub ChseDocumentIsSavedWithItsChangeDateAndReopens()
+    Public Sub ChseDocumentIsSavedWithItsChangeDateAndReopensWithAnAnswerForEachQuestion()
         Dim form As frmASFORMCHSE = run.NewDocument("ASFORMCHSE")
         Dim key As String = form.Key
         AddIn.OnForm(form, Sub()
                                form.rbcshsily.Checked = True
+                               form.rbcssfn.Checked = True
+                               form.rbcstg50.Checked = True
                                form.txtmpcom.Text = "refer for ablation"
                                form.btnOK.PerformClick()
                            End Sub)
@@ -71,7 +82,7 @@ Public Class SoManagerTests
 
         form = run.OpenDocument(key)
         AddIn.OnForm(form, Sub()
-                               Assert.True(form.rbcshsily.Checked)
+                               Assert.True(form.rbcshsily.Checked AndAlso form.rbcssfn.Checked AndAlso form.rbcstg50.Checked)
                                Assert.Equal("refer for ablation", form.txtmpcom.Text)
                                form.btnCancel.PerformClick()
                            End Sub)

@@ -87,7 +87,7 @@ public class RBController
 
     /// <summary>
     /// Blanks every disabled input among the controls and those inside them, so a form saves no
-    /// value the user could not change: unticks, empties texts and lists, unchecks date pickers.
+    /// value the user could not change: unticks, empties texts and lists, blanks date pickers as Clear Date does.
     /// </summary>
     public static void clearDisabledFields(Control.ControlCollection controls)
     {
@@ -99,7 +99,7 @@ public class RBController
                 else if (c is RadioButton) ((RadioButton)c).Checked = false;
                 else if (c is TextBoxBase) c.Text = "";
                 else if (c is ComboBox) { ((ComboBox)c).SelectedIndex = -1; c.Text = ""; }
-                else if (c is DateTimePicker) ((DateTimePicker)c).Checked = false;
+                else if (c is DateTimePicker) { ((DateTimePicker)c).Checked = false; c.Text = ""; }
             }
             clearDisabledFields(c.Controls);
         }
