@@ -87,8 +87,8 @@ Partial Public Class frmASFORM
 
     ''' <summary>
     ''' Saves the form into its ASFORM row, one statement per column keyed on doc_id = Key, as the
-    ''' other visit forms do: logicals as (.T.)/(.F.), dates through getUpdateDateString, text through
-    ''' safeUpdateRecord's parameters. The controls this form shares with the HRA exam form
+    ''' other visit forms do: logicals as (.T.)/(.F.), dates as literals, text and the key as
+    ''' parameters. The controls this form shares with the HRA exam form
     ''' (frmASGenHRA) keep that form's column names, and a radio group keeps the text of its checked
     ''' button. Then the annotations, their summary and the Summary Image. An exception is shown and
     ''' gives False.
@@ -98,130 +98,83 @@ Partial Public Class frmASFORM
             setLastDiagramIndex(SOAnnotationChartControl1.getDiagramIndex(), "ASFORM")
             RBController.clearDisabledFields(Me.Controls)
 
-            Dim SQL As String
-            SQL = "UPDATE ASFORM SET changedate=DATE(" & Now.Year.ToString & "," & Now.Month.ToString & "," & Now.Day.ToString & ") WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET changetime=[" & Now.ToString("HH:mm:ss") & "] WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET createdttm=DATETIME(" & Now.Year.ToString & "," & Now.Month.ToString & "," & Now.Day.ToString & "," & Now.Hour.ToString & "," & Now.Minute.ToString & "," & Now.Second.ToString & ") WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "studyid", .Value = Me.txtstudyid.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM SET visitnum = " & If(String.IsNullOrEmpty(txtVisitNumber.Text), "0", Val(txtVisitNumber.Text).ToString(Globalization.CultureInfo.InvariantCulture)) & " WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET mdate = " + getUpdateDateString(Me.mtxtdate.Text, Key, False)
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "exmnr1", .Value = Me.ddlExaminer1.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "answ", .Value = checkedText(rbanswy, rbanswn), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "ansspec", .Value = Me.txtansspec.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "asp", .Value = checkedText(rbaspyes, rbaspno, rbaspna), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM SET asppainord = (." & Me.cbasppainord.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET asplumprep = (." & Me.cbasplumprep.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET aspirritat = (." & Me.cbaspirritat.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET asppainbow = (." & Me.cbasppainbow.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET aspitching = (." & Me.cbaspitching.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET aspbleedin = (." & Me.cbaspbleedin.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET asppainras = (." & Me.cbasppainras.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "aspother", .Value = Me.txtaspother.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "respros", .Value = checkedText(rbresprosnor, rbresprosina, rbresprosabn, rbresprosabs), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "resprosspe", .Value = Me.txtresprosspe.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "darenrml", .Value = checkedText(rbdarenrmlye, rbdarenrmlno, rbdarenrmlna), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM SET dareanalpa = (." & Me.cbdareanalpa.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET dareindura = (." & Me.cbdareindura.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET darewarty = (." & Me.cbdarewarty.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET dareulcer = (." & Me.cbdareulcer.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET daregranul = (." & Me.cbdaregranul.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET darehardma = (." & Me.cbdarehardma.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET darethicke = (." & Me.cbdarethicke.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET daresuspca = (." & Me.cbdaresuspca.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "daredescri", .Value = Me.txtdaredescri.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "dareother", .Value = Me.txtdareother.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "ingnn", .Value = checkedText(rbingnnyes, rbingnnno, rbingnndnc), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "ingnnspeci", .Value = Me.txtingnnspeci.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "hraad", .Value = checkedText(rbhraadyes, rbhraadno), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM SET hraadswell = (." & Me.cbhraadswell.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET hraadstool = (." & Me.cbhraadstool.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET hraadbleed = (." & Me.cbhraadbleed.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET hraadhemor = (." & Me.cbhraadhemor.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET hraadpaint = (." & Me.cbhraadpaint.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET hraadprola = (." & Me.cbhraadprola.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM SET hraaddiffu = (." & Me.cbhraaddiffu.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "hraadother", .Value = Me.txthraadother.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "osigcf", .Value = checkedText(rbosigcfyes, rbosigcfno), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM SET cbosigcfbl = (." & Me.cbosigcfbl.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "rbosigcfbl", .Value = checkedText(rbosigcfbli, rbosigcfblp), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "txtosigcfb", .Value = Me.txtosigcfbl.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM SET osigcfhem = (." & Me.cbosigcfhem.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "osigcfhemq", .Value = checkedText(rbosigcfhemi, rbosigcfhemp), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "osigcfhemd", .Value = Me.txtosigcfhemd.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM SET osigcffis = (." & Me.cbosigcffis.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "osigcffisq", .Value = checkedText(rbosigcffisi, rbosigcffisp), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "osigcffisd", .Value = Me.txtosigcffisd.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM SET osigcffst = (." & Me.cbosigcffst.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "osigcffstq", .Value = checkedText(rbosigcffsti, rbosigcffstp), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "osigcffstd", .Value = Me.txtosigcffstd.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM SET osigcfscr = (." & Me.cbosigcfscr.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "osigcfscrq", .Value = checkedText(rbosigcfscri, rbosigcfscrp), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "osigcfscrd", .Value = Me.txtosigcfscrd.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM SET osigcfhsv = (." & Me.cbosigcfhsv.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "osigcfhsvq", .Value = checkedText(rbosigcfhsvi, rbosigcfhsvp), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "osigcfhsvd", .Value = Me.txtosigcfhsvd.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM SET osigcfexc = (." & Me.cbosigcfexc.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "osigcfexcq", .Value = checkedText(rbosigcfexci, rbosigcfexcp), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "osigcfexcd", .Value = Me.txtosigcfexcd.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM SET osigcfoth = (." & Me.cbosigcfoth.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "osigcfothq", .Value = checkedText(rbosigcfothi, rbosigcfothp), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "osigcfothd", .Value = Me.txtosigcfothd.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "csse5year", .Value = checkedText(rbcsse5yeary, rbcsse5yearn), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "cssesusca", .Value = checkedText(rbcssesuscay, rbcssesuscan), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "cssepoths", .Value = checkedText(rbcssepothsy, rbcssepothsn), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "csseabltr", .Value = checkedText(rbcsseabltry, rbcsseabltrn), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM", Key, New record With {.Field = "comments", .Value = Me.txtcomments.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM SET idiagram = " & SOAnnotationChartControl1.getDiagramIndex.ToString & " WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
+            Execute("UPDATE ASFORM SET changedate=DATE(" & Now.Year.ToString & "," & Now.Month.ToString & "," & Now.Day.ToString & ") WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET changetime=? WHERE doc_id=?", Now.ToString("HH:mm:ss"), Key)
+            Execute("UPDATE ASFORM SET createdttm=DATETIME(" & Now.Year.ToString & "," & Now.Month.ToString & "," & Now.Day.ToString & "," & Now.Hour.ToString & "," & Now.Minute.ToString & "," & Now.Second.ToString & ") WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET studyid = ? WHERE doc_id=?", Me.txtstudyid.Text, Key)
+            Execute("UPDATE ASFORM SET visitnum = " & If(String.IsNullOrEmpty(txtVisitNumber.Text), "0", Val(txtVisitNumber.Text).ToString(Globalization.CultureInfo.InvariantCulture)) & " WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET mdate = " & dateLiteral(Me.mtxtdate.Text, False) & " WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET exmnr1 = ? WHERE doc_id=?", Me.ddlExaminer1.Text, Key)
+            Execute("UPDATE ASFORM SET answ = ? WHERE doc_id=?", checkedText(rbanswy, rbanswn), Key)
+            Execute("UPDATE ASFORM SET ansspec = ? WHERE doc_id=?", Me.txtansspec.Text, Key)
+            Execute("UPDATE ASFORM SET asp = ? WHERE doc_id=?", checkedText(rbaspyes, rbaspno, rbaspna), Key)
+            Execute("UPDATE ASFORM SET asppainord = (." & Me.cbasppainord.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET asplumprep = (." & Me.cbasplumprep.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET aspirritat = (." & Me.cbaspirritat.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET asppainbow = (." & Me.cbasppainbow.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET aspitching = (." & Me.cbaspitching.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET aspbleedin = (." & Me.cbaspbleedin.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET asppainras = (." & Me.cbasppainras.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET aspother = ? WHERE doc_id=?", Me.txtaspother.Text, Key)
+            Execute("UPDATE ASFORM SET respros = ? WHERE doc_id=?", checkedText(rbresprosnor, rbresprosina, rbresprosabn, rbresprosabs), Key)
+            Execute("UPDATE ASFORM SET resprosspe = ? WHERE doc_id=?", Me.txtresprosspe.Text, Key)
+            Execute("UPDATE ASFORM SET darenrml = ? WHERE doc_id=?", checkedText(rbdarenrmlye, rbdarenrmlno, rbdarenrmlna), Key)
+            Execute("UPDATE ASFORM SET dareanalpa = (." & Me.cbdareanalpa.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET dareindura = (." & Me.cbdareindura.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET darewarty = (." & Me.cbdarewarty.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET dareulcer = (." & Me.cbdareulcer.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET daregranul = (." & Me.cbdaregranul.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET darehardma = (." & Me.cbdarehardma.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET darethicke = (." & Me.cbdarethicke.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET daresuspca = (." & Me.cbdaresuspca.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET daredescri = ? WHERE doc_id=?", Me.txtdaredescri.Text, Key)
+            Execute("UPDATE ASFORM SET dareother = ? WHERE doc_id=?", Me.txtdareother.Text, Key)
+            Execute("UPDATE ASFORM SET ingnn = ? WHERE doc_id=?", checkedText(rbingnnyes, rbingnnno, rbingnndnc), Key)
+            Execute("UPDATE ASFORM SET ingnnspeci = ? WHERE doc_id=?", Me.txtingnnspeci.Text, Key)
+            Execute("UPDATE ASFORM SET hraad = ? WHERE doc_id=?", checkedText(rbhraadyes, rbhraadno), Key)
+            Execute("UPDATE ASFORM SET hraadswell = (." & Me.cbhraadswell.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET hraadstool = (." & Me.cbhraadstool.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET hraadbleed = (." & Me.cbhraadbleed.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET hraadhemor = (." & Me.cbhraadhemor.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET hraadpaint = (." & Me.cbhraadpaint.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET hraadprola = (." & Me.cbhraadprola.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET hraaddiffu = (." & Me.cbhraaddiffu.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET hraadother = ? WHERE doc_id=?", Me.txthraadother.Text, Key)
+            Execute("UPDATE ASFORM SET osigcf = ? WHERE doc_id=?", checkedText(rbosigcfyes, rbosigcfno), Key)
+            Execute("UPDATE ASFORM SET cbosigcfbl = (." & Me.cbosigcfbl.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET rbosigcfbl = ? WHERE doc_id=?", checkedText(rbosigcfbli, rbosigcfblp), Key)
+            Execute("UPDATE ASFORM SET txtosigcfb = ? WHERE doc_id=?", Me.txtosigcfbl.Text, Key)
+            Execute("UPDATE ASFORM SET osigcfhem = (." & Me.cbosigcfhem.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET osigcfhemq = ? WHERE doc_id=?", checkedText(rbosigcfhemi, rbosigcfhemp), Key)
+            Execute("UPDATE ASFORM SET osigcfhemd = ? WHERE doc_id=?", Me.txtosigcfhemd.Text, Key)
+            Execute("UPDATE ASFORM SET osigcffis = (." & Me.cbosigcffis.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET osigcffisq = ? WHERE doc_id=?", checkedText(rbosigcffisi, rbosigcffisp), Key)
+            Execute("UPDATE ASFORM SET osigcffisd = ? WHERE doc_id=?", Me.txtosigcffisd.Text, Key)
+            Execute("UPDATE ASFORM SET osigcffst = (." & Me.cbosigcffst.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET osigcffstq = ? WHERE doc_id=?", checkedText(rbosigcffsti, rbosigcffstp), Key)
+            Execute("UPDATE ASFORM SET osigcffstd = ? WHERE doc_id=?", Me.txtosigcffstd.Text, Key)
+            Execute("UPDATE ASFORM SET osigcfscr = (." & Me.cbosigcfscr.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET osigcfscrq = ? WHERE doc_id=?", checkedText(rbosigcfscri, rbosigcfscrp), Key)
+            Execute("UPDATE ASFORM SET osigcfscrd = ? WHERE doc_id=?", Me.txtosigcfscrd.Text, Key)
+            Execute("UPDATE ASFORM SET osigcfhsv = (." & Me.cbosigcfhsv.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET osigcfhsvq = ? WHERE doc_id=?", checkedText(rbosigcfhsvi, rbosigcfhsvp), Key)
+            Execute("UPDATE ASFORM SET osigcfhsvd = ? WHERE doc_id=?", Me.txtosigcfhsvd.Text, Key)
+            Execute("UPDATE ASFORM SET osigcfexc = (." & Me.cbosigcfexc.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET osigcfexcq = ? WHERE doc_id=?", checkedText(rbosigcfexci, rbosigcfexcp), Key)
+            Execute("UPDATE ASFORM SET osigcfexcd = ? WHERE doc_id=?", Me.txtosigcfexcd.Text, Key)
+            Execute("UPDATE ASFORM SET osigcfoth = (." & Me.cbosigcfoth.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET osigcfothq = ? WHERE doc_id=?", checkedText(rbosigcfothi, rbosigcfothp), Key)
+            Execute("UPDATE ASFORM SET osigcfothd = ? WHERE doc_id=?", Me.txtosigcfothd.Text, Key)
+            Execute("UPDATE ASFORM SET csse5year = ? WHERE doc_id=?", checkedText(rbcsse5yeary, rbcsse5yearn), Key)
+            Execute("UPDATE ASFORM SET cssesusca = ? WHERE doc_id=?", checkedText(rbcssesuscay, rbcssesuscan), Key)
+            Execute("UPDATE ASFORM SET cssepoths = ? WHERE doc_id=?", checkedText(rbcssepothsy, rbcssepothsn), Key)
+            Execute("UPDATE ASFORM SET csseabltr = ? WHERE doc_id=?", checkedText(rbcsseabltry, rbcsseabltrn), Key)
+            Execute("UPDATE ASFORM SET comments = ? WHERE doc_id=?", Me.txtcomments.Text, Key)
+            Execute("UPDATE ASFORM SET idiagram = " & SOAnnotationChartControl1.getDiagramIndex.ToString & " WHERE doc_id=?", Key)
 
             Dim Output As String = SOAnnotationChartControl1.getSerializedAnnotations()
             SaveAnnotationsToFile(rsData, Output, "ASFORM", Key, "annotation")
-            ' The summary is rebuilt in pieces of at most 100 characters.
-            Dim strAnnSummary As String = SOAnnotationChartControl1.getClinicalDescriptors()
-            SQL = "UPDATE ASFORM SET annsummary = '' WHERE doc_id=[" + Key + "]"
-            gcn_SO.Execute(SQL)
-            Dim pos As Integer = 0
-            Do While pos < strAnnSummary.Length
-                Dim incrementAmount As Integer = CInt(determineIncrementAmount(pos, strAnnSummary.Length))
-                SQL = "UPDATE ASFORM SET annsummary=annsummary+[" + sanitize(strAnnSummary.Substring(pos, incrementAmount)) + "] WHERE doc_id=[" + Key + "]"
-                gcn_SO.Execute(SQL)
-                pos = pos + incrementAmount
-            Loop
+            Execute("UPDATE ASFORM SET annsummary = ? WHERE doc_id=?", SOAnnotationChartControl1.getClinicalDescriptors(), Key)
             AllAnnotationsDAL.AddDoc(Key, "ASFORM", SOAnnotationChartControl1, True)
             Dim annotationToSave As SOAnnotationChart.AnnotationList = SOAnnotationChartControl1.getAnnotationList()
             If ((annotationToSave.BiopsyAnnotations.Count > 0) _

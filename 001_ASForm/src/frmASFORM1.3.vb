@@ -3,8 +3,8 @@ Partial Public Class frmASFORM1
 
     ''' <summary>
     ''' Saves the form into its ASFORM1 row, one statement per column keyed on doc_id = Key, as the
-    ''' other visit forms do: logicals as (.T.)/(.F.), dates through getUpdateDateString, typed text
-    ''' through safeUpdateRecord's parameters. The bleeding finding's radio group, whose names are
+    ''' other visit forms do: logicals as (.T.)/(.F.), dates as literals, typed text and the key as
+    ''' parameters. The bleeding finding's radio group, whose names are
     ''' too long for a column each, keeps the text of its checked button. Then the annotations, their
     ''' summary and the Summary Image. An exception is shown and gives False.
     ''' </summary>
@@ -13,276 +13,152 @@ Partial Public Class frmASFORM1
             setLastDiagramIndex(SOAnnotationChartControl1.getDiagramIndex(), "ASFORM1")
             RBController.clearDisabledFields(Me.Controls)
 
-            Dim SQL As String
-            SQL = "UPDATE ASFORM1 SET changedate=DATE(" & Now.Year.ToString & "," & Now.Month.ToString & "," & Now.Day.ToString & ") WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET changetime=[" & Now.ToString("HH:mm:ss") & "] WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET createdttm=DATETIME(" & Now.Year.ToString & "," & Now.Month.ToString & "," & Now.Day.ToString & "," & Now.Hour.ToString & "," & Now.Minute.ToString & "," & Now.Second.ToString & ") WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "studyid", .Value = Me.txtstudyid.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET visitnum = " & If(String.IsNullOrEmpty(txtVisitNumber.Text), "0", Val(txtVisitNumber.Text).ToString(Globalization.CultureInfo.InvariantCulture)) & " WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET mdate = " + getUpdateDateString(Me.mtxtdate.Text, Key, False)
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "exmnr1", .Value = Me.ddlExaminer1.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET rbanswy = (." & Me.rbanswy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbanswn = (." & Me.rbanswn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbanswna = (." & Me.rbanswna.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtansspec", .Value = Me.txtansspec.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET rbspyes = (." & Me.rbspyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbspno = (." & Me.rbspno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbspna = (." & Me.rbspna.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbsppaind = (." & Me.cbsppaind.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbsplprep = (." & Me.cbsplprep.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbspirrita = (." & Me.cbspirrita.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbsppainbo = (." & Me.cbsppainbo.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbspitchin = (." & Me.cbspitchin.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbspbleedi = (." & Me.cbspbleedi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbsppainra = (." & Me.cbsppainra.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtspother", .Value = Me.txtspother.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET rbdrnrmlye = (." & Me.rbdrnrmlye.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbdrnrmlno = (." & Me.rbdrnrmlno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbdrnrmlna = (." & Me.rbdrnrmlna.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbdranalpa = (." & Me.cbdranalpa.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbdrindura = (." & Me.cbdrindura.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbdrwarty = (." & Me.cbdrwarty.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbdrulcer = (." & Me.cbdrulcer.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbdrgranul = (." & Me.cbdrgranul.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbdrhardma = (." & Me.cbdrhardma.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbdrthicke = (." & Me.cbdrthicke.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbdrsuspca = (." & Me.cbdrsuspca.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbdrprnor = (." & Me.cbdrprnor.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtdrdescr", .Value = Me.txtdrdescr.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtdrother", .Value = Me.txtdrother.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET rbinyes = (." & Me.rbinyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbinno = (." & Me.rbinno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbindnc = (." & Me.rbindnc.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtinspeci", .Value = Me.txtinspeci.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET rbhrayes = (." & Me.rbhrayes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbhrano = (." & Me.rbhrano.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbhraswell = (." & Me.cbhraswell.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbhrastool = (." & Me.cbhrastool.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbhrableed = (." & Me.cbhrableed.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbhrahemor = (." & Me.cbhrahemor.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbhrapaint = (." & Me.cbhrapaint.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbhraprola = (." & Me.cbhraprola.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbhradiffu = (." & Me.cbhradiffu.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txthraothe", .Value = Me.txthraothe.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET rbosiyes = (." & Me.rbosiyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbosino = (." & Me.rbosino.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET cbosigcfbl = (." & Me.cbosigcfbl.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "rbosigcfbl", .Value = If(rbosigcfbli.Checked, rbosigcfbli.Text, If(rbosigcfblp.Checked, rbosigcfblp.Text, "")), .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtosigcfb", .Value = Me.txtosigcfbl.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET cbosihem = (." & Me.cbosihem.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbosihemi = (." & Me.rbosihemi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbosihemp = (." & Me.rbosihemp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtosihemd", .Value = Me.txtosihemd.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET cbosifis = (." & Me.cbosifis.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbosifisi = (." & Me.rbosifisi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbosifisp = (." & Me.rbosifisp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtosifisd", .Value = Me.txtosifisd.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET cbosifst = (." & Me.cbosifst.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbosifsti = (." & Me.rbosifsti.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbosifstp = (." & Me.rbosifstp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtosifstd", .Value = Me.txtosifstd.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET cbosiscr = (." & Me.cbosiscr.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbosiscri = (." & Me.rbosiscri.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbosiscrp = (." & Me.rbosiscrp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtosiscrd", .Value = Me.txtosiscrd.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET cbosihsv = (." & Me.cbosihsv.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbosihsvi = (." & Me.rbosihsvi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbosihsvp = (." & Me.rbosihsvp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtosihsvd", .Value = Me.txtosihsvd.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET cbosiexc = (." & Me.cbosiexc.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbosiexci = (." & Me.rbosiexci.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbosiexcp = (." & Me.rbosiexcp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtosiexcd", .Value = Me.txtosiexcd.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET cbosioth = (." & Me.cbosioth.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbosiothi = (." & Me.rbosiothi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbosiothp = (." & Me.rbosiothp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtosiothd", .Value = Me.txtosiothd.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET rbsesfy = (." & Me.rbsesfy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbsesfn = (." & Me.rbsesfn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbsesuscay = (." & Me.rbsesuscay.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbsesuscan = (." & Me.rbsesuscan.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbseconhsy = (." & Me.rbseconhsy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbseconhsn = (." & Me.rbseconhsn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbcondytry = (." & Me.rbcondytry.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbcondytrn = (." & Me.rbcondytrn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbrndasstr = (." & Me.rbrndasstr.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbrndassam = (." & Me.rbrndassam.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rblchngyes = (." & Me.rblchngyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rblchngno = (." & Me.rblchngno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtlchngs", .Value = Me.txtlchngs.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET mtxtfolup = " + getUpdateDateString(Me.mtxtfolup.Text, Key, False)
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbptacyes = (." & Me.rbptacyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbptacno = (." & Me.rbptacno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtptother", .Value = Me.txtptother.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET rbptaayes = (." & Me.rbptaayes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbptaano = (." & Me.rbptaano.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtptaspec", .Value = Me.txtptaspec.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET rbpthayes = (." & Me.rbpthayes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbpthano = (." & Me.rbpthano.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtpthaspe", .Value = Me.txtpthaspe.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET rbptteyes = (." & Me.rbptteyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbptteno = (." & Me.rbptteno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtpttespe", .Value = Me.txtpttespe.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET rbptcyes = (." & Me.rbptcyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbptcno = (." & Me.rbptcno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtptcspec", .Value = Me.txtptcspec.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtptcsum", .Value = Me.txtptcsum.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET mtxttuadte = " + getUpdateDateString(Me.mtxttuadte.Text, Key, False)
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbtuai = (." & Me.rbtuai.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbtuap = (." & Me.rbtuap.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET mtxttgtrea = " + getUpdateDateString(Me.mtxttgtrea.Text, Key, False)
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET mtxttglate = " + getUpdateDateString(Me.mtxttglate.Text, Key, False)
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbtgl5i = (." & Me.rbtgl5i.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbtgl5p = (." & Me.rbtgl5p.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbtg5fui = (." & Me.rbtg5fui.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbtg5fup = (." & Me.rbtg5fup.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbtghei = (." & Me.rbtghei.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbtghep = (." & Me.rbtghep.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbtgici = (." & Me.rbtgici.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbtgicp = (." & Me.rbtgicp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbcadno = (." & Me.rbcadno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbcadpres = (." & Me.rbcadpres.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbcaddisp = (." & Me.rbcaddisp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtcadspec", .Value = Me.txtcadspec.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET rbcpino = (." & Me.rbcpino.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbcpiinert = (." & Me.rbcpiinert.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbcpiwf = (." & Me.rbcpiwf.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtcpispec", .Value = Me.txtcpispec.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET rbcfdyes = (." & Me.rbcfdyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbcfdno = (." & Me.rbcfdno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtcfdspec", .Value = Me.txtcfdspec.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET rbcaiyes = (." & Me.rbcaiyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            SQL = "UPDATE ASFORM1 SET rbcaino = (." & Me.rbcaino.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtcaispec", .Value = Me.txtcaispec.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            safeUpdateRecord("ASFORM1", Key, New record With {.Field = "txtcomment", .Value = Me.txtcomment.Text, .Type = ADODB.DataTypeEnum.adLongVarChar})
-            SQL = "UPDATE ASFORM1 SET idiagram = " & SOAnnotationChartControl1.getDiagramIndex.ToString & " WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
+            Execute("UPDATE ASFORM1 SET changedate=DATE(" & Now.Year.ToString & "," & Now.Month.ToString & "," & Now.Day.ToString & ") WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET changetime=? WHERE doc_id=?", Now.ToString("HH:mm:ss"), Key)
+            Execute("UPDATE ASFORM1 SET createdttm=DATETIME(" & Now.Year.ToString & "," & Now.Month.ToString & "," & Now.Day.ToString & "," & Now.Hour.ToString & "," & Now.Minute.ToString & "," & Now.Second.ToString & ") WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET studyid = ? WHERE doc_id=?", Me.txtstudyid.Text, Key)
+            Execute("UPDATE ASFORM1 SET visitnum = " & If(String.IsNullOrEmpty(txtVisitNumber.Text), "0", Val(txtVisitNumber.Text).ToString(Globalization.CultureInfo.InvariantCulture)) & " WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET mdate = " & dateLiteral(Me.mtxtdate.Text, False) & " WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET exmnr1 = ? WHERE doc_id=?", Me.ddlExaminer1.Text, Key)
+            Execute("UPDATE ASFORM1 SET rbanswy = (." & Me.rbanswy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbanswn = (." & Me.rbanswn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbanswna = (." & Me.rbanswna.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtansspec = ? WHERE doc_id=?", Me.txtansspec.Text, Key)
+            Execute("UPDATE ASFORM1 SET rbspyes = (." & Me.rbspyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbspno = (." & Me.rbspno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbspna = (." & Me.rbspna.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbsppaind = (." & Me.cbsppaind.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbsplprep = (." & Me.cbsplprep.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbspirrita = (." & Me.cbspirrita.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbsppainbo = (." & Me.cbsppainbo.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbspitchin = (." & Me.cbspitchin.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbspbleedi = (." & Me.cbspbleedi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbsppainra = (." & Me.cbsppainra.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtspother = ? WHERE doc_id=?", Me.txtspother.Text, Key)
+            Execute("UPDATE ASFORM1 SET rbdrnrmlye = (." & Me.rbdrnrmlye.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbdrnrmlno = (." & Me.rbdrnrmlno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbdrnrmlna = (." & Me.rbdrnrmlna.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbdranalpa = (." & Me.cbdranalpa.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbdrindura = (." & Me.cbdrindura.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbdrwarty = (." & Me.cbdrwarty.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbdrulcer = (." & Me.cbdrulcer.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbdrgranul = (." & Me.cbdrgranul.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbdrhardma = (." & Me.cbdrhardma.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbdrthicke = (." & Me.cbdrthicke.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbdrsuspca = (." & Me.cbdrsuspca.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbdrprnor = (." & Me.cbdrprnor.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtdrdescr = ? WHERE doc_id=?", Me.txtdrdescr.Text, Key)
+            Execute("UPDATE ASFORM1 SET txtdrother = ? WHERE doc_id=?", Me.txtdrother.Text, Key)
+            Execute("UPDATE ASFORM1 SET rbinyes = (." & Me.rbinyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbinno = (." & Me.rbinno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbindnc = (." & Me.rbindnc.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtinspeci = ? WHERE doc_id=?", Me.txtinspeci.Text, Key)
+            Execute("UPDATE ASFORM1 SET rbhrayes = (." & Me.rbhrayes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbhrano = (." & Me.rbhrano.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbhraswell = (." & Me.cbhraswell.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbhrastool = (." & Me.cbhrastool.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbhrableed = (." & Me.cbhrableed.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbhrahemor = (." & Me.cbhrahemor.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbhrapaint = (." & Me.cbhrapaint.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbhraprola = (." & Me.cbhraprola.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbhradiffu = (." & Me.cbhradiffu.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txthraothe = ? WHERE doc_id=?", Me.txthraothe.Text, Key)
+            Execute("UPDATE ASFORM1 SET rbosiyes = (." & Me.rbosiyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosino = (." & Me.rbosino.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET cbosigcfbl = (." & Me.cbosigcfbl.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosigcfbl = ? WHERE doc_id=?", If(rbosigcfbli.Checked, rbosigcfbli.Text, If(rbosigcfblp.Checked, rbosigcfblp.Text, "")), Key)
+            Execute("UPDATE ASFORM1 SET txtosigcfb = ? WHERE doc_id=?", Me.txtosigcfbl.Text, Key)
+            Execute("UPDATE ASFORM1 SET cbosihem = (." & Me.cbosihem.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosihemi = (." & Me.rbosihemi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosihemp = (." & Me.rbosihemp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtosihemd = ? WHERE doc_id=?", Me.txtosihemd.Text, Key)
+            Execute("UPDATE ASFORM1 SET cbosifis = (." & Me.cbosifis.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosifisi = (." & Me.rbosifisi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosifisp = (." & Me.rbosifisp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtosifisd = ? WHERE doc_id=?", Me.txtosifisd.Text, Key)
+            Execute("UPDATE ASFORM1 SET cbosifst = (." & Me.cbosifst.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosifsti = (." & Me.rbosifsti.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosifstp = (." & Me.rbosifstp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtosifstd = ? WHERE doc_id=?", Me.txtosifstd.Text, Key)
+            Execute("UPDATE ASFORM1 SET cbosiscr = (." & Me.cbosiscr.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosiscri = (." & Me.rbosiscri.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosiscrp = (." & Me.rbosiscrp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtosiscrd = ? WHERE doc_id=?", Me.txtosiscrd.Text, Key)
+            Execute("UPDATE ASFORM1 SET cbosihsv = (." & Me.cbosihsv.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosihsvi = (." & Me.rbosihsvi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosihsvp = (." & Me.rbosihsvp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtosihsvd = ? WHERE doc_id=?", Me.txtosihsvd.Text, Key)
+            Execute("UPDATE ASFORM1 SET cbosiexc = (." & Me.cbosiexc.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosiexci = (." & Me.rbosiexci.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosiexcp = (." & Me.rbosiexcp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtosiexcd = ? WHERE doc_id=?", Me.txtosiexcd.Text, Key)
+            Execute("UPDATE ASFORM1 SET cbosioth = (." & Me.cbosioth.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosiothi = (." & Me.rbosiothi.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbosiothp = (." & Me.rbosiothp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtosiothd = ? WHERE doc_id=?", Me.txtosiothd.Text, Key)
+            Execute("UPDATE ASFORM1 SET rbsesfy = (." & Me.rbsesfy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbsesfn = (." & Me.rbsesfn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbsesuscay = (." & Me.rbsesuscay.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbsesuscan = (." & Me.rbsesuscan.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbseconhsy = (." & Me.rbseconhsy.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbseconhsn = (." & Me.rbseconhsn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbcondytry = (." & Me.rbcondytry.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbcondytrn = (." & Me.rbcondytrn.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbrndasstr = (." & Me.rbrndasstr.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbrndassam = (." & Me.rbrndassam.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rblchngyes = (." & Me.rblchngyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rblchngno = (." & Me.rblchngno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtlchngs = ? WHERE doc_id=?", Me.txtlchngs.Text, Key)
+            Execute("UPDATE ASFORM1 SET mtxtfolup = " & dateLiteral(Me.mtxtfolup.Text, False) & " WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbptacyes = (." & Me.rbptacyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbptacno = (." & Me.rbptacno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtptother = ? WHERE doc_id=?", Me.txtptother.Text, Key)
+            Execute("UPDATE ASFORM1 SET rbptaayes = (." & Me.rbptaayes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbptaano = (." & Me.rbptaano.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtptaspec = ? WHERE doc_id=?", Me.txtptaspec.Text, Key)
+            Execute("UPDATE ASFORM1 SET rbpthayes = (." & Me.rbpthayes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbpthano = (." & Me.rbpthano.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtpthaspe = ? WHERE doc_id=?", Me.txtpthaspe.Text, Key)
+            Execute("UPDATE ASFORM1 SET rbptteyes = (." & Me.rbptteyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbptteno = (." & Me.rbptteno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtpttespe = ? WHERE doc_id=?", Me.txtpttespe.Text, Key)
+            Execute("UPDATE ASFORM1 SET rbptcyes = (." & Me.rbptcyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbptcno = (." & Me.rbptcno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtptcspec = ? WHERE doc_id=?", Me.txtptcspec.Text, Key)
+            Execute("UPDATE ASFORM1 SET txtptcsum = ? WHERE doc_id=?", Me.txtptcsum.Text, Key)
+            Execute("UPDATE ASFORM1 SET mtxttuadte = " & dateLiteral(Me.mtxttuadte.Text, False) & " WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbtuai = (." & Me.rbtuai.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbtuap = (." & Me.rbtuap.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET mtxttgtrea = " & dateLiteral(Me.mtxttgtrea.Text, False) & " WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET mtxttglate = " & dateLiteral(Me.mtxttglate.Text, False) & " WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbtgl5i = (." & Me.rbtgl5i.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbtgl5p = (." & Me.rbtgl5p.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbtg5fui = (." & Me.rbtg5fui.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbtg5fup = (." & Me.rbtg5fup.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbtghei = (." & Me.rbtghei.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbtghep = (." & Me.rbtghep.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbtgici = (." & Me.rbtgici.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbtgicp = (." & Me.rbtgicp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbcadno = (." & Me.rbcadno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbcadpres = (." & Me.rbcadpres.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbcaddisp = (." & Me.rbcaddisp.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtcadspec = ? WHERE doc_id=?", Me.txtcadspec.Text, Key)
+            Execute("UPDATE ASFORM1 SET rbcpino = (." & Me.rbcpino.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbcpiinert = (." & Me.rbcpiinert.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbcpiwf = (." & Me.rbcpiwf.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtcpispec = ? WHERE doc_id=?", Me.txtcpispec.Text, Key)
+            Execute("UPDATE ASFORM1 SET rbcfdyes = (." & Me.rbcfdyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbcfdno = (." & Me.rbcfdno.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtcfdspec = ? WHERE doc_id=?", Me.txtcfdspec.Text, Key)
+            Execute("UPDATE ASFORM1 SET rbcaiyes = (." & Me.rbcaiyes.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET rbcaino = (." & Me.rbcaino.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET txtcaispec = ? WHERE doc_id=?", Me.txtcaispec.Text, Key)
+            Execute("UPDATE ASFORM1 SET txtcomment = ? WHERE doc_id=?", Me.txtcomment.Text, Key)
+            Execute("UPDATE ASFORM1 SET idiagram = " & SOAnnotationChartControl1.getDiagramIndex.ToString & " WHERE doc_id=?", Key)
 
             Dim Output As String = SOAnnotationChartControl1.getSerializedAnnotations()
             SaveAnnotationsToFile(rsData, Output, "ASFORM1", Key, "annotation")
-            ' The summary is rebuilt in pieces of at most 100 characters.
-            Dim strAnnSummary As String = SOAnnotationChartControl1.getClinicalDescriptors()
-            SQL = "UPDATE ASFORM1 SET annsummary = '' WHERE doc_id=[" + Key + "]"
-            gcn_SO.Execute(SQL)
-            Dim pos As Integer = 0
-            Do While pos < strAnnSummary.Length
-                Dim incrementAmount As Integer = CInt(determineIncrementAmount(pos, strAnnSummary.Length))
-                SQL = "UPDATE ASFORM1 SET annsummary=annsummary+[" + sanitize(strAnnSummary.Substring(pos, incrementAmount)) + "] WHERE doc_id=[" + Key + "]"
-                gcn_SO.Execute(SQL)
-                pos = pos + incrementAmount
-            Loop
+            Execute("UPDATE ASFORM1 SET annsummary = ? WHERE doc_id=?", SOAnnotationChartControl1.getClinicalDescriptors(), Key)
             AllAnnotationsDAL.AddDoc(Key, "ASFORM1", SOAnnotationChartControl1, True)
             Dim annotationToSave As SOAnnotationChart.AnnotationList = SOAnnotationChartControl1.getAnnotationList()
             If ((annotationToSave.BiopsyAnnotations.Count > 0) _

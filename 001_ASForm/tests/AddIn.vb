@@ -233,6 +233,7 @@ Public Class AddIn
         Next
         Directory.Delete(Root, True)
         File.Delete(Root & "\second opinion\settings.ini")
+        File.Delete(Root & "\second opinion\SizePositionRetainer.json")
     End Sub
 End Class
 

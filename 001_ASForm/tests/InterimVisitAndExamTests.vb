@@ -175,23 +175,24 @@ Public Class InterimVisitAndExamTests
     End Sub
 
     <Fact>
-    Public Sub F2LookupsFillFromTheHostsPickLists()
+    Public Sub F2LookupsFillFromTheHostsPickListsAndThePickIsSaved()
         For Each entry In {"ASFORM.Examiner|Dr Adams", "ASFORM.PregPerfBy|RN", "ASFORM.PregTestType|Urine"}
             run.Value("insert into lookups (category, scope, value) values (?, '', ?)", entry.Split("|"c))
         Next
-        Dim picks = {Tuple.Create("ASFORMIVATA", "ddlPregTestType", "ASFORM.PregTestType"),
-                     Tuple.Create("ASFORMIVTFTA", "ddlPregPerfBy", "ASFORM.PregPerfBy"),
-                     Tuple.Create("ASFORMPE", "ddlExaminer1", "ASFORM.Examiner")}
+        Dim picks = {Tuple.Create("ASFORMIVATA", "ddlPregTestType", "pregtsttyp"),
+                     Tuple.Create("ASFORMIVTFTA", "ddlPregPerfBy", "pregperfby"),
+                     Tuple.Create("ASFORMPE", "ddlExaminer1", "exmnr1")}
         For Each pick In picks
             Dim form As Form = run.NewDocument(pick.Item1)
-            Dim find = Function(name As String) CType(form.Controls.Find(name, True)(0), ComboBox)
+            Dim key As String = CObj(form).Key
+            Dim find = Function(name As String) form.Controls.Find(name, True)(0)
+            Dim combo As ComboBox = find(pick.Item2)
             AddIn.OnForm(form, Sub()
-                                   Assert.Contains("Dr Adams", find(If(pick.Item1 = "ASFORMIVTFTA", "exmnr1", "ddlExaminer1")).Items.Cast(Of String))
-                                   Assert.Contains("RN", find("ddlPregPerfBy").Items.Cast(Of String))
-                                   Assert.Contains("Urine", find("ddlPregTestType").Items.Cast(Of String))
+                                   Assert.Contains("Dr Adams", CType(find(If(pick.Item1 = "ASFORMIVTFTA", "exmnr1", "ddlExaminer1")), ComboBox).Items.Cast(Of String))
+                                   Assert.Contains("RN", CType(find("ddlPregPerfBy"), ComboBox).Items.Cast(Of String))
+                                   Assert.Contains("Urine", CType(find("ddlPregTestType"), ComboBox).Items.Cast(Of String))
+                                   CType(find("rbpregy"), RadioButton).Checked = True
                                End Sub)
-            Dim combo As ComboBox = Nothing
-            AddIn.OnForm(form, Sub() combo = find(pick.Item2))
             Dim picker As Form = AddIn.OpenDialog(Of Form)(form, Sub() AddIn.KeyUp(combo, Keys.F2), "UserSelect")
             AddIn.OnForm(picker, Sub() picker.Controls("Entry").Text = "new " & pick.Item1)
             AddIn.Answer(picker, "OK")
@@ -199,9 +200,9 @@ Public Class InterimVisitAndExamTests
                                    Assert.Equal("new " & pick.Item1, combo.Text)
                                    Assert.Contains("new " & pick.Item1, combo.Items.Cast(Of String))
                                End Sub)
-            Assert.Equal(1L, run.Value("select count(*) from lookups where category=? and value=?", pick.Item3, "new " & pick.Item1))
-            AddIn.OnForm(form, Sub() form.Close())
+            AddIn.Press(form, "btnOKTop")
             AddIn.WaitClosed(form)
+            Assert.Equal("new " & pick.Item1, run.Value("select " & pick.Item3 & " from " & pick.Item1 & " where doc_id=?", key))
         Next
     End Sub
 

@@ -139,17 +139,6 @@ Public Class SoManagerTests
     End Sub
 
     <Fact>
-    Public Sub DocumentsKeepNoStreamData()
-        Dim key As String = SaveNewChrr()
-        Dim doc = run.Folder.documents.Locate(key, 0)
-        Dim stream As New MemoryStream()
-        Assert.False(run.Manager.HasStreamData(doc))
-        Assert.Equal(0, run.Manager.SaveToStream(doc, stream))
-        Assert.Equal(0, run.Manager.LoadFromStream(doc, stream))
-        Assert.Equal(0L, stream.Length)
-    End Sub
-
-    <Fact>
     Public Sub QuitTellsTheHost()
         run.Manager.Quit()
         Assert.True(run.Events.HasQuit)

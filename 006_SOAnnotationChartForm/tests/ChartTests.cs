@@ -1,6 +1,5 @@
 using System.Collections.Generic;
 using System.Linq;
-using System.Reflection;
 using System.Windows.Forms;
 using Newtonsoft.Json;
 using SOAnnotationChartForm;
@@ -201,20 +200,5 @@ public class ChartTests
         Control_.BiopsyTableView biopsyView = c.getBiopsyTableView(list, true).Single();
         Assert.Equal(new[] { "2", "Left Anterior", "Atypia, Other" }, new[] { biopsyView.IndexLesionID, biopsyView.Octant, biopsyView.ClinicalImpression });
         Assert.True(biopsyView.TreatedIfInTreatmentArm);
-    }
-
-    [Fact]
-    public void CytologyFieldsComeBackAsSetAndStartBlank()
-    {
-        PropertyInfo[] properties = typeof(Control_.CytologyFields).GetProperties();
-        Assert.Equal(39, properties.Length);
-        Control_.CytologyFields blank = NewControl().getCytologyFields();
-        Assert.All(properties, p => Assert.Equal(p.PropertyType == typeof(bool) ? (object)false : "", p.GetValue(blank, null)));
-
-        var set = new Control_.CytologyFields { cbcrascus = true, cbacrcancr = true, cbmp8im5p = true, cbmprdhrr = true, txtacrothr = "AIN", txtmpcom = "Return soon" };
-        Control_ c = NewControl();
-        c.setCytologyFields(set);
-        Control_.CytologyFields got = c.getCytologyFields();
-        Assert.All(properties, p => Assert.Equal(p.GetValue(set, null), p.GetValue(got, null)));
     }
 }

@@ -24,5 +24,7 @@ public class SizePositionRetainerTests
             Assert.Equal(first.Bounds, second.Bounds);
         }
         Assert.True(File.Exists(pub + @"\second opinion\SizePositionRetainer.json"));
+        File.Delete(pub + @"\second opinion\SizePositionRetainer.json");
+        File.Delete(pub + @"\second opinion\settings.ini");
     }
 }
