@@ -55,10 +55,10 @@ public class RBController
     public void AddControl(Control control)
     {
         // The same control goes into both groups so either side can switch it, and it starts
-        // disabled until an enable button is checked.
+        // enabled only if an enable button is already checked.
         _enable.controls.Add(control);
         _disable.controls.Add(control);
-        control.Enabled = false;
+        control.Enabled = _enable.buttons.Exists(b => b is RadioButton ? ((RadioButton)b).Checked : ((CheckBox)b).Checked);
     }
     /// <summary>
     /// Links the controls of a group box, chosen by kind: controls inside group boxes within it
