@@ -64,6 +64,25 @@ public class ChartTests
     }
 
     [Fact]
+    public void OutsideTheTreatmentArmTheLesionPopupMovesItsCharacteristicsBoxUpWhole()
+    {
+        Control_ c = NewControl();
+        c.isInTreatmentArm = false;
+        int[] tops = null;
+        Popups.WhenOpen<frmLesionPopup>(p =>
+        {
+            Control box = Popups.Named<Control>(p, "eGrpExtraCharacteristicts");
+            tops = new[] { Popups.Named<Control>(p, "grpClinicalImpressions").Bottom, box.Top, box.Bottom,
+                           Popups.Named<Control>(p, "grpAddtnl").Top, Popups.Named<Control>(box, "grpContour").Top };
+            Popups.Click(p, "btnCancelTop");
+        });
+        c.getSOAnnotationChartInstance().placeAt(Type_.Lesion, 20, 20);
+        Assert.InRange(tops[1], tops[0], tops[0] + 10);
+        Assert.InRange(tops[3], tops[2], tops[2] + 10);
+        Assert.True(tops[4] > 0);
+    }
+
+    [Fact]
     public void CancelTakesANewLesionAwayAndPutsAnEditedOneBack()
     {
         Control_ c = NewControl();

@@ -151,12 +151,7 @@ namespace SOAnnotationChartForm
             grpOctant.Top           = grpOctant.Top       - topCompressAmt;
             grpPosition.Top         = grpPosition.Top     - topCompressAmt;
             grpClinicalImpressions.Top = grpClinicalImpressions.Top - topCompressAmt;
-            grpContour.Top          = grpContour.Top      - topCompressAmt;
-            grpValscularPatterns.Top= grpValscularPatterns.Top - topCompressAmt;
-            grpMetaplastic.Top      = grpMetaplastic.Top  - topCompressAmt;
-            grpBorders.Top          = grpBorders.Top      - topCompressAmt;
-            grpLugols.Top           = grpLugols.Top       - topCompressAmt;
-            grpColor.Top            = grpColor.Top        - topCompressAmt;
+            eGrpExtraCharacteristicts.Top = eGrpExtraCharacteristicts.Top - topCompressAmt;
             grpAddtnl.Top           = grpAddtnl.Top       - topCompressAmt;
             grpSummary.Top          = grpSummary.Top      - topCompressAmt;
             this.createSummary();
