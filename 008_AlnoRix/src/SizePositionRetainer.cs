@@ -59,6 +59,8 @@ namespace AlnoRix
         {
             string jsonString = JsonConvert.SerializeObject(sizePosList);
             string jsonFilePath = getJSONSettingsPath();
+            if (String.IsNullOrEmpty(jsonFilePath))
+                return;
             File.WriteAllText(jsonFilePath, jsonString);
         }
 

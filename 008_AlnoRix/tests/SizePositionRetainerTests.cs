@@ -12,8 +12,14 @@ public class SizePositionRetainerTests
         // settings.ini where the code looks: the "public" folder's "\second opinion\settings.ini".
         string pub = Path.Combine(Path.GetTempPath(), "spr" + Guid.NewGuid().ToString("N"));
         Directory.CreateDirectory(Path.GetDirectoryName(pub));
-        File.WriteAllText(pub + @"\second opinion\settings.ini", "[Locations]\n");
         Environment.SetEnvironmentVariable("public", pub);
+
+        // With no settings.ini anywhere, closing a form keeps no placement and goes on.
+        using (var form = new Form { Name = "frmVisit" })
+            SizePositionRetainer.saveSizePosition(form);
+        Assert.False(File.Exists(pub + @"\second opinion\SizePositionRetainer.json"));
+
+        File.WriteAllText(pub + @"\second opinion\settings.ini", "[Locations]\n");
 
         using (var first = new Form { Name = "frmVisit", StartPosition = FormStartPosition.Manual })
         using (var second = new Form { Name = "frmVisit", StartPosition = FormStartPosition.Manual })
