@@ -57,16 +57,16 @@ Partial Public Class frmASFORM
                 GroupBox22.Visible = False
                 Label3.Visible = False
 
-                Dim thingy30 As Integer = 0
+                Dim verticalGap As Integer = 0
 
                 ' GroupBox22 is hidden, so its vertical gap is measured before GroupBox23 moves
                 ' into its place; everything below shifts up by the same amount. For example, tops
                 ' of 200 and 260 give 60.
-                thingy30 = (GroupBox23.Top - (GroupBox22.Top))
+                verticalGap = (GroupBox23.Top - (GroupBox22.Top))
                 GroupBox23.Top = GroupBox22.Top
-                GroupBox24.Top = GroupBox24.Top - thingy30
-                GroupBox20.Height = GroupBox20.Height - thingy30
-                GroupBox29.Top = GroupBox29.Top - thingy30
+                GroupBox24.Top = GroupBox24.Top - verticalGap
+                GroupBox20.Height = GroupBox20.Height - verticalGap
+                GroupBox29.Top = GroupBox29.Top - verticalGap
         End Select
 	End Sub
 	Private Sub initDropDowns()

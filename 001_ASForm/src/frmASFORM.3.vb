@@ -12,7 +12,7 @@ Partial Public Class frmASFORM
     ''' <remarks></remarks>
     Public Function AddDoc() As Boolean
         Dim rs As New ADODB.Recordset
-        Dim g_Folder
+        Dim folder
         Dim dst
         Dim obj
 
@@ -22,10 +22,10 @@ Partial Public Class frmASFORM
             Return (False)
         End If
 
-        g_Folder = g_ManagerApplication.AllFolders.Folder
+        folder = g_ManagerApplication.AllFolders.Folder
 
         'Add the document to the database.
-        dst = g_Folder.documents
+        dst = folder.documents
         obj = dst.Add(Key, thisDocType, "", thisDocName)
 
 
@@ -40,9 +40,8 @@ Partial Public Class frmASFORM
                 ' The cursor location is set on the shared connection, so it stays in effect for
                 ' every later recordset opened on it.
                 gcn_SO.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                ' Option 2 is adCmdTable, so "ASFORM" is opened as a whole table and the new row
-                ' is appended to it.
-                rs.Open("ASFORM", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic, 2)
+                ' "ASFORM" is opened as a whole table and the new row is appended to it.
+                rs.Open("ASFORM", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdTable)
                 rs.AddNew()
                 rs.Fields("FLD_ID").Value = obj.fld_id
                 ' UpdateDoc finds this row again by DOC_ID, so it must hold the same Key the
@@ -172,8 +171,7 @@ Partial Public Class frmASFORM
             Execute("UPDATE ASFORM SET comments = ? WHERE doc_id=?", Me.txtcomments.Text, Key)
             Execute("UPDATE ASFORM SET idiagram = " & SOAnnotationChartControl1.getDiagramIndex.ToString & " WHERE doc_id=?", Key)
 
-            Dim Output As String = SOAnnotationChartControl1.getSerializedAnnotations()
-            SaveAnnotationsToFile(rsData, Output, "ASFORM", Key, "annotation")
+            SaveAnnotationsToFile(rsData, SOAnnotationChartControl1.getSerializedAnnotations(), "ASFORM", Key, "annotation")
             Execute("UPDATE ASFORM SET annsummary = ? WHERE doc_id=?", SOAnnotationChartControl1.getClinicalDescriptors(), Key)
             AllAnnotationsDAL.AddDoc(Key, "ASFORM", SOAnnotationChartControl1, True)
             Dim annotationToSave As SOAnnotationChart.AnnotationList = SOAnnotationChartControl1.getAnnotationList()

@@ -58,14 +58,14 @@ Partial Public Class frmASFORM
                 While True
                     Dim dateStamp As Long
                     Dim nowtime As Date
-                    Dim varMil As String
+                    Dim fileStem As String
                     nowtime = Now()
                     'obtain timestamp as string to use as filename
                     dateStamp = Format$(nowtime, "yymmdd")
                     Dim thisDateHex As String = Hex$(dateStamp)
                     Dim thisMs As Date = Date.Now
-                    varMil = thisDateHex + Hex(CLng(Replace((thisMs.Millisecond), ".", "")))
-                    abslocation = workingFolderDoc.abslocation & varMil
+                    fileStem = thisDateHex + Hex(thisMs.Millisecond)
+                    abslocation = workingFolderDoc.abslocation & fileStem
                     If Not File.Exists(abslocation & ".jpg") Then
                         Exit While
                     End If
@@ -112,110 +112,109 @@ Partial Public Class frmASFORM
     ''' </summary>
     Private Sub buildRBControls()
 
-        '1.3321.	Remove %2
-        Dim rbcontrollers As RBController
-        rbcontrollers = New RBController(New List(Of RadioButton) From {Me.rbaspyes},
+        Dim rbaspyesController As RBController
+        rbaspyesController = New RBController(New List(Of RadioButton) From {Me.rbaspyes},
                                          New List(Of RadioButton) From {Me.rbaspno, Me.rbaspna}
                                         )
-        rbcontrollers.AddControl(cbasppainord)
-        rbcontrollers.AddControl(cbasplumprep)
-        rbcontrollers.AddControl(cbaspirritat)
-        rbcontrollers.AddControl(cbasppainbow)
-        rbcontrollers.AddControl(cbaspitching)
-        rbcontrollers.AddControl(cbaspbleedin)
-        rbcontrollers.AddControl(cbasppainras)
-        rbcontrollers.AddControl(txtaspother)
+        rbaspyesController.AddControl(cbasppainord)
+        rbaspyesController.AddControl(cbasplumprep)
+        rbaspyesController.AddControl(cbaspirritat)
+        rbaspyesController.AddControl(cbasppainbow)
+        rbaspyesController.AddControl(cbaspitching)
+        rbaspyesController.AddControl(cbaspbleedin)
+        rbaspyesController.AddControl(cbasppainras)
+        rbaspyesController.AddControl(txtaspother)
 
-        Dim rbcontrollere2 As RBController
-        rbcontrollere2 = New RBController(New List(Of RadioButton) From {Me.rbresprosina, Me.rbresprosabn, Me.rbresprosabs},
+        Dim rbresprosinaController As RBController
+        rbresprosinaController = New RBController(New List(Of RadioButton) From {Me.rbresprosina, Me.rbresprosabn, Me.rbresprosabs},
                                           New List(Of RadioButton) From {Me.rbresprosnor})
-        rbcontrollere2.AddControl(txtresprosspe)
+        rbresprosinaController.AddControl(txtresprosspe)
 
-        Dim rbcontrollere1 As RBController
-        rbcontrollere1 = New RBController(New List(Of RadioButton) From {Me.rbdarenrmlno},
+        Dim rbdarenrmlnoController As RBController
+        rbdarenrmlnoController = New RBController(New List(Of RadioButton) From {Me.rbdarenrmlno},
                                           New List(Of RadioButton) From {Me.rbdarenrmlye, Me.rbdarenrmlna})
-        rbcontrollere1.AddControl(cbdareanalpa)
-        rbcontrollere1.AddControl(cbdareindura)
-        rbcontrollere1.AddControl(cbdarewarty)
-        rbcontrollere1.AddControl(cbdareulcer)
-        rbcontrollere1.AddControl(cbdaregranul)
-        rbcontrollere1.AddControl(cbdarehardma)
-        rbcontrollere1.AddControl(cbdarethicke)
-        rbcontrollere1.AddControl(cbdaresuspca)
-        rbcontrollere1.AddControl(txtdaredescri)
-        rbcontrollere1.AddControl(txtdareother)
+        rbdarenrmlnoController.AddControl(cbdareanalpa)
+        rbdarenrmlnoController.AddControl(cbdareindura)
+        rbdarenrmlnoController.AddControl(cbdarewarty)
+        rbdarenrmlnoController.AddControl(cbdareulcer)
+        rbdarenrmlnoController.AddControl(cbdaregranul)
+        rbdarenrmlnoController.AddControl(cbdarehardma)
+        rbdarenrmlnoController.AddControl(cbdarethicke)
+        rbdarenrmlnoController.AddControl(cbdaresuspca)
+        rbdarenrmlnoController.AddControl(txtdaredescri)
+        rbdarenrmlnoController.AddControl(txtdareother)
 
-        Dim rbcontrolleraca1 As RBController
-        rbcontrolleraca1 = New RBController(New List(Of RadioButton) From {Me.rbhraadno},
+        Dim rbhraadnoController As RBController
+        rbhraadnoController = New RBController(New List(Of RadioButton) From {Me.rbhraadno},
                                            New List(Of RadioButton) From {Me.rbhraadyes})
-        rbcontrolleraca1.AddControl(cbhraadswell)
-        rbcontrolleraca1.AddControl(cbhraadstool)
-        rbcontrolleraca1.AddControl(cbhraadbleed)
-        rbcontrolleraca1.AddControl(cbhraadhemor)
-        rbcontrolleraca1.AddControl(cbhraadpaint)
-        rbcontrolleraca1.AddControl(cbhraadprola)
-        rbcontrolleraca1.AddControl(cbhraaddiffu)
-        rbcontrolleraca1.AddControl(txthraadother)
+        rbhraadnoController.AddControl(cbhraadswell)
+        rbhraadnoController.AddControl(cbhraadstool)
+        rbhraadnoController.AddControl(cbhraadbleed)
+        rbhraadnoController.AddControl(cbhraadhemor)
+        rbhraadnoController.AddControl(cbhraadpaint)
+        rbhraadnoController.AddControl(cbhraadprola)
+        rbhraadnoController.AddControl(cbhraaddiffu)
+        rbhraadnoController.AddControl(txthraadother)
 
-        Dim rbcontrollermc1 As RBController
+        Dim rbosigcfnoController As RBController
         ' An empty first list means only rbosigcfno is tied to the group. The flag pattern differs
         ' from the yes controller below, so the two controllers act on different subsets of
         ' GroupBox11.
-        rbcontrollermc1 = New RBController(New List(Of RadioButton),
+        rbosigcfnoController = New RBController(New List(Of RadioButton),
                                            New List(Of RadioButton) From {Me.rbosigcfno})
-        rbcontrollermc1.AddControlsFromGroupBox(GroupBox11, True, True, True, True, True, True, True, True)
+        rbosigcfnoController.AddControlsFromGroupBox(GroupBox11, True, True, True, True, True, True, True, True)
 
-        Dim rbcontrollermc2 As RBController
-        rbcontrollermc2 = New RBController(New List(Of RadioButton) From {Me.rbosigcfyes},
+        Dim rbosigcfyesController As RBController
+        rbosigcfyesController = New RBController(New List(Of RadioButton) From {Me.rbosigcfyes},
                                            New List(Of RadioButton))
-        rbcontrollermc2.AddControlsFromGroupBox(GroupBox11, True, True, False, False, False, False, False, True)
+        rbosigcfyesController.AddControlsFromGroupBox(GroupBox11, True, True, False, False, False, False, False, True)
 
-        Dim rbcontrollermcgb1 As RBController
+        Dim cbosigcfhemController As RBController
         ' These controllers are keyed on checkboxes rather than radio buttons. Each ticked finding
         ' governs the detail controls inside its own group box.
-        rbcontrollermcgb1 = New RBController(New List(Of CheckBox) From {Me.cbosigcfhem},
+        cbosigcfhemController = New RBController(New List(Of CheckBox) From {Me.cbosigcfhem},
                                              New List(Of CheckBox))
-        rbcontrollermcgb1.AddControlsFromGroupBox(GroupBox13, False, False, True, True, False, False, False, True)
+        cbosigcfhemController.AddControlsFromGroupBox(GroupBox13, False, False, True, True, False, False, False, True)
 
-        Dim rbcontrollermcgb2 As RBController
-        rbcontrollermcgb2 = New RBController(New List(Of CheckBox) From {Me.cbosigcffis},
+        Dim cbosigcffisController As RBController
+        cbosigcffisController = New RBController(New List(Of CheckBox) From {Me.cbosigcffis},
                                              New List(Of CheckBox))
-        rbcontrollermcgb2.AddControlsFromGroupBox(GroupBox14, False, False, True, True, False, False, False, True)
+        cbosigcffisController.AddControlsFromGroupBox(GroupBox14, False, False, True, True, False, False, False, True)
 
-        Dim rbcontrollermcgb3 As RBController
-        rbcontrollermcgb3 = New RBController(New List(Of CheckBox) From {Me.cbosigcffst},
+        Dim cbosigcffstController As RBController
+        cbosigcffstController = New RBController(New List(Of CheckBox) From {Me.cbosigcffst},
                                              New List(Of CheckBox))
-        rbcontrollermcgb3.AddControlsFromGroupBox(GroupBox15, False, False, True, True, False, False, False, True)
+        cbosigcffstController.AddControlsFromGroupBox(GroupBox15, False, False, True, True, False, False, False, True)
 
-        Dim rbcontrollermcgb4 As RBController
-        rbcontrollermcgb4 = New RBController(New List(Of CheckBox) From {Me.cbosigcfscr},
+        Dim cbosigcfscrController As RBController
+        cbosigcfscrController = New RBController(New List(Of CheckBox) From {Me.cbosigcfscr},
                                              New List(Of CheckBox))
-        rbcontrollermcgb4.AddControlsFromGroupBox(GroupBox18, False, False, True, True, False, False, False, True)
+        cbosigcfscrController.AddControlsFromGroupBox(GroupBox18, False, False, True, True, False, False, False, True)
 
-        Dim rbcontrollermcgb5 As RBController
-        rbcontrollermcgb5 = New RBController(New List(Of CheckBox) From {Me.cbosigcfhsv},
+        Dim cbosigcfhsvController As RBController
+        cbosigcfhsvController = New RBController(New List(Of CheckBox) From {Me.cbosigcfhsv},
                                              New List(Of CheckBox))
-        rbcontrollermcgb5.AddControlsFromGroupBox(GroupBox17, False, False, True, True, False, False, False, True)
+        cbosigcfhsvController.AddControlsFromGroupBox(GroupBox17, False, False, True, True, False, False, False, True)
 
-        Dim rbcontrollermcgb6 As RBController
-        rbcontrollermcgb6 = New RBController(New List(Of CheckBox) From {Me.cbosigcfexc},
+        Dim cbosigcfexcController As RBController
+        cbosigcfexcController = New RBController(New List(Of CheckBox) From {Me.cbosigcfexc},
                                              New List(Of CheckBox))
-        rbcontrollermcgb6.AddControlsFromGroupBox(GroupBox16, False, False, True, True, False, False, False, True)
+        cbosigcfexcController.AddControlsFromGroupBox(GroupBox16, False, False, True, True, False, False, False, True)
 
-        Dim rbcontrollermcgb7 As RBController
-        rbcontrollermcgb7 = New RBController(New List(Of CheckBox) From {Me.cbosigcfoth},
+        Dim cbosigcfothController As RBController
+        cbosigcfothController = New RBController(New List(Of CheckBox) From {Me.cbosigcfoth},
                                              New List(Of CheckBox))
-        rbcontrollermcgb7.AddControlsFromGroupBox(GroupBox19, False, False, True, True, False, False, False, True)
+        cbosigcfothController.AddControlsFromGroupBox(GroupBox19, False, False, True, True, False, False, False, True)
 
-        Dim rbcontrollermcgb8 As RBController
-        rbcontrollermcgb8 = New RBController(New List(Of CheckBox) From {Me.cbosigcfbl},
+        Dim cbosigcfblController As RBController
+        cbosigcfblController = New RBController(New List(Of CheckBox) From {Me.cbosigcfbl},
                                              New List(Of CheckBox))
-        rbcontrollermcgb8.AddControlsFromGroupBox(GroupBox25, False, False, True, True, False, False, False, True)
+        cbosigcfblController.AddControlsFromGroupBox(GroupBox25, False, False, True, True, False, False, False, True)
 
-        Dim rbcontrollersignb1 As RBController
-        rbcontrollersignb1 = New RBController(New List(Of RadioButton) From {Me.rbanswn},
+        Dim rbanswnController As RBController
+        rbanswnController = New RBController(New List(Of RadioButton) From {Me.rbanswn},
                                               New List(Of RadioButton) From {Me.rbanswy})
-        rbcontrollersignb1.AddControl(txtansspec)
+        rbanswnController.AddControl(txtansspec)
 
         ' Runs after every controller is registered, so the variation settings come after the
         ' controllers' own setup.
@@ -230,7 +229,7 @@ Partial Public Class frmASFORM
         SOAnnotationChartControl1.changeDescriptorImageHeaderText(createHeaderText(txtstudyid.Text, mtxtdate.Text))
     End Sub
 
-    Private Sub mtxtdate_TextChanged(sender As Object, e As EventArgs) Handles mtxtdate.ValueChanged
+    Private Sub mtxtdate_ValueChanged(sender As Object, e As EventArgs) Handles mtxtdate.ValueChanged
         SOAnnotationChartControl1.changeDescriptorImageHeaderText(createHeaderText(txtstudyid.Text, mtxtdate.Text))
     End Sub
 
@@ -261,7 +260,6 @@ Partial Public Class frmASFORM
         ' A fresh key for every editor launch also registers the editor in Forms under that key.
         Dim formKey As String = CStr(g_ManagerApplication.SystemUtility.CreateGRI)
 
-        '1.3090.	Annotation - Removal Buttons for HRAD Form Annotation controls
         form.Key = formKey
         form.LaunchingDocID = Me.Key
         AddHandler form.Closing, AddressOf mdlMain.Closing

@@ -29,8 +29,7 @@ Partial Public Class frmASFORM1
             Execute("UPDATE ASFORM1 SET mtxttglate = " & dateLiteral(Me.mtxttglate.Text, False) & " WHERE doc_id=?", Key)
             Execute("UPDATE ASFORM1 SET idiagram = " & SOAnnotationChartControl1.getDiagramIndex.ToString & " WHERE doc_id=?", Key)
 
-            Dim Output As String = SOAnnotationChartControl1.getSerializedAnnotations()
-            SaveAnnotationsToFile(rsData, Output, "ASFORM1", Key, "annotation")
+            SaveAnnotationsToFile(rsData, SOAnnotationChartControl1.getSerializedAnnotations(), "ASFORM1", Key, "annotation")
             Execute("UPDATE ASFORM1 SET annsummary = ? WHERE doc_id=?", SOAnnotationChartControl1.getClinicalDescriptors(), Key)
             AllAnnotationsDAL.AddDoc(Key, "ASFORM1", SOAnnotationChartControl1, True)
             Dim annotationToSave As SOAnnotationChart.AnnotationList = SOAnnotationChartControl1.getAnnotationList()

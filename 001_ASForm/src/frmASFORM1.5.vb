@@ -100,28 +100,28 @@ Partial Public Class frmASFORM1
                                                        New List(Of CheckBox))
         cbosigcfblController.AddControlsFromGroupBox(GroupBox25, False, False, True, True, False, False, False, True)
 
-        Dim rblchngsyesController As New RBController(New List(Of RadioButton) From {rblchngno}, _
+        Dim rblchngnoController As New RBController(New List(Of RadioButton) From {rblchngno}, _
                New List(Of RadioButton) From {rblchngyes})
-        rblchngsyesController.AddControl(txtlchngs)
-        Dim rbptacyesController As New RBController(New List(Of RadioButton) From {rbptacno}, _
+        rblchngnoController.AddControl(txtlchngs)
+        Dim rbptacnoController As New RBController(New List(Of RadioButton) From {rbptacno}, _
                New List(Of RadioButton) From {rbptacyes})
-        rbptacyesController.AddControl(txtptother)
-        Dim rbptayesController As New RBController(New List(Of RadioButton) From {rbptaano}, _
+        rbptacnoController.AddControl(txtptother)
+        Dim rbptaanoController As New RBController(New List(Of RadioButton) From {rbptaano}, _
                New List(Of RadioButton) From {rbptaayes})
-        rbptayesController.AddControl(txtptaspec)
+        rbptaanoController.AddControl(txtptaspec)
 
-        Dim rbpthayesController As New RBController(New List(Of RadioButton) From {rbpthano}, _
+        Dim rbpthanoController As New RBController(New List(Of RadioButton) From {rbpthano}, _
                New List(Of RadioButton) From {rbpthayes})
-        rbpthayesController.AddControl(txtpthaspe)
+        rbpthanoController.AddControl(txtpthaspe)
 
         Dim rbpttenoController As New RBController(New List(Of RadioButton) From {rbptteno}, _
                New List(Of RadioButton) From {rbptteyes})
         rbpttenoController.AddControl(txtpttespe)
 
         ' Unlike the neighbouring groups, rbptcyes is in the first list and rbptcno in the second.
-        Dim rbptcnoController As New RBController(New List(Of RadioButton) From {rbptcyes}, _
+        Dim rbptcyesController As New RBController(New List(Of RadioButton) From {rbptcyes}, _
                New List(Of RadioButton) From {rbptcno})
-        rbptcnoController.AddControl(txtptcspec)
+        rbptcyesController.AddControl(txtptcspec)
 
 
         Dim rbcadnoController As New RBController(New List(Of RadioButton) From {rbcadno}, _
@@ -241,13 +241,13 @@ Partial Public Class frmASFORM1
         ' "/" gives a Double here, and storing it in an Integer rounds half to even. (37-22)/2 =
         ' 7.5 becomes 8, (87-22)/2 = 32.5 becomes 32, and (99-22)/2 = 38.5 becomes 38.
         Dim bidTextBox_left As Integer = (gbBIDContainer.Width - bidTextbox.Width) / 2
-        bidTextbox.Left = Int32.Parse(bidTextBox_left.ToString)
+        bidTextbox.Left = bidTextBox_left
         Dim histoTextbox_left As Integer = (gbHistoContainer.Width - histoTextbox.Width) / 2
-        histoTextbox.Left = Int32.Parse(histoTextbox_left.ToString)
+        histoTextbox.Left = histoTextbox_left
         Dim indexTextbox_left As Integer = (gbIndexContainer.Width - indexTextbox.Width) / 2
-        indexTextbox.Left = Int32.Parse(indexTextbox_left.ToString)
+        indexTextbox.Left = indexTextbox_left
         Dim indexNumberTextbox_left As Integer = (gbIndexNumberContainer.Width - indexNumberTextbox.Width) / 2
-        indexNumberTextbox.Left = Int32.Parse(indexNumberTextbox_left.ToString)
+        indexNumberTextbox.Left = indexNumberTextbox_left
 
         bidTextbox.Text = data.BiopsyID
         histoTextbox.Text = data.Histology
@@ -293,18 +293,18 @@ Partial Public Class frmASFORM1
     ''' open, and the form then stays open.
     ''' </summary>
     Public Function AddDoc() As Boolean
-        Dim objfld, objflds, objSharedFld
+        Dim objDoc, objDocs, objFolder
         Dim rs As New RecordsetClass
         If Not (g_ManagerApplication Is Nothing) AndAlso g_ManagerApplication.AllFolders.Folder.IsOpen Then
-            objSharedFld = g_ManagerApplication.AllFolders.Folder
+            objFolder = g_ManagerApplication.AllFolders.Folder
 
-            objflds = objSharedFld.documents
+            objDocs = objFolder.documents
             ' Key is the same value later stored in DOC_ID, and UpdateDoc finds the row again by
             ' it.
-            objfld = objflds.Add(Key, "ASFORM1", "", "HRA Randomization Visit")
-            If Not objfld Is Nothing Then
+            objDoc = objDocs.Add(Key, "ASFORM1", "", "HRA Randomization Visit")
+            If Not objDoc Is Nothing Then
                 ' flush runs before fld_id is read into the new row.
-                objfld.flush()
+                objDoc.flush()
                 Try
                     ' A recordset takes its cursor location from the connection when it opens, so
                     ' this must come before Open. It also applies to every later recordset opened
@@ -314,7 +314,7 @@ Partial Public Class frmASFORM1
                     ' FLD_ID and DOC_ID are saved first with their own Update. The open recordset,
                     ' still on the new row, then goes to the UpdateDoc(rs) overload.
                     rs.AddNew()
-                    rs.Fields("FLD_ID").Value = objfld.fld_id
+                    rs.Fields("FLD_ID").Value = objDoc.fld_id
 
                     rs.Fields("DOC_ID").Value = Key
                     rs.Update()

@@ -61,7 +61,7 @@ Partial Public Class frmASFORM1
                     intTime = Format(myDate, "yymmdd")
                     ' The hex of the current millisecond (0 to 999, at most "3E7") is appended, so
                     ' a retry a moment later produces a different name.
-                    hexTime = Hex(intTime) & Hex(CLng(Replace(Date.Now.Millisecond, ".", "")))
+                    hexTime = Hex(intTime) & Hex(Date.Now.Millisecond)
                     filename = myImage.abslocation & hexTime
                     ' The loop repeats until no .jpg with this name exists, so an existing file is
                     ' never overwritten.
@@ -129,69 +129,69 @@ Partial Public Class frmASFORM1
         SOAnnotationChartControl1.changeDescriptorImageHeaderText(createHeaderText(txtstudyid.Text, mtxtdate.Text))
     End Sub
 
-    Private Sub mtxtdate_TextChanged(sender As Object, e As EventArgs) Handles mtxtdate.ValueChanged
+    Private Sub mtxtdate_ValueChanged(sender As Object, e As EventArgs) Handles mtxtdate.ValueChanged
         SOAnnotationChartControl1.changeDescriptorImageHeaderText(createHeaderText(txtstudyid.Text, mtxtdate.Text))
     End Sub
 
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim GRI As New frmLesionInput
-        Dim SelectedModel As SOAnnotationChartControl.SOAnnotationChartControl.CytologyFields
+        Dim form As New frmLesionInput
+        Dim cytologyData As SOAnnotationChartControl.SOAnnotationChartControl.CytologyFields
         Dim sz As String
-        Dim IncGRI As String = mdlMain.g_ManagerApplication.SystemUtility.CreateGRI
-        GRI.Key = IncGRI
-        GRI.LaunchingDocID = Key
-        AddHandler GRI.Closing, AddressOf mdlMain.Closing
+        Dim formKey As String = mdlMain.g_ManagerApplication.SystemUtility.CreateGRI
+        form.Key = formKey
+        form.LaunchingDocID = Key
+        AddHandler form.Closing, AddressOf mdlMain.Closing
 
-        GRI.soannOptions.Options.ShowSelectTool = True
-        GRI.soannOptions.Options.ShowLesionTool = True
-        GRI.soannOptions.Options.ShowAutoRevert = False
-        GRI.soannOptions.Options.ShowBiopsyTool = True
-        GRI.soannOptions.Options.ShowColorTool = True
-        GRI.soannOptions.Options.ShowDrawTool = True
-        GRI.soannOptions.Options.ShowInjuryTool = True
-        GRI.soannOptions.Options.ShowLineThickness = True
-        GRI.soannOptions.Options.ShowMarkerTool = True
-        GRI.soannOptions.Options.ShowRectangleTool = True
-        GRI.soannOptions.Options.ShowTextTool = True
+        form.soannOptions.Options.ShowSelectTool = True
+        form.soannOptions.Options.ShowLesionTool = True
+        form.soannOptions.Options.ShowAutoRevert = False
+        form.soannOptions.Options.ShowBiopsyTool = True
+        form.soannOptions.Options.ShowColorTool = True
+        form.soannOptions.Options.ShowDrawTool = True
+        form.soannOptions.Options.ShowInjuryTool = True
+        form.soannOptions.Options.ShowLineThickness = True
+        form.soannOptions.Options.ShowMarkerTool = True
+        form.soannOptions.Options.ShowRectangleTool = True
+        form.soannOptions.Options.ShowTextTool = True
 
-        Forms.Add(IncGRI, GRI)
-        ' Also need to pass diagramIndex and soannOptions.Diagrams to the new GRI form
+        Forms.Add(formKey, form)
+        ' Also need to pass diagramIndex and soannOptions.Diagrams to the new form
         sz = SOAnnotationChartControl1.getSerializedAnnotations
 
         ' Diagrams, index and annotations are copied only when this form already has annotations.
         ' Otherwise the dialog opens with its own defaults.
         If Not String.IsNullOrEmpty(sz) Then
-            GRI.diagramIndex = _diagramIndex
-            GRI.soannOptions.Diagrams = diagramList.Diagrams
-            GRI.SoAnnotationChartControl1.setSerializedAnnotations(sz, False, False)
-            GRI.SoAnnotationChartControl1.isNewDoc = NewDoc
-            GRI.SoAnnotationChartControl1.isInTreatmentArm = True
+            form.diagramIndex = _diagramIndex
+            form.soannOptions.Diagrams = diagramList.Diagrams
+            form.SoAnnotationChartControl1.setSerializedAnnotations(sz, False, False)
+            form.SoAnnotationChartControl1.isNewDoc = NewDoc
+            form.SoAnnotationChartControl1.isInTreatmentArm = True
         End If
 
-        SelectedModel = SOAnnotationChartControl1.getCytologyFields()
+        cytologyData = SOAnnotationChartControl1.getCytologyFields()
 
-        If Not SelectedModel Is Nothing Then
-            GRI.SoAnnotationChartControl1.setCytologyFields(SelectedModel)
+        If Not cytologyData Is Nothing Then
+            form.SoAnnotationChartControl1.setCytologyFields(cytologyData)
         End If
 
         ' On OK, locked and orange-red annotations are removed and this form adopts the dialog's
         ' chart control and diagram index. On any other result the current chart is kept.
-        If GRI.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            GRI.SoAnnotationChartControl1.getSOAnnotationChartInstance.DeleteAllLockedAndOrangeRedAnnotations()
-            SOAnnotationChartControl1 = GRI.SoAnnotationChartControl1
+        If form.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            form.SoAnnotationChartControl1.getSOAnnotationChartInstance.DeleteAllLockedAndOrangeRedAnnotations()
+            SOAnnotationChartControl1 = form.SoAnnotationChartControl1
             _diagramIndex = SOAnnotationChartControl1.getDiagramIndex()
         End If
-        GRI = Nothing
+        form = Nothing
     End Sub
 
     Private Sub txtVisitNumber_KeyUp(ByVal sender As Object,
         ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtVisitNumber.KeyUp
-        Dim isnumeric As Integer
+        Dim result As Integer
 
         ' Any text that does not parse as an Integer is cleared, including values outside the
         ' Integer range.
-        If Integer.TryParse(txtVisitNumber.Text, isnumeric) = False Then
+        If Integer.TryParse(txtVisitNumber.Text, result) = False Then
             txtVisitNumber.Text = ""
         End If
     End Sub
