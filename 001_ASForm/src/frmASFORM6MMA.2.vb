@@ -38,7 +38,7 @@ Partial Public Class frmASFORM6MMA
         SOAnnotationChartControl1.changeDescriptorImageHeaderText(mdlMain.createHeaderText(txtstudyid.Text, mtxtdate.Text))
     End Sub
 
-    Private Sub mtxtdate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mtxtdate.ValueChanged
+    Private Sub mtxtdate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mtxtdate.ValueChanged
         SOAnnotationChartControl1.changeDescriptorImageHeaderText(mdlMain.createHeaderText(txtstudyid.Text, mtxtdate.Text))
     End Sub
 

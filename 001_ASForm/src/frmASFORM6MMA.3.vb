@@ -52,7 +52,7 @@ Partial Public Class frmASFORM6MMA
                     Dim textIdTImeStamp As Date = Now
                     textIdTImeStampInt = Format(textIdTImeStamp, "yymmdd")
                     textIdTImeStampString = Hex(textIdTImeStampInt)
-                    appendString = Hex(Replace(Date.Now.Millisecond, ".", ""))
+                    appendString = Hex(Date.Now.Millisecond)
                     docname = textIdTImeStampString & appendString
                     path = doc.abslocation & docname
                     directoryExists = File.Exists(path & ".jpg")
@@ -101,7 +101,7 @@ Partial Public Class frmASFORM6MMA
             gcn_SO.CursorLocation = CursorLocationEnum.adUseClient
             ' The final argument 2 is adCmdTable, so the table is opened directly rather than
             ' through a query.
-            CmdRst.Open("ASFORM6MMA", gcn_SO, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic, 2)
+            CmdRst.Open("ASFORM6MMA", gcn_SO, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdTable)
             ' A new record starts on the diagram set from getLastDiagramIndex, with 3 passed in.
             ' An existing record uses its stored idiagram instead.
             Dim lastDiagramIndex As Integer = getLastDiagramIndex(3, "ASFORM6MMA")

@@ -79,7 +79,7 @@ Partial Public Class frmASFORM6MTA
     ''' <param name="sender">(System awarded argument)</param>
     ''' <param name="e">(System awarded argument)</param>
     ''' <remarks>Calls a function to universally set header text for diagrams</remarks>
-    Private Sub mtxtdate_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mtxtdate.ValueChanged
+    Private Sub mtxtdate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mtxtdate.ValueChanged
         ' This wires to ValueChanged, not TextChanged, and rebuilds the header the same way as the
         ' study ID handler.
         Me.SOAnnotationChartControl1.changeDescriptorImageHeaderText(createHeaderText(Me.txtstudyid.Text, Me.mtxtdate.Text))

@@ -23,7 +23,7 @@ Partial Public Class frmASFORM6MTA
                 ' it later use it too.
                 gcn_SO.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 ' Option 2 is adCmdTable, so the table is opened by name.
-                rsTemp.Open("ASFORM6MTA", gcn_SO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, 2)
+                rsTemp.Open("ASFORM6MTA", gcn_SO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdTable)
                 rsTemp.AddNew()
                 ' This links the new record to the folder of the document just added.
                 rsTemp.Fields("FLD_ID").Value = ObjDoc.fld_id

@@ -60,7 +60,7 @@ Public Class frmASFORMCHRR
                     ' 3 is adUseClient. In Open, the arguments 1, 3 and 2 are adOpenKeyset,
                     ' adLockOptimistic and adCmdTable.
                     gcn_SO.CursorLocation = 3
-                    rsNew.Open("ASFORMCHRR", gcn_SO, 1, 3, 2)
+                    rsNew.Open("ASFORMCHRR", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdTable)
                     ' The row holding FLD_ID and DOC_ID must exist before UpdateDoc(rsNew) runs.
                     ' Every statement there matches rows by doc_id, so without this row they would
                     ' change nothing.
@@ -281,7 +281,7 @@ Public Class frmASFORMCHRR
         If NewDoc Then
             rsData = New ADODB.RecordsetClass
             gcn_SO.CursorLocation = 3
-            rsData.Open("ASFORMCHRR", gcn_SO, 1, 3, 2)
+            rsData.Open("ASFORMCHRR", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdTable)
         Else
             With cmd
                 .ActiveConnection = gcn_SO

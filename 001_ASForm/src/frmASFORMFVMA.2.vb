@@ -27,7 +27,7 @@ Partial Public Class frmASFORMFVMA
     ''' Handles ValueChanged despite its name. Both handlers build the header from both fields, so
     ''' changing either one keeps it current.
     ''' </summary>
-    Private Sub mtxtdate_TextChanged(sender As System.Object, e As System.EventArgs) Handles mtxtdate.ValueChanged
+    Private Sub mtxtdate_ValueChanged(sender As System.Object, e As System.EventArgs) Handles mtxtdate.ValueChanged
 
         SOAnnotationChartControl1.changeDescriptorImageHeaderText(createHeaderText(txtstudyid.Text, mtxtdate.Text))
 
@@ -426,7 +426,7 @@ Partial Public Class frmASFORMFVMA
                 gcn_SO.CursorLocation = 3
                 ' In ADO terms this opens the table directly (2 = adCmdTable) with a keyset cursor
                 ' (1) and optimistic locking (3), which AddNew and Update need.
-                _rs.Open("ASFORMFVMA", gcn_SO, 1, 3, 2)
+                _rs.Open("ASFORMFVMA", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdTable)
                 _rs.AddNew()
                 ' fld_id ties the table row to the folder holding the document; it is read after
                 ' the flush above.
@@ -465,7 +465,7 @@ Partial Public Class frmASFORMFVMA
             ' Single quotes in Key are doubled so the value stays inside the SQL string literal; a
             ' key of O'Neil is sent as 'O''Neil'. The row is looked up by the same Key that AddDoc
             ' stored in DOC_ID.
-            _rs.Open("select * from ASFORMFVMA where DOC_ID='" & Replace(Key, "'", "''") & "'", gcn_SO, 1, 3)
+            _rs.Open("select * from ASFORMFVMA where DOC_ID='" & Replace(Key, "'", "''") & "'", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
             If Not _rs.EOF Then
 

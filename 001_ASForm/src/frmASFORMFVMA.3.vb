@@ -42,7 +42,7 @@ Partial Public Class frmASFORMFVMA
                     Dim CurrentDateTime As Date = Now
                     AccessionID = Format(CurrentDateTime, "yymmdd")
                     sHexAccessionID = Hex(AccessionID)
-                    sHexAccessionID &= Hex(CLng(Replace(DateTime.Now.Millisecond, ".", "")))
+                    sHexAccessionID &= Hex(DateTime.Now.Millisecond)
 
                     'location
                     path = NewDocument.abslocation & sHexAccessionID

@@ -29,7 +29,7 @@ Partial Class frmASFORMFVMA
             ' CursorLocation is set on the shared connection, so it also applies to recordsets
             ' opened on gcn_SO after this point.
             gcn_SO.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            dbSO.Open("ASFORMFVMA", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic, 2)
+            dbSO.Open("ASFORMFVMA", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdTable)
             lastDiagram = getLastDiagramIndex(3, "ASFORMFVMA")
             setDiagramsOnChartControl(lastDiagram)
             defaultDateToToday()

@@ -48,7 +48,7 @@ Partial Public Class frmASFORMIVATA
     ''' <summary>
     ''' Despite its name, this runs on mtxtdate.ValueChanged, not TextChanged.
     ''' </summary>
-    Private Sub mtxtdate_TextChanged(sender As Object, e As System.EventArgs) Handles mtxtdate.ValueChanged
+    Private Sub mtxtdate_ValueChanged(sender As Object, e As System.EventArgs) Handles mtxtdate.ValueChanged
         SOAnnotationChartControl1.changeDescriptorImageHeaderText(createHeaderText(txtstudyid.Text, mtxtdate.Text))
     End Sub
 

@@ -34,7 +34,7 @@ Partial Public Class frmASFORMIVATA
                 Do
                     Dim dat = DateAndTime.Now
                     T = Format(dat, "yymmdd")
-                    r = Hex(T) & Hex(CLng(Replace(DateTime.Now.Millisecond, ".", "")))
+                    r = Hex(T) & Hex(DateTime.Now.Millisecond)
                     strPath = objDocument.abslocation & r
                 Loop While IO.File.Exists(strPath & ".jpg")
                 image.Save(strPath & ".jpg")

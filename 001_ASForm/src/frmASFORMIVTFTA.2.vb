@@ -31,7 +31,7 @@ Partial Public Class frmASFORMIVTFTA
     ''' Despite its name, this handler runs on ValueChanged. Both handlers build the header from the
     ''' same two fields, so a change to either one keeps it current.
     ''' </summary>
-    Private Sub mtxtdate_TextChanged(sender As Object, e As EventArgs) Handles mtxtdate.ValueChanged
+    Private Sub mtxtdate_ValueChanged(sender As Object, e As EventArgs) Handles mtxtdate.ValueChanged
         SOAnnotationChartControl1.changeDescriptorImageHeaderText(createHeaderText(txtstudyid.Text, mtxtdate.Text))
     End Sub
 

@@ -32,7 +32,7 @@ Partial Public Class frmASFORMIVTFTA
                     ImageFileNumber = CLng(Format(CurrentDate, "yymmdd"))
                     ' Appends the millisecond in hex, e.g. 255 gives "FF"; the loop retries until
                     ' no such .jpg exists.
-                    ImageFileHEX = Hex(ImageFileNumber) & Hex(CLng(Replace(Date.Now.Millisecond, ".", "")))
+                    ImageFileHEX = Hex(ImageFileNumber) & Hex(Date.Now.Millisecond)
                     FileName = ImageDocument.abslocation & ImageFileHEX
                 Loop While System.IO.File.Exists(FileName & ".jpg")
                 image.Save(FileName & ".jpg")
