@@ -55,10 +55,10 @@ Public Class ASFormInstaller
     ''' </summary>
     Public Function GetSettingsINIPath() As String
         Dim pathINI As String = ""
-        Dim stateFolder As String = asformEXEFileInfo.DirectoryName
+        Dim assemblyFolder As String = asformEXEFileInfo.DirectoryName
 
-        If Directory.Exists(stateFolder) Then
-            pathINI = Path.Combine(stateFolder, "settings.ini")
+        If Directory.Exists(assemblyFolder) Then
+            pathINI = Path.Combine(assemblyFolder, "settings.ini")
             If File.Exists(pathINI) = False Then
                 pathINI = "C:\users\public\second opinion\settings.ini"
                 If File.Exists(pathINI) = False Then
@@ -391,14 +391,14 @@ Public Class ASFormInstaller
 
     Private Function EditRegistryByFile(ByVal file As String) As Boolean
         'Check if file is for proper bit architecture, and run it if true.
-        Dim strRegKeyPath As String = ""
+        Dim strRegFileName As String = ""
         Try
 
 
             Dim KeyExtension As String = If(Environment.Is64BitOperatingSystem, "_x64", "_x32")
 
-            strRegKeyPath = Dir(file)
-            If strRegKeyPath.ToLower.Contains(KeyExtension) Then
+            strRegFileName = Dir(file)
+            If strRegFileName.ToLower.Contains(KeyExtension) Then
                 Dim myProcess As New Process
                 Dim startInfo As New ProcessStartInfo()
                 startInfo.FileName = "regedit"

@@ -26,8 +26,7 @@ Module AllAnnotationsDAL
         End If
       Else
         strWhere = ".NOT.DELETED().AND.FLD_ID='" & fld_id & "'"
-        Dim oRealFolderFinder As Object = g_ManagerApplication.NewFoldersQuery(strWhere, "DESCRIPT")
-        returnobject = oRealFolderFinder
+        returnobject = g_ManagerApplication.NewFoldersQuery(strWhere, "DESCRIPT")
         Try
           ' A negative result means no folder matched, and newfolder stays Nothing. A failed
           ' lookup returns without creating anything.
@@ -48,8 +47,8 @@ Module AllAnnotationsDAL
           ' missing, and a new document is created.
           Dim newdocument As Object = newdocuments.Locate("Ann Manager", 1)
 
-          Dim GRI As String = newdocument.Descript
-          If String.IsNullOrEmpty(GRI) Then
+          Dim description As String = newdocument.Descript
+          If String.IsNullOrEmpty(description) Then
             bCreate = True
           End If
         Catch ex As System.Exception

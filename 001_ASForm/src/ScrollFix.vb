@@ -23,7 +23,7 @@ Public Class ScrollFix
     End Sub
 
     Private Sub wheel(ByVal sender As Object, ByVal e As MouseEventArgs)
-        Dim steps As Integer = vScroll.SmallChange * SystemInformation.MouseWheelScrollLines * e.Delta \ 120
+        Dim steps As Integer = vScroll.SmallChange * SystemInformation.MouseWheelScrollLines * e.Delta \ SystemInformation.MouseWheelScrollDelta
         vScroll.Value = Math.Max(vScroll.Minimum, Math.Min(vScroll.Maximum - vScroll.LargeChange + 1, vScroll.Value - steps))
         If TypeOf e Is HandledMouseEventArgs Then CType(e, HandledMouseEventArgs).Handled = True
     End Sub

@@ -148,14 +148,14 @@ Public Class SoManager
 
             Case "Open"
                 Try
-                    Dim floodFile As New clsUtil
-                    floodFile.Doc = doc
+                    Dim opener As New clsUtil
+                    opener.Doc = doc
                     
-                    floodFile.action = action
-                    floodFile.params = params
+                    opener.action = action
+                    opener.params = params
                     ' The document opens on its own thread. For "Open" the method returns False
                     ' without waiting. Any other action returns True.
-                    Dim th As New System.Threading.Thread(AddressOf floodFile.Open_Document)
+                    Dim th As New System.Threading.Thread(AddressOf opener.Open_Document)
                     th.Start()
                     Return False
                 Catch ex As Exception

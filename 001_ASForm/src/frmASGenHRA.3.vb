@@ -170,7 +170,7 @@ Partial Public Class frmASGenHRA
         mtxtdate.Value = DateTime.Today
         ' The handler is called directly because ValueChanged does not fire when the picker
         ' already holds today's value. The diagram header would then miss the date.
-        mtxtdate_TextChanged(mtxtdate, New System.EventArgs)
+        mtxtdate_ValueChanged(mtxtdate, New System.EventArgs)
     End Sub
     Private Sub startOnStudyID()
         txtstudyid.Select()
@@ -201,10 +201,10 @@ Partial Public Class frmASGenHRA
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles ValueChanged. Like the study-id handler, it rebuilds the
-    ''' header from both fields so either edit keeps the header in step.
+    ''' Like the study-id handler, it rebuilds the header from both fields so either edit keeps the
+    ''' header in step.
     ''' </summary>
-    Private Sub mtxtdate_TextChanged(sender As Object, e As EventArgs) Handles mtxtdate.ValueChanged
+    Private Sub mtxtdate_ValueChanged(sender As Object, e As EventArgs) Handles mtxtdate.ValueChanged
         Me.SOAnnotationChartControl1.changeDescriptorImageHeaderText(createHeaderText(Me.txtstudyid.Text, Me.mtxtdate.Text))
     End Sub
 

@@ -39,9 +39,9 @@ Partial Public Class frmASGenHRA
         Do
           Dim datenow As Long
           Dim dateHex As String
-          Dim strdate As Date = Now
-          datenow = Format(strdate, "yymmdd")
-          dateHex = Hex(datenow) & Hex(CLng(Replace(Date.Now.Millisecond, ".", "")))
+          Dim stamp As Date = Now
+          datenow = Format(stamp, "yymmdd")
+          dateHex = Hex(datenow) & Hex(Date.Now.Millisecond)
 
           ImageName = NewImage.abslocation & dateHex
         Loop Until File.Exists(ImageName & ".jpg") = False

@@ -88,11 +88,7 @@ Public Class frmLesionInput
             End If
         End If
 
-        Dim i As Integer = -1
-
-        i = launchColumn + 1
-
-        Return i
+        Return launchColumn + 1
     End Function
 
     Private Sub btnShowPreviousLesions_Click(sender As System.Object, e As System.EventArgs) Handles btnShowPreviousLesions.Click
@@ -107,24 +103,24 @@ Public Class frmLesionInput
             If index > -1 Then
                 ' The form is shown minimized and then hidden so that its Load runs and fills
                 ' ListBox1 before it is read.
-                Dim sourceCC As New frmAnnManager()
-                sourceCC.Visible = False
-                sourceCC.WindowState = FormWindowState.Minimized
-                sourceCC.Show()
-                sourceCC.Hide()
+                Dim annManager As New frmAnnManager()
+                annManager.Visible = False
+                annManager.WindowState = FormWindowState.Minimized
+                annManager.Show()
+                annManager.Hide()
 
-                If sourceCC.ListBox1.Items.Count > 0 Then
-                    sourceCC.ListBox1.SelectedIndex = index
+                If annManager.ListBox1.Items.Count > 0 Then
+                    annManager.ListBox1.SelectedIndex = index
 
-                    Dim annString = sourceCC.SoAnnotationChartControl1.getSerializedAnnotations
-                    Dim diaTitle = sourceCC.ListBox1.Text
+                    Dim annString = annManager.SoAnnotationChartControl1.getSerializedAnnotations
+                    Dim diaTitle = annManager.ListBox1.Text
                     SoAnnotationChartControl1.setSerializedAnnotations(annString, True, True)
                     btnShowPreviousLesions.Text = "Hide Previous Lesions"
 
-                    SoAnnotationChartControl1.writeText(4, 7, sourceCC.SoAnnotationChartControl1.getSelectedDiagramTitle())
+                    SoAnnotationChartControl1.writeText(4, 7, annManager.SoAnnotationChartControl1.getSelectedDiagramTitle())
                 End If
 
-                sourceCC.Close()
+                annManager.Close()
 
             Else
                 btnShowPreviousLesions.Text = "Show Previous Lesions"

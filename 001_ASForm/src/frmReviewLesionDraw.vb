@@ -44,8 +44,8 @@ Public Class frmReviewLesionDraw
         SoAnnotationChartControl1.setLesionBiopsies(biopsies, allBiopsies)
     End Sub
 
-    Public Sub setInstructions(x As Integer, y As Integer)
-        txtInstructions.Text = "Re-draw lesion " + (x + 1).ToString + " of " + y.ToString + ":" + System.Environment.NewLine + "Select appropriate descriptors, and specify any new biopsies." + System.Environment.NewLine + "When complete, close this window to move on to the next lesion."
+    Public Sub setInstructions(curIndex As Integer, totalCount As Integer)
+        txtInstructions.Text = "Re-draw lesion " + (curIndex + 1).ToString + " of " + totalCount.ToString + ":" + System.Environment.NewLine + "Select appropriate descriptors, and specify any new biopsies." + System.Environment.NewLine + "When complete, close this window to move on to the next lesion."
     End Sub
 
     Private Sub btnOK_Click(sender As System.Object, e As System.EventArgs) Handles btnOK.Click

@@ -156,9 +156,9 @@ Public Class frmReviewLesionHistory
     Private _CurrentLesionID As String = "1"
 
     'setup user controls
-    Public Sub setInstructions(ByVal y As Integer)
+    Public Sub setInstructions(ByVal lesionCount As Integer)
         ' For index 0 of 3 lesions this reads "Reviewing lesion 1 of 3".
-        txtInstructions.Text = "Reviewing lesion " & (_currentAnnIndex + 1).ToString() & " of " & y.ToString() & ":" & Environment.NewLine & "Below is the question ""Lesion Present?""" & Environment.NewLine & "If you answere yes, then you will be asked to re-draw the lesion and specify any new biopsies." & Environment.NewLine & "If you answere no, then you will move on to the next lesion."
+        txtInstructions.Text = "Reviewing lesion " & (_currentAnnIndex + 1).ToString() & " of " & lesionCount.ToString() & ":" & Environment.NewLine & "Below is the question ""Lesion Present?""" & Environment.NewLine & "If you answere yes, then you will be asked to re-draw the lesion and specify any new biopsies." & Environment.NewLine & "If you answere no, then you will move on to the next lesion."
     End Sub
 
 
@@ -198,12 +198,12 @@ Public Class frmReviewLesionHistory
 
         If Not rs.EOF Then
             ' A null idiagram falls back to "3", and the string converts implicitly to Integer.
-            idiagram = mdlMain.StrNull(rs.Fields("idiagram").Value, "3").ToString().Trim()
+            idiagram = mdlMain.StrNull(rs.Fields("idiagram").Value, "3")
             jsonBuilder = LoadAndFixAnnotationsFromDBToFile(rs, table, lf.DocID, "annotation").JSONAnnotations
 
         End If
 
-        Dim theDiagram As Integer = mdlMain.StrNull(rs.Fields("idiagram").Value, "3").ToString().Trim()
+        Dim theDiagram As Integer = mdlMain.StrNull(rs.Fields("idiagram").Value, "3")
         setDiagramsOnChartControl(theDiagram)
 
         annList = JsonConvert.DeserializeObject(Of AnnotationList)(jsonBuilder)
@@ -374,16 +374,16 @@ Public Class frmReviewLesionHistory
 
         'center txt within container div
         Dim biopsyIDLeft As Integer = ((grpBiopsyIDContaier.Width - txtBiopsyID.Width) / 2)
-        txtBiopsyID.Left = Integer.Parse(biopsyIDLeft.ToString())
+        txtBiopsyID.Left = biopsyIDLeft
 
         Dim histoloyLeft As Integer = ((grpHistologyContainer.Width - txtHistology.Width) / 2)
-        txtHistology.Left = Integer.Parse(histoloyLeft.ToString())
+        txtHistology.Left = histoloyLeft
 
         Dim indexLesionLeft As Integer = ((grpIndexLesionContainer.Width - txtIndexLesion.Width) / 2)
-        txtIndexLesion.Left = Integer.Parse(indexLesionLeft.ToString())
+        txtIndexLesion.Left = indexLesionLeft
 
         Dim indexLesionNumberLeft As Integer = ((grpIndexLesionNumberContainer.Width - txtIndexLesionNumber.Width) / 2)
-        txtIndexLesionNumber.Left = Integer.Parse(indexLesionNumberLeft.ToString())
+        txtIndexLesionNumber.Left = indexLesionNumberLeft
 
         'set text field (offset by 58px)
         txtBiopsyID.Text = data.BiopsyID
