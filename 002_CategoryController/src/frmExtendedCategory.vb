@@ -16,7 +16,7 @@ Public Class frmExtendedCategory
   Private Modef As Boolean = False
   Private mvar_Name As String
   Private Property gcn_SO As ADODB.Connection
-  Private done As String
+  Private lastAcceptedText As String
   Private NewItem As Boolean
 #End Region
 
@@ -29,7 +29,7 @@ Public Class frmExtendedCategory
     Me.gcn_SO = gcn_SO
   End Sub
 
-  Private Sub frmBrowser_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+  Private Sub frmExtendedCategory_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     If Modef Then
       Select Case MsgBox("You have unsaved data, would you like to save it?", MsgBoxStyle.Critical Or MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "Lookup Form")
         Case MsgBoxResult.Yes
@@ -44,7 +44,7 @@ Public Class frmExtendedCategory
     End If
   End Sub
 
-  Private Sub frmBrowser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub frmExtendedCategory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     reload("")
     If TbBox Is Nothing Then
       btnInsert.Visible = False
@@ -212,7 +212,7 @@ Public Class frmExtendedCategory
     End Try
   End Sub
 
-  Public Sub reload(ByVal inx As String)
+  Public Sub reload(ByVal selectKey As String)
     Dim arr As New ArrayList
     LoadExt(arr, Key, gcn_SO)
     lvNav.Items.Clear()
@@ -220,7 +220,7 @@ Public Class frmExtendedCategory
       For Each m As ExtVal In arr
         Dim itm As ListViewItem = lvNav.Items.Add(m.Key)
         itm.Tag = m
-        If m.Key = inx Then lvNav.Items(itm.Index).Selected = True
+        If m.Key = selectKey Then lvNav.Items(itm.Index).Selected = True
       Next
     End If
   End Sub
@@ -284,9 +284,9 @@ Public Class frmExtendedCategory
     ' assignment raises TextChanged again with the shorter text, which passes the check. Modef is
     ' set even when the edit is rejected.
     If tbText.TextLength < 8001 Then
-      done = tbText.Text
+      lastAcceptedText = tbText.Text
     Else
-      tbText.Text = done
+      tbText.Text = lastAcceptedText
 
       MsgBox("Only 8000 Characters Allowed")
     End If
@@ -314,12 +314,11 @@ Public Class frmExtendedCategory
   Friend Function GetDefaultBrowser() As String
     Dim defBrowser As String = String.Empty
     Dim browserKey As Microsoft.Win32.RegistryKey = Nothing
-    Dim strtemp As String = ControlChars.Quote
     Try
       browserKey = My.Computer.Registry.ClassesRoot.OpenSubKey("HTTP\shell\open\command", False)
       ' Reads the default value of the HTTP open command, lowercases it and strips quotes. If the
       ' key is absent, browserKey is Nothing and the exception propagates.
-      defBrowser = browserKey.GetValue(Nothing).ToString().ToLower().Replace(strtemp, "")
+      defBrowser = browserKey.GetValue(Nothing).ToString().ToLower().Replace(ControlChars.Quote, "")
       If Not defBrowser.EndsWith("exe") Then
         ' Drops the arguments after the last ".exe". For example, c:\x\b.exe -- %1 becomes
         ' c:\x\b.exe.

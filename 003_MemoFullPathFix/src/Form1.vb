@@ -37,14 +37,11 @@ Public Class Form1
                     Dim FileName As String = fi.Name
                     ' doc_id is converted to text so it can bind as adVarChar.
                     Dim DocId As String = Convert.ToString(rst.Fields("doc_id").Value)
-                    Dim str As String = ""
-
                     ' The ? placeholders bind by position, so the parameters must be appended in
                     ' this order: location, then doc_id.
-                    str = "UPDATE xdoc SET location=? WHERE doc_id=?"
                     Dim upd As New ADODB.Command
                     upd.ActiveConnection = gcn_SO
-                    upd.CommandText = str
+                    upd.CommandText = "UPDATE xdoc SET location=? WHERE doc_id=?"
                     ' The size is kept at least 1, because ADO rejects a variable-length parameter
                     ' whose size is 0.
                     upd.Parameters.Append(upd.CreateParameter("location", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Math.Max(FileName.Length, 1), FileName))
