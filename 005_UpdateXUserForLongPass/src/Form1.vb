@@ -24,10 +24,10 @@ Public Class Form1
 
         ' databasePath must be filled here, before the worker thread starts, because every table
         ' path is built from it.
-        Dim xmlReader As IniFile.IniFile = New IniFile.IniFile(settingsINIPath, False)
+        Dim settingsIni As IniFile.IniFile = New IniFile.IniFile(settingsINIPath, False)
         Dim documentPath As String = ""
 
-        Dim locations As ArrayList = xmlReader.GetKeys("Locations")
+        Dim locations As ArrayList = settingsIni.GetKeys("Locations")
         For Each locationKey In locations
             Select Case LCase(locationKey.Name)
                 Case "databasepath" : databasePath = locationKey.value
@@ -54,7 +54,7 @@ Public Class Form1
             Me.Label1.Text = val
         End If
     End Sub
-    Private Function GetErroMessage(ByVal ex As System.Exception) As String
+    Private Function GetErrorMessage(ByVal ex As System.Exception) As String
         Return "Unable to proceed without an exclusive lock on the database. " & _
             "Please ensure that no users are running Second Opinion Document Manager before retrying." & vbCrLf + vbCrLf & _
             "Debug info: " & vbCrLf & _
@@ -65,7 +65,7 @@ Public Class Form1
     ''' Widens the location column by adding a new column, copying into it, dropping the old one and
     ''' renaming. The copy must run before the drop or the stored locations are lost.
     ''' </summary>
-    Private Function UpgradeXDOCWithLocationAsChar15() As Boolean
+    Private Function UpgradeXDOCWithLocationAsChar25() As Boolean
         Try
 
             Dim myConnection As ADODB.Connection
@@ -102,7 +102,7 @@ Public Class Form1
             ' it, so the table stays recorded as version 8.
             Return UpdateTableVersion("xdoc", 12)
         Catch ex As Exception
-            MessageBox.Show(GetErroMessage(ex))
+            MessageBox.Show(GetErrorMessage(ex))
             Return False
         End Try
     End Function
@@ -134,7 +134,7 @@ Public Class Form1
             ' version 3.
             Return UpdateTableVersion("xuser", 4)
         Catch ex As Exception
-            MessageBox.Show(GetErroMessage(ex))
+            MessageBox.Show(GetErrorMessage(ex))
             Return False
         End Try
     End Function
@@ -146,8 +146,8 @@ Public Class Form1
             ' version.
             Dim table_version As Integer = -1
 
-            Dim xmlReader As IniFile.IniFile = New IniFile.IniFile(tableVersionPath, False)
-            Dim infos As ArrayList = xmlReader.GetKeys("Info")
+            Dim versionIni As IniFile.IniFile = New IniFile.IniFile(tableVersionPath, False)
+            Dim infos As ArrayList = versionIni.GetKeys("Info")
             For Each info In infos
                 Select Case LCase(info.Name)
                     Case "version" : table_version = info.value
@@ -180,11 +180,10 @@ Public Class Form1
     Private Function GetSOCurrentVersion() As Integer
         Try
             SetLabel("Getting Second Opinion version info")
-            Dim configFileText As String = versionINIPath
-            Dim xmlReader As IniFile.IniFile = New IniFile.IniFile(configFileText, False)
+            Dim versionIni As IniFile.IniFile = New IniFile.IniFile(versionINIPath, False)
             ' -1 is returned when VersionInfo has no CurrentVersion key.
             Dim _currentVersion As Integer = -1
-            Dim versions As ArrayList = xmlReader.GetKeys("VersionInfo")
+            Dim versions As ArrayList = versionIni.GetKeys("VersionInfo")
             For Each version In versions
                 Select Case LCase(version.Name)
                     Case "currentversion" : _currentVersion = version.value
@@ -205,10 +204,9 @@ Public Class Form1
             ' raise it twice.
             If currentVersion = 156 Then
                 SetLabel("Updating Second Opinion version info")
-                Dim configFileText As String = versionINIPath
-                Dim versionIni As IniFile.IniFile = New IniFile.IniFile(configFileText, False)
+                Dim versionIni As IniFile.IniFile = New IniFile.IniFile(versionINIPath, False)
                 versionIni.SaveValue("CurrentVersion", "VersionInfo", "157")
-                versionIni.Save(configFileText)
+                versionIni.Save(versionINIPath)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -223,21 +221,21 @@ Public Class Form1
 
         'back up current database files under new names.
         Try
-            Dim strCurrentDirectory As String = databasePath
+            Dim strDatabaseDirectory As String = databasePath
             ' Backups are made only when the .dbf backup is absent, so a rerun keeps the first
             ' pre-upgrade copy. File.Copy with False throws if any target file already exists.
-            If Not File.Exists(Path.Combine(strCurrentDirectory, "$beforeU157_xuser.dbf")) Then
-                File.Copy(Path.Combine(strCurrentDirectory, "xuser.dbf"), Path.Combine(strCurrentDirectory, "$beforeU157_xuser.dbf"), False)
-                File.Copy(Path.Combine(strCurrentDirectory, "xuser.cdx"), Path.Combine(strCurrentDirectory, "$beforeU157_xuser.cdx"), False)
-                File.Copy(Path.Combine(strCurrentDirectory, "xuser.fpt"), Path.Combine(strCurrentDirectory, "$beforeU157_xuser.fpt"), False)
-                File.Copy(Path.Combine(strCurrentDirectory, "xuser.ver"), Path.Combine(strCurrentDirectory, "$beforeU157_xuser.ver"), False)
+            If Not File.Exists(Path.Combine(strDatabaseDirectory, "$beforeU157_xuser.dbf")) Then
+                File.Copy(Path.Combine(strDatabaseDirectory, "xuser.dbf"), Path.Combine(strDatabaseDirectory, "$beforeU157_xuser.dbf"), False)
+                File.Copy(Path.Combine(strDatabaseDirectory, "xuser.cdx"), Path.Combine(strDatabaseDirectory, "$beforeU157_xuser.cdx"), False)
+                File.Copy(Path.Combine(strDatabaseDirectory, "xuser.fpt"), Path.Combine(strDatabaseDirectory, "$beforeU157_xuser.fpt"), False)
+                File.Copy(Path.Combine(strDatabaseDirectory, "xuser.ver"), Path.Combine(strDatabaseDirectory, "$beforeU157_xuser.ver"), False)
             End If
 
-            If Not File.Exists(Path.Combine(strCurrentDirectory, "$beforeU157_xdoc.dbf")) Then
-                File.Copy(Path.Combine(strCurrentDirectory, "xdoc.dbf"), Path.Combine(strCurrentDirectory, "$beforeU157_xdoc.dbf"), False)
-                File.Copy(Path.Combine(strCurrentDirectory, "xdoc.cdx"), Path.Combine(strCurrentDirectory, "$beforeU157_xdoc.cdx"), False)
-                File.Copy(Path.Combine(strCurrentDirectory, "xdoc.fpt"), Path.Combine(strCurrentDirectory, "$beforeU157_xdoc.fpt"), False)
-                File.Copy(Path.Combine(strCurrentDirectory, "xdoc.ver"), Path.Combine(strCurrentDirectory, "$beforeU157_xdoc.ver"), False)
+            If Not File.Exists(Path.Combine(strDatabaseDirectory, "$beforeU157_xdoc.dbf")) Then
+                File.Copy(Path.Combine(strDatabaseDirectory, "xdoc.dbf"), Path.Combine(strDatabaseDirectory, "$beforeU157_xdoc.dbf"), False)
+                File.Copy(Path.Combine(strDatabaseDirectory, "xdoc.cdx"), Path.Combine(strDatabaseDirectory, "$beforeU157_xdoc.cdx"), False)
+                File.Copy(Path.Combine(strDatabaseDirectory, "xdoc.fpt"), Path.Combine(strDatabaseDirectory, "$beforeU157_xdoc.fpt"), False)
+                File.Copy(Path.Combine(strDatabaseDirectory, "xdoc.ver"), Path.Combine(strDatabaseDirectory, "$beforeU157_xdoc.ver"), False)
 
             End If
         Catch ex As Exception
@@ -248,7 +246,7 @@ Public Class Form1
 
         'Upgrade
         If IsVersion("xuser", 3) Then UpgradeXUSERWithPasswordAsChar35()
-        If IsVersion("xdoc", 8) Then UpgradeXDOCWithLocationAsChar15()
+        If IsVersion("xdoc", 8) Then UpgradeXDOCWithLocationAsChar25()
 
         'update files
         If IsVersion("xuser", 4) And IsVersion("xdoc", 12) And GetSOCurrentVersion = "156" Then
