@@ -30,7 +30,7 @@ public static class DateTimePickerControlFix
             // add button
             Button btn = new Button();
             btn.Text = "Clear Date";
-            btn.Tag = aDateTimePickerControl as DateTimePicker;
+            btn.Tag = aDateTimePickerControl;
             // The Tag must be set before the click below, which fires ValueChanged and calls back
             // in here; with Tag set, that call skips this block.
             aDateTimePickerControl.Tag = new tagArgs(aForm, CustomFormat);
@@ -56,10 +56,9 @@ public static class DateTimePickerControlFix
         tagArgs ct = ((DateTimePicker)sender).Tag as tagArgs;
         if (ct != null)
         {
-            Form fm = ct.form;
             // Re-applies the format on every change, so checking the box restores the custom
             // format and unchecking blanks it again.
-            dateTimePickerFix(fm, sender as DateTimePicker, ct.customFormat);
+            dateTimePickerFix(ct.form, sender as DateTimePicker, ct.customFormat);
         }
     }
 

@@ -28,9 +28,8 @@ public class RBController
                 // Each handler carries its own group, so a button linked to several controllers
                 // switches the controls of every one of them.
                 buttons.Add(r);
-                RBControls group = this;
-                if (r is RadioButton) ((RadioButton)r).CheckedChanged += (s, e) => rb_CheckedChanged(group, ((RadioButton)s).Checked);
-                else ((CheckBox)r).CheckedChanged += (s, e) => rb_CheckedChanged(group, ((CheckBox)s).Checked);
+                if (r is RadioButton) ((RadioButton)r).CheckedChanged += (s, e) => rb_CheckedChanged(this, ((RadioButton)s).Checked);
+                else ((CheckBox)r).CheckedChanged += (s, e) => rb_CheckedChanged(this, ((CheckBox)s).Checked);
             }
         }
     }

@@ -121,10 +121,10 @@ namespace SOAnnotationChartForm
                 ComboBox cb = (ComboBox)sender;
                 // F2 opens the full lookup picker for "Sent To". A blank return keeps the current
                 // text.
-                string threshold = _ann.g_ManagerApplication.lookups.UserSelect("ASBiopsyPopup.SentTo", "", "", false, "Sent To:");
-                if (!String.IsNullOrEmpty(threshold))
+                string userSelection = _ann.g_ManagerApplication.lookups.UserSelect("ASBiopsyPopup.SentTo", "", "", false, "Sent To:");
+                if (!String.IsNullOrEmpty(userSelection))
                 {
-                    cb.Text = threshold;
+                    cb.Text = userSelection;
                 }
                 //fill in combo items with lookups added
                 string comboBox1Items = _ann.g_ManagerApplication.lookups.getValuesList("ASBiopsyPopup.SentTo", "", false);
@@ -212,13 +212,13 @@ namespace SOAnnotationChartForm
             {
                 txtLesionID.Text = (BiopsyAnnotation.Annotation.Tag == null) ? "" : BiopsyAnnotation.Annotation.Tag.ToString();
                 SOAnnotationChart.AnnotationList a = _ann.getAnnotationList();
-                foreach (SOAnnotationChart.AnnotationList.MarkerAnnotationData b in a.MarkerAnnotations)
+                foreach (SOAnnotationChart.AnnotationList.MarkerAnnotationData lesion in a.MarkerAnnotations)
                 {
                     // Every marker whose text equals the lesion ID is read, so with duplicate IDs
                     // the last match's index number wins.
-                    if (b.Text == txtLesionID.Text)
+                    if (lesion.Text == txtLesionID.Text)
                     {
-                        foreach (SOAnnotationChart.SummaryNameValuePair p in b.MarkerAnnotation.nvPairList)
+                        foreach (SOAnnotationChart.SummaryNameValuePair p in lesion.MarkerAnnotation.nvPairList)
                         {
                             switch (p.controlName)
                                         {

@@ -63,7 +63,7 @@ namespace SOAnnotationChartForm
             this._OrigNVPairList = a.nvPairList;
             this.mtxttrdate.ResetText();
             initChangesAndLoadProperties();
-            this.FormClosed += new FormClosedEventHandler(frmMarkerPopup_FormClosed);
+            this.FormClosed += new FormClosedEventHandler(frmLesionPopup_FormClosed);
             this.btnOKTop.Click += new EventHandler(btnOK_Click);
             this.btnCancelTop.Click += new EventHandler(btnCancel_Click);
             this.btnAddBiopsyTop.Click += new EventHandler(btnAddBiopsy_Click);
@@ -75,12 +75,12 @@ namespace SOAnnotationChartForm
             // The lookup returns one newline-separated string; splitting on both CR and LF yields
             // an empty item between each CRLF pair, and those empties are added to the list as
             // well.
-            string[] _PointTypesArr = 
+            string[] treatmentResults = 
                   ((string)_ann.g_ManagerApplication.lookups
                         .getValuesList("ASLesionPopup.TreatmentResults", "", false))
                         .Split(Environment.NewLine.ToCharArray());
 
-            foreach (string s in _PointTypesArr)
+            foreach (string s in treatmentResults)
             {
                 comboBox1.Items.Add(s);
             }
@@ -101,15 +101,14 @@ namespace SOAnnotationChartForm
                     cb.Text = userSelection;
                 }
 
-                string _PointTypes =
-                    (string)(_ann.g_ManagerApplication.lookups
-                        .getValuesList("ASLesionPopup.TreatmentResults", "", false));
-
-                string[] _PointTypesArr = _PointTypes.Split(Environment.NewLine.ToCharArray());
+                string[] treatmentResults =
+                    ((string)_ann.g_ManagerApplication.lookups
+                        .getValuesList("ASLesionPopup.TreatmentResults", "", false))
+                        .Split(Environment.NewLine.ToCharArray());
 
                 comboBox1.Items.Clear();
 
-                foreach (string s in _PointTypesArr)
+                foreach (string s in treatmentResults)
                 {
                     comboBox1.Items.Add(s);
                 }
@@ -227,7 +226,7 @@ namespace SOAnnotationChartForm
                             }
                             // The handler is attached after the saved state is applied, so
                             // restoring checks on load does not append duplicates to _chkSummary.
-                            cb.CheckedChanged += new EventHandler(frmMarkerPopup_CheckedChanged);
+                            cb.CheckedChanged += new EventHandler(frmLesionPopup_CheckedChanged);
                         }
 
                         if (childCtrlType == typeof(RadioButton))
@@ -240,7 +239,7 @@ namespace SOAnnotationChartForm
                             {
                                 rb.Checked = true;
                             }
-                            rb.CheckedChanged += new EventHandler(frmMarkerPopup_CheckedChanged);
+                            rb.CheckedChanged += new EventHandler(frmLesionPopup_CheckedChanged);
                         }
                         
                     }
@@ -274,7 +273,7 @@ namespace SOAnnotationChartForm
                                             eGrpExtraCharacteristicts_Expand(new object(), new EventArgs());
                                         }
                                     }
-                                    cb.CheckedChanged += new EventHandler(frmMarkerPopup_CheckedChanged);
+                                    cb.CheckedChanged += new EventHandler(frmLesionPopup_CheckedChanged);
                                 }
 
                                 if (ctrlType2 == typeof(RadioButton))
@@ -290,7 +289,7 @@ namespace SOAnnotationChartForm
                                             eGrpExtraCharacteristicts.OnExpand();
                                         }
                                     }
-                                    rb.CheckedChanged += new EventHandler(frmMarkerPopup_CheckedChanged);
+                                    rb.CheckedChanged += new EventHandler(frmLesionPopup_CheckedChanged);
                                 }
                             }
                         }
@@ -332,7 +331,7 @@ namespace SOAnnotationChartForm
             createSummary();
         }
 
-        void frmMarkerPopup_CheckedChanged(object sender, EventArgs e)
+        void frmLesionPopup_CheckedChanged(object sender, EventArgs e)
         {
             if (sender.GetType() == typeof(CheckBox))
             {
@@ -501,7 +500,7 @@ namespace SOAnnotationChartForm
             this.Complete();
         }
         
-        void frmMarkerPopup_FormClosed(object sender, FormClosedEventArgs e)
+        void frmLesionPopup_FormClosed(object sender, FormClosedEventArgs e)
         {
             // A close that no button handled, such as the window's X, is treated as Cancel.
             if (ClosingFromX)

@@ -204,7 +204,7 @@ namespace SOAnnotationChartForm
             txtAdditional.Text = _OrigAdditionalDescriptor;
 
             // add change handlers
-            txtMarkerID.TextChanged += new EventHandler(txtMarkerLabel_TextChanged);
+            txtMarkerID.TextChanged += new EventHandler(txtMarkerID_TextChanged);
             // Handlers are attached after the boxes are filled, so loading the text does not
             // trigger them.
             txtAdditional.TextChanged += new EventHandler(txtAdditional_TextChanged);
@@ -212,7 +212,7 @@ namespace SOAnnotationChartForm
             createSummary();
         }
 
-        private void txtMarkerLabel_TextChanged(object sender, EventArgs e)
+        private void txtMarkerID_TextChanged(object sender, EventArgs e)
         {
             MarkerAnnotation.Annotation.ResizeToContent();
             createSummary();
