@@ -34,9 +34,9 @@ public class LabelRotation : System.Windows.Forms.Label
         SizeF _size = e.Graphics.MeasureString(NewText, Font, this.Parent.Width);  //根據字體和字串，計算資料大小
         // Maps any angle, including negative ones, into 0..359 so the quadrant test below always
         // matches; for example -30 becomes 330.
-        int _IsNagetive = ((RotateAngle % 360) + 360) % 360;    //計算repaint的角度正負4個象限
+        int _normalizedAngle = ((RotateAngle % 360) + 360) % 360;    //計算repaint的角度正負4個象限
 
-        double _radians = _degreeToArc(_IsNagetive);     //計算度數換成弧度
+        double _radians = _degreeToArc(_normalizedAngle);     //計算度數換成弧度
         int _tempHeight = (int)Math.Ceiling(_size.Height * Math.Sin(_radians));   //計算字根據字高算出新的正負象限update size
         int _tempWidth = (int)Math.Ceiling(_size.Width * Math.Cos(_radians));    //計算字根據字寬算出新的正負象限update size
         int _tempSwidth = (int)Math.Ceiling(_size.Width * Math.Sin(_radians));
@@ -51,26 +51,26 @@ public class LabelRotation : System.Windows.Forms.Label
         this.Height = newy;
         // Gives the quadrant 1 to 4 for 0-89, 90-179, 180-269 and 270-359; after normalizing, 0
         // never results.
-        int IsNagetive = ((_IsNagetive < 0 || _IsNagetive >= 90 ? 0 : 1) == 1 ? 1 : ((_IsNagetive < 90 || _IsNagetive >= 180 ? 0 : 1) == 1) ? 2 : ((_IsNagetive < 180 || _IsNagetive >= 270 ? 0 : 1) == 1) ? 3 : ((_IsNagetive < 270 || _IsNagetive >= 360 ? 0 : 1) == 1) ? 4 : 0);  //判定字應該在哪個象限
+        int quadrant = ((_normalizedAngle < 0 || _normalizedAngle >= 90 ? 0 : 1) == 1 ? 1 : ((_normalizedAngle < 90 || _normalizedAngle >= 180 ? 0 : 1) == 1) ? 2 : ((_normalizedAngle < 180 || _normalizedAngle >= 270 ? 0 : 1) == 1) ? 3 : ((_normalizedAngle < 270 || _normalizedAngle >= 360 ? 0 : 1) == 1) ? 4 : 0);  //判定字應該在哪個象限
         int px = 0;     //用來記算X軸背景position
         int py = 0;     //用來記算Y軸背景position
 
         //計算所需移動XY軸的位置
-        if (IsNagetive == 1)
+        if (quadrant == 1)
         {
             px = Math.Abs(_tempHeight);
         }
-        else if (IsNagetive == 2)
+        else if (quadrant == 2)
         {
             px = newx;
             py = Math.Abs(_tempSheight);
         }
-        else if (IsNagetive == 3)
+        else if (quadrant == 3)
         {
             px = Math.Abs(_tempWidth);
             py = newy;
         }
-        else if (IsNagetive == 4)
+        else if (quadrant == 4)
         {
             py = Math.Abs(_tempSwidth);
         }
