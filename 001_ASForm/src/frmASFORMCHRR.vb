@@ -46,20 +46,18 @@ Public Class frmASFORMCHRR
     Public Function AddDoc() As Boolean
         AddDoc = False
 
-        Dim vFolder, oDoc, vDoc As Object
+        Dim vFolder, oDocs, vDoc As Object
         Dim rsNew As New ADODB.RecordsetClass
         If (g_ManagerApplication IsNot Nothing) AndAlso (g_ManagerApplication.AllFolders.Folder.IsOpen) Then
             vFolder = g_ManagerApplication.AllFolders.Folder
 
-            oDoc = vFolder.documents
-            vDoc = oDoc.Add(Key, "ASFORMCHRR", "", "Cytology and Histology Results Review")
+            oDocs = vFolder.documents
+            vDoc = oDocs.Add(Key, "ASFORMCHRR", "", "Cytology and Histology Results Review")
             If Not vDoc Is Nothing Then
                 vDoc.flush()
 
                 Try
-                    ' 3 is adUseClient. In Open, the arguments 1, 3 and 2 are adOpenKeyset,
-                    ' adLockOptimistic and adCmdTable.
-                    gcn_SO.CursorLocation = 3
+                    gcn_SO.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                     rsNew.Open("ASFORMCHRR", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdTable)
                     ' The row holding FLD_ID and DOC_ID must exist before UpdateDoc(rsNew) runs.
                     ' Every statement there matches rows by doc_id, so without this row they would
@@ -88,13 +86,12 @@ Public Class frmASFORMCHRR
         Dim cmd As New ADODB.CommandClass
 
         Try
-            gcn_SO.CursorLocation = 3
+            gcn_SO.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             cmd.ActiveConnection = gcn_SO
-            ' 200 is adVarChar and 1 is adParamInput. A Nothing Key is sent as an empty string,
-            ' with the size kept at least 1.
-            cmd.Parameters.Append(cmd.CreateParameter("DOC_ID", 200, 1, Math.Max(1, Len(Key)), If(Key, "")))
+            ' A Nothing Key is sent as an empty string, with the size kept at least 1.
+            cmd.Parameters.Append(cmd.CreateParameter("DOC_ID", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(Key)), If(Key, "")))
             cmd.CommandText = "select * from ASFORMCHRR where DOC_ID=?"
-            rsData.Open(cmd, , 1, 3)
+            rsData.Open(cmd, , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
             If Not rsData.EOF Then
                 Return UpdateDoc(rsData)
@@ -120,10 +117,10 @@ Public Class frmASFORMCHRR
         cmd.CommandText = sql
         For Each text As String In texts
             Dim value As String = If(text, "")
-            cmd.Parameters.Append(cmd.CreateParameter("", 201, 1, Math.Max(1, value.Length), value))
+            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adLongVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, value.Length), value))
         Next
         Dim docId As String = If(Key, "")
-        cmd.Parameters.Append(cmd.CreateParameter("DOC_ID", 200, 1, Math.Max(1, docId.Length), docId))
+        cmd.Parameters.Append(cmd.CreateParameter("DOC_ID", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, docId.Length), docId))
         cmd.Execute()
     End Sub
 
@@ -184,7 +181,7 @@ Public Class frmASFORMCHRR
 
             ExecuteUpdate(sql)
             ' Free text goes through a parameter instead of being concatenated, so quotes in the
-            ' comments cannot break the statement. In ExecuteUpdate, 201 is adLongVarChar.
+            ' comments cannot break the statement.
             sql = "UPDATE ASFORMCHRR SET " & _
                     "txtcrcom = ? WHERE doc_id=?"
 
@@ -280,13 +277,12 @@ Public Class frmASFORMCHRR
         ' designer defaults.
         If NewDoc Then
             rsData = New ADODB.RecordsetClass
-            gcn_SO.CursorLocation = 3
+            gcn_SO.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             rsData.Open("ASFORMCHRR", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdTable)
         Else
             With cmd
                 .ActiveConnection = gcn_SO
-                ' 129 is adChar with a fixed size of 24.
-                .Parameters.Append(.CreateParameter("DOC_ID", 129, 1, 24, Key))
+                .Parameters.Append(.CreateParameter("DOC_ID", ADODB.DataTypeEnum.adChar, ADODB.ParameterDirectionEnum.adParamInput, 24, Key))
                 .CommandText = "select * from ASFORMCHRR where DOC_ID=?"
                 rsData = .Execute
             End With

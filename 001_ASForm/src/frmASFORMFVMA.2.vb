@@ -423,9 +423,9 @@ Partial Public Class frmASFORMFVMA
             Try
 
                 ' Add a corresponding entry in the ASFORMFVMA table
-                gcn_SO.CursorLocation = 3
-                ' In ADO terms this opens the table directly (2 = adCmdTable) with a keyset cursor
-                ' (1) and optimistic locking (3), which AddNew and Update need.
+                gcn_SO.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                ' The table is opened directly with a keyset cursor and optimistic locking, which
+                ' AddNew and Update need.
                 _rs.Open("ASFORMFVMA", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdTable)
                 _rs.AddNew()
                 ' fld_id ties the table row to the folder holding the document; it is read after
@@ -461,7 +461,7 @@ Partial Public Class frmASFORMFVMA
 
         Try
 
-            gcn_SO.CursorLocation = 3
+            gcn_SO.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Single quotes in Key are doubled so the value stays inside the SQL string literal; a
             ' key of O'Neil is sent as 'O''Neil'. The row is looked up by the same Key that AddDoc
             ' stored in DOC_ID.

@@ -7,14 +7,14 @@ Partial Public Class frmASFORMIVATA
     ''' </summary>
     Public Function AddDoc() As Boolean
         Dim rsSO As RecordsetClass = New RecordsetClass
-        Dim vDoc As Object
-        Dim vNew As Object
+        Dim vDocs As Object
+        Dim vFolder As Object
 
 
         If Not g_ManagerApplication Is Nothing AndAlso g_ManagerApplication.AllFolders.Folder.IsOpen Then
-            vNew = g_ManagerApplication.AllFolders.Folder
-            vDoc = vNew.documents
-            Dim newDoc = vDoc.Add(Key, "ASFORMIVATA", "", "Int Visit Ablation")
+            vFolder = g_ManagerApplication.AllFolders.Folder
+            vDocs = vFolder.documents
+            Dim newDoc = vDocs.Add(Key, "ASFORMIVATA", "", "Int Visit Ablation")
 
             If Not newDoc Is Nothing Then
                 newDoc.flush()
@@ -22,7 +22,7 @@ Partial Public Class frmASFORMIVATA
                 Try
                     ' Setting this on the shared connection also makes later recordsets opened on
                     ' gcn_SO client-side.
-                    gcn_SO.CursorLocation = 3 'ADODB.CursorLocationEnum.adUseClient
+                    gcn_SO.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                     rsSO.Open("ASFORMIVATA", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdTable)
                     rsSO.AddNew()
                     rsSO.Fields("FLD_ID").Value = newDoc.fld_id
@@ -50,7 +50,7 @@ Partial Public Class frmASFORMIVATA
         Dim rsSO As RecordsetClass = New RecordsetClass
 
         Try
-            gcn_SO.CursorLocation = 3 'ADODB.CursorLocationEnum.adUseClient
+            gcn_SO.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Doubling single quotes keeps a Key containing an apostrophe from ending the SQL
             ' string literal early.
             rsSO.Open("select * from ASFORMIVATA where DOC_ID='" & Replace(Key, "'", "''") & "'", gcn_SO, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
