@@ -24,11 +24,11 @@ Partial Public Class frmASFORM6MMA
             oCombo = CType(sender, ComboBox)
             Dim newEntry As String = g_ManagerApplication.lookups.UserSelect("ASFORM.Examiner", "", "", False, "Examiner:")
             If Not (newEntry Is Nothing) And newEntry <> "" Then oCombo.Text = newEntry
-            Dim NoClear As String = g_ManagerApplication.lookups.getValuesList("ASFORM.Examiner", "", False)
+            Dim examinerList As String = g_ManagerApplication.lookups.getValuesList("ASFORM.Examiner", "", False)
             Dim oList() As String
             Dim ddText As String
-            Debug.Write(NoClear)
-            oList = NoClear.Split(vbLf)
+            Debug.Write(examinerList)
+            oList = examinerList.Split(vbLf)
             ' The list is reloaded after F2 so an examiner added in the picker appears. It is
             ' cleared first to avoid duplicates.
             ddlExaminer1.Items.Clear()

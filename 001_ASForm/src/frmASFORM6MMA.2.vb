@@ -43,7 +43,6 @@ Partial Public Class frmASFORM6MMA
     End Sub
 
     Private Sub buildRBControls()
-        Dim temp1 As List(Of RadioButton)
         Dim c2 As RBController
 
         Dim temp2 As List(Of System.Windows.Forms.CheckBox)
@@ -52,9 +51,7 @@ Partial Public Class frmASFORM6MMA
         ' Each controller takes a first list and a second list of choices, plus the controls added
         ' to it. The c2 and c3 variables are overwritten throughout, and this method keeps no
         ' reference to any controller.
-        temp1 = New List(Of RadioButton) From {rbrtnhsily}
-
-        c2 = New RBController(temp1, New List(Of RadioButton) From {rbrtnhsiln, rbaspna})
+        c2 = New RBController(New List(Of RadioButton) From {rbrtnhsily}, New List(Of RadioButton) From {rbrtnhsiln, rbaspna})
         c2.AddControl(txtrtnhsil)
 
         c2 = New RBController(New List(Of RadioButton) From {rbanswabn}, New List(Of RadioButton) From {rbanswaby})

@@ -43,7 +43,7 @@ Partial Public Class frmASFORM6MMA
                 Dim docname As String
                 Dim appendString As String
                 Dim textIdTImeStampInt As Long
-                Dim directoryExists As Boolean
+                Dim fileExists As Boolean
                 ' Builds a name from hex of the formatted timestamp plus hex of the current
                 ' millisecond, such as 999 becoming "3E7". It retries until no .jpg with that name
                 ' exists. A retry only yields a new name once the clock has moved on.
@@ -55,8 +55,8 @@ Partial Public Class frmASFORM6MMA
                     appendString = Hex(Date.Now.Millisecond)
                     docname = textIdTImeStampString & appendString
                     path = doc.abslocation & docname
-                    directoryExists = File.Exists(path & ".jpg")
-                Loop While directoryExists = True
+                    fileExists = File.Exists(path & ".jpg")
+                Loop While fileExists = True
                 image.Save(path & ".jpg")
                 ' This links the stored image back to the form record through Key.
                 doc.source = "ASFORM6MMA Doc ID: " & Key
@@ -99,8 +99,7 @@ Partial Public Class frmASFORM6MMA
             ' This sets the cursor location on the shared connection, so it applies to recordsets
             ' opened on gcn_SO afterwards as well.
             gcn_SO.CursorLocation = CursorLocationEnum.adUseClient
-            ' The final argument 2 is adCmdTable, so the table is opened directly rather than
-            ' through a query.
+            ' The table is opened directly rather than through a query.
             CmdRst.Open("ASFORM6MMA", gcn_SO, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdTable)
             ' A new record starts on the diagram set from getLastDiagramIndex, with 3 passed in.
             ' An existing record uses its stored idiagram instead.
@@ -245,7 +244,7 @@ Partial Public Class frmASFORM6MMA
                 rbcondn.Checked = CmdRst.Fields("rbcondn").Value
                 ddlExaminer1.Text = CmdRst.Fields("exmnr1").Value.ToString.Trim
                 ' A null idiagram falls back to diagram set 3.
-                Dim dgindex As Integer = StrNull(CmdRst.Fields("idiagram").Value, "3").ToString.Trim
+                Dim dgindex As Integer = StrNull(CmdRst.Fields("idiagram").Value, "3")
                 _diagramIndex = dgindex
                 ' The diagrams are set before the annotations load, so the annotations are applied
                 ' to the diagram set stored for this record.

@@ -98,9 +98,9 @@ Partial Public Class frmASFORM6MTA
         ' When the parent object is true, show control(s) from the first list
         ' and hide control(s) from the second.
 
-#Region "ROUTINE HIP RADIOBUTTONS"
-        Dim RBRoutineHipY As New RBController(New List(Of RadioButton) From {rbrtnhsily}, New List(Of RadioButton) From {rbrtnhsiln, rbaspna})
-        With RBRoutineHipY
+#Region "RECEIVED TREATMENT (NON-HSIL) RADIOBUTTONS"
+        Dim RBRecTxNonHsilY As New RBController(New List(Of RadioButton) From {rbrtnhsily}, New List(Of RadioButton) From {rbrtnhsiln, rbaspna})
+        With RBRecTxNonHsilY
             .AddControl(txtrtnhsil)
         End With
 
@@ -110,9 +110,9 @@ Partial Public Class frmASFORM6MTA
         End With
 #End Region
 
-#Region "UGI RADIOBUTTONS"
-        Dim RBUGIY As New RBController(New List(Of RadioButton) From {rbaspy}, New List(Of RadioButton) From {rbaspn, rbaspna})
-        With RBUGIY
+#Region "ANAL SYMPTOMS RADIOBUTTONS"
+        Dim RBAnalSymptomsY As New RBController(New List(Of RadioButton) From {rbaspy}, New List(Of RadioButton) From {rbaspn, rbaspna})
+        With RBAnalSymptomsY
             .AddControl(chasppord)
             .AddControl(chaspitch)
             .AddControl(chasplure)
@@ -127,20 +127,20 @@ Partial Public Class frmASFORM6MTA
 
         ' This controller has an empty first list, so only rbaspn and rbaspna act on txtaspoth
         ' here.
-        Dim RBUGIOtherYDetails As New RBController(New List(Of RadioButton), New List(Of RadioButton) From {rbaspn, rbaspna})
-        With RBUGIOtherYDetails
+        Dim RBAnalSymptomsOtherDetails As New RBController(New List(Of RadioButton), New List(Of RadioButton) From {rbaspn, rbaspna})
+        With RBAnalSymptomsOtherDetails
             .AddControl(txtaspoth)
         End With
 
-        ' txtaspoth is also registered with the aspirate radio controller above, so both the radio
-        ' answers and chaspother act on its visibility.
-        Dim CB_Aspirate_Others As New RBController(New List(Of CheckBox) From {chaspother}, New List(Of CheckBox))
-        With CB_Aspirate_Others
+        ' txtaspoth is also registered with the anal-symptoms radio controller above, so both the radio
+        ' answers and chaspother act on whether it is enabled.
+        Dim CB_AnalSymptoms_Other As New RBController(New List(Of CheckBox) From {chaspother}, New List(Of CheckBox))
+        With CB_AnalSymptoms_Other
             .AddControl(txtaspoth)
         End With
 #End Region
 
-#Region "DYSPLASIA RADIOBUTTONS"
+#Region "DARE NORMAL RADIOBUTTONS"
         Dim RBDNY As New RBController(New List(Of RadioButton) From {rbdnn}, New List(Of RadioButton) From {Me.rbdny, rbdnna})
         With RBDNY
             ' Only the CheckBox controls already inside GroupBox9 when this runs are registered.
@@ -151,7 +151,7 @@ Partial Public Class frmASFORM6MTA
             Next
         End With
 
-        ' txtdnfpod is registered here and with chdnfpod below, so both the dysplasia answers and
+        ' txtdnfpod is registered here and with chdnfpod below, so both the DARE answers and
         ' that check box act on it.
         Dim RBDNTextboxy As New RBController(New List(Of RadioButton), New List(Of RadioButton) From {Me.rbdny, rbdnna})
         With RBDNTextboxy
@@ -163,7 +163,7 @@ Partial Public Class frmASFORM6MTA
             .AddControl(txtdnfpod)
         End With
 
-        ' txtdnother is registered twice as well: here for the dysplasia answers and below for
+        ' txtdnother is registered twice as well: here for the DARE answers and below for
         ' chdnother.
         Dim RBDNOtherY As New RBController(New List(Of RadioButton), New List(Of RadioButton) From {Me.rbdny, rbdnna})
         With RBDNOtherY
@@ -176,16 +176,16 @@ Partial Public Class frmASFORM6MTA
         End With
 #End Region
 
-#Region "HRA PHYSICIAN RADIOBUTTONS"
+#Region "HRA ADEQUATE RADIOBUTTONS"
         ' The flags choose which parts of GroupBox16 are registered; the second call below passes
         ' a different flag set for the N answer.
-        Dim RBHRAPHY As New RBController(New List(Of RadioButton), New List(Of RadioButton) From {rbhraay})
-        With RBHRAPHY
+        Dim RBHRAAdequateY As New RBController(New List(Of RadioButton), New List(Of RadioButton) From {rbhraay})
+        With RBHRAAdequateY
             ' Add everything from the Risk of harm ... onward
             .AddControlsFromGroupBox(GroupBox16, True, True, False, True, True, True, False, True)
         End With
-        Dim RBHRAPhN As New RBController(New List(Of RadioButton) From {rbhraan}, New List(Of RadioButton))
-        With RBHRAPhN
+        Dim RBHRAAdequateN As New RBController(New List(Of RadioButton) From {rbhraan}, New List(Of RadioButton))
+        With RBHRAAdequateN
             ' Add the GroupBox, but exclude txthraaoth
             .AddControlsFromGroupBox(GroupBox16, False, True, False, False, False, False, False, True)
         End With
@@ -198,7 +198,7 @@ Partial Public Class frmASFORM6MTA
         End With
 #End Region
 
-#Region "OTHER SERV FAC RADIOBUTTONS"
+#Region "OTHER SIGNIFICANT FINDINGS RADIOBUTTONS"
         ' Only the item check boxes are registered here. Their I/P radio pairs and text boxes go
         ' to RBOSFN and to the per-item controllers below.
         Dim RBOSFY As New RBController(New List(Of RadioButton) From {Me.rbosfy}, New List(Of RadioButton) From {Me.rbosfn})
@@ -260,73 +260,73 @@ Partial Public Class frmASFORM6MTA
             ' N response to RB_BleedY
             .AddControl(txtosfble)
         End With
-        Dim RB_InfeO As New RBController(New List(Of CheckBox) From {chosfinf}, New List(Of CheckBox))
-        With RB_InfeO
+        Dim RB_InfectionY As New RBController(New List(Of CheckBox) From {chosfinf}, New List(Of CheckBox))
+        With RB_InfectionY
             .AddControl(rbosfinfi)
             .AddControl(rbosfinfp)
 
-            ' N response to RB_InfeO
+            ' N response to RB_InfectionY
             .AddControl(txtosfinf)
         End With
-        Dim RB_HemeP As New RBController(New List(Of CheckBox) From {chosfhem}, New List(Of CheckBox))
-        With RB_HemeP
+        Dim RB_HemorrhoidsY As New RBController(New List(Of CheckBox) From {chosfhem}, New List(Of CheckBox))
+        With RB_HemorrhoidsY
             .AddControl(rbosfhemi)
             .AddControl(rbosfhemp)
 
-            ' N response to RB_HemeP
+            ' N response to RB_HemorrhoidsY
             .AddControl(txtosfhem)
         End With
-        Dim RB_FimpA As New RBController(New List(Of CheckBox) From {chosffi}, New List(Of CheckBox))
-        With RB_FimpA
+        Dim RB_FissureY As New RBController(New List(Of CheckBox) From {chosffi}, New List(Of CheckBox))
+        With RB_FissureY
             .AddControl(rbosffii)
             .AddControl(rbosffip)
 
-            ' N response to RB_FimpA
+            ' N response to RB_FissureY
             .AddControl(txtosffi)
         End With
-        Dim RB_FishS As New RBController(New List(Of CheckBox) From {chosffis}, New List(Of CheckBox))
-        With RB_FishS
+        Dim RB_FistulaY As New RBController(New List(Of CheckBox) From {chosffis}, New List(Of CheckBox))
+        With RB_FistulaY
             .AddControl(rbosffisi)
             .AddControl(rbosffisp)
 
-            ' N response to RB_FishS
+            ' N response to RB_FistulaY
             .AddControl(txtosffis)
         End With
-        Dim RB_ScirG As New RBController(New List(Of CheckBox) From {chosfsc}, New List(Of CheckBox))
-        With RB_ScirG
+        Dim RB_ScarY As New RBController(New List(Of CheckBox) From {chosfsc}, New List(Of CheckBox))
+        With RB_ScarY
             .AddControl(rbosfsci)
             .AddControl(rbosfscp)
 
-            ' N response to RB_ScirG
+            ' N response to RB_ScarY
             .AddControl(txtosfsc)
         End With
-        Dim RB_HSVAL As New RBController(New List(Of CheckBox) From {chosfhsv}, New List(Of CheckBox))
-        With RB_HSVAL
+        Dim RB_HSVY As New RBController(New List(Of CheckBox) From {chosfhsv}, New List(Of CheckBox))
+        With RB_HSVY
             .AddControl(rbosfhsvi)
             .AddControl(rbosfhsvp)
 
-            ' N response to RB_HSVAL
+            ' N response to RB_HSVY
             .AddControl(txtosfhsv)
         End With
-        Dim RB_ExceM As New RBController(New List(Of CheckBox) From {chosfexc}, New List(Of CheckBox))
-        With RB_ExceM
+        Dim RB_ExcoriationY As New RBController(New List(Of CheckBox) From {chosfexc}, New List(Of CheckBox))
+        With RB_ExcoriationY
             .AddControl(rbosfexci)
             .AddControl(rbosfexcp)
 
-            ' N response to RB_ExceM
+            ' N response to RB_ExcoriationY
             .AddControl(txtosfexc)
         End With
-        Dim RB_OtheO As New RBController(New List(Of CheckBox) From {chosfoth}, New List(Of CheckBox))
-        With RB_OtheO
+        Dim RB_OtherY As New RBController(New List(Of CheckBox) From {chosfoth}, New List(Of CheckBox))
+        With RB_OtherY
             .AddControl(rbosfothi)
             .AddControl(rbosfothp)
 
-            ' N response to RB_OtheO
+            ' N response to RB_OtherY
             .AddControl(txtosfoth)
         End With
 #End Region
 
-#Region "RBCONTROLS: MINIMIZING TEXTBOX USEAGE ON PHYSICIAN ASSESSMENT"
+#Region "RBCONTROLS: MINIMIZING TEXTBOX USEAGE ON POST-ABLATION SUMMARY"
         ' RBPiY and RBPATY have empty second lists, so only rbpin and rbpatn act on txtpiwhy and
         ' txtpat.
         Dim RBPiY As New RBController(New List(Of RadioButton) From {rbpin}, New List(Of RadioButton))

@@ -3,7 +3,7 @@ Partial Public Class frmASFORM6MTA
 
     Public Function AddDoc() As Boolean
         Dim rsTemp As New ADODB.Recordset
-        Dim ObjDoc As Object, objFolder As Object, objFields As Object
+        Dim ObjDoc As Object, objFolder As Object, objDocuments As Object
 
         ' Without an open folder, nothing is added and the result is False.
         If g_ManagerApplication Is Nothing OrElse g_ManagerApplication.AllFolders.Folder.IsOpen = False Then
@@ -11,9 +11,9 @@ Partial Public Class frmASFORM6MTA
         End If
 
         objFolder = g_ManagerApplication.AllFolders.Folder
-        objFields = objFolder.documents
+        objDocuments = objFolder.documents
 
-        ObjDoc = objFields.Add(Key, "ASFORM6MTA", "", "6 Month Visit - Treatment")
+        ObjDoc = objDocuments.Add(Key, "ASFORM6MTA", "", "6 Month Visit - Treatment")
 
         If ObjDoc IsNot Nothing Then
             ObjDoc.flush()
@@ -22,7 +22,7 @@ Partial Public Class frmASFORM6MTA
                 ' This sets the cursor location on the shared connection, so recordsets opened on
                 ' it later use it too.
                 gcn_SO.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                ' Option 2 is adCmdTable, so the table is opened by name.
+                ' The table is opened by name.
                 rsTemp.Open("ASFORM6MTA", gcn_SO, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdTable)
                 rsTemp.AddNew()
                 ' This links the new record to the folder of the document just added.

@@ -316,10 +316,9 @@ Partial Class frmASFORM6MTA
             ' The serialized annotations are handed to SaveAnnotationsToFile under the name
             ' "annotation", not written by an UPDATE statement here. Only the clinical summary
             ' text goes into the annsummary column.
-            Dim Output As String = SOAnnotationChartControl1.getSerializedAnnotations()
-            SaveAnnotationsToFile(rsData, Output, "ASFORM6MTA", Key, "annotation")
+            SaveAnnotationsToFile(rsData, SOAnnotationChartControl1.getSerializedAnnotations(), "ASFORM6MTA", Key, "annotation")
 
-            Dim outputSize As Integer = Output.Length
+            Dim outputSize As Integer
             Dim pos As Integer
             pos = 0
             ' The summary comes from getClinicalDescriptors, not from the serialized annotations,

@@ -30,52 +30,52 @@ Partial Public Class frmASFORM6MTA
     End Sub
 
     Private Sub btnLesions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLesions.Click
-        Dim w As New frmLesionInput
+        Dim frmLI As New frmLesionInput
         Dim newKey As String
         Dim annotations As String
         Dim cytologyFields As SOAnnotationChartControl.SOAnnotationChartControl.CytologyFields
 
         newKey = g_ManagerApplication.SystemUtility.CreateGRI()
-        w.Key = newKey
-        w.LaunchingDocID = Me.Key
-        AddHandler w.Closing, AddressOf mdlMain.Closing
-        w.soannOptions.Options.ShowSelectTool = True
-        w.soannOptions.Options.ShowLesionTool = True
-        w.soannOptions.Options.ShowAutoRevert = False
-        w.soannOptions.Options.ShowBiopsyTool = True
-        w.soannOptions.Options.ShowColorTool = True
-        w.soannOptions.Options.ShowDrawTool = True
-        w.soannOptions.Options.ShowInjuryTool = True
-        w.soannOptions.Options.ShowLineThickness = True
-        w.soannOptions.Options.ShowMarkerTool = True
-        w.soannOptions.Options.ShowRectangleTool = True
-        w.soannOptions.Options.ShowTextTool = True
+        frmLI.Key = newKey
+        frmLI.LaunchingDocID = Me.Key
+        AddHandler frmLI.Closing, AddressOf mdlMain.Closing
+        frmLI.soannOptions.Options.ShowSelectTool = True
+        frmLI.soannOptions.Options.ShowLesionTool = True
+        frmLI.soannOptions.Options.ShowAutoRevert = False
+        frmLI.soannOptions.Options.ShowBiopsyTool = True
+        frmLI.soannOptions.Options.ShowColorTool = True
+        frmLI.soannOptions.Options.ShowDrawTool = True
+        frmLI.soannOptions.Options.ShowInjuryTool = True
+        frmLI.soannOptions.Options.ShowLineThickness = True
+        frmLI.soannOptions.Options.ShowMarkerTool = True
+        frmLI.soannOptions.Options.ShowRectangleTool = True
+        frmLI.soannOptions.Options.ShowTextTool = True
 
-        Forms.Add(newKey, w)
+        Forms.Add(newKey, frmLI)
         annotations = SOAnnotationChartControl1.getSerializedAnnotations()
         ' Diagram choice, diagram list and annotations pass only when annotations already exist.
         ' Once they do, diagramList must be set.
         If Not String.IsNullOrEmpty(annotations) Then
-            w.diagramIndex = _diagramIndex
-            w.soannOptions.Diagrams = diagramList.Diagrams
-            w.SoAnnotationChartControl1.setSerializedAnnotations(annotations, False, False)
-            w.SoAnnotationChartControl1.isNewDoc = NewDoc
-            w.SoAnnotationChartControl1.isInTreatmentArm = True
+            frmLI.diagramIndex = _diagramIndex
+            frmLI.soannOptions.Diagrams = diagramList.Diagrams
+            frmLI.SoAnnotationChartControl1.setSerializedAnnotations(annotations, False, False)
+            frmLI.SoAnnotationChartControl1.isNewDoc = NewDoc
+            frmLI.SoAnnotationChartControl1.isInTreatmentArm = True
         End If
         cytologyFields = SOAnnotationChartControl1.getCytologyFields
         ' Cytology fields are copied whether or not annotations exist.
         If Not cytologyFields Is Nothing Then
-            w.SoAnnotationChartControl1.setCytologyFields(cytologyFields)
+            frmLI.SoAnnotationChartControl1.setCytologyFields(cytologyFields)
         End If
-        If w.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            w.SoAnnotationChartControl1.getSOAnnotationChartInstance.DeleteAllLockedAndOrangeRedAnnotations()
+        If frmLI.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            frmLI.SoAnnotationChartControl1.getSOAnnotationChartInstance.DeleteAllLockedAndOrangeRedAnnotations()
             ' On OK the form takes over the dialog's chart control, so the next opening reads its
             ' annotations. Locked and orange-red annotations are removed first and never carried
             ' back.
-            SOAnnotationChartControl1 = w.SoAnnotationChartControl1
+            SOAnnotationChartControl1 = frmLI.SoAnnotationChartControl1
             _diagramIndex = SOAnnotationChartControl1.getDiagramIndex()
         End If
-        w = Nothing
+        frmLI = Nothing
     End Sub
 
     Private Sub txtVisitNumber_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtVisitNumber.KeyUp

@@ -43,17 +43,17 @@ Public Class frmASFORMCHSE
 
     Public Function AddDoc() As Boolean
         Dim rs As New RecordsetClass
-        Dim Ok, copyok As Object
+        Dim objDoc, objFolder As Object
         ' This only goes ahead when a manager application exists and its current folder is open.
         ' Otherwise nothing is created and False is returned.
         If Not g_ManagerApplication Is Nothing AndAlso Not g_ManagerApplication.AllFolders.Folder.IsOpen = False Then
-            copyok = g_ManagerApplication.AllFolders.Folder
-            Ok = copyok.documents
+            objFolder = g_ManagerApplication.AllFolders.Folder
+            objDoc = objFolder.documents
             ' The document is registered in the folder before its data row is written, because the
             ' row needs the fld_id that Add returns.
-            Ok = Ok.Add(Key, "ASFORMCHSE", "", "Cytology and Histology Screening Eligibility")
-            If Not Ok Is Nothing Then
-                Ok.flush()
+            objDoc = objDoc.Add(Key, "ASFORMCHSE", "", "Cytology and Histology Screening Eligibility")
+            If Not objDoc Is Nothing Then
+                objDoc.flush()
 
                 Try
                     ' CursorLocation is set on the shared connection, so it stays in effect for
@@ -64,7 +64,7 @@ Public Class frmASFORMCHSE
                     ' in UpdateDoc(rs) match on doc_id, so they change nothing until this row
                     ' exists.
                     rs.AddNew()
-                    rs.Fields("FLD_ID").Value = Ok.fld_id
+                    rs.Fields("FLD_ID").Value = objDoc.fld_id
                     rs.Fields("DOC_ID").Value = Key
                     rs.Update()
                     ' The field values are written by the same code that saves an edit, so a new

@@ -33,7 +33,7 @@ Partial Public Class frmASFORMFVMA
                 Dim path As String = ""
                 Dim AccessionID As Long
                 Dim sHexAccessionID As String
-                Dim unique As Boolean = False
+                Dim fileExists As Boolean = False
                 ' Repeat until no .jpg exists at the built path. Each pass rereads the clock, so a
                 ' retry gets a new millisecond part.
                 Do
@@ -48,9 +48,9 @@ Partial Public Class frmASFORMFVMA
                     path = NewDocument.abslocation & sHexAccessionID
 
 
-                    'Is this unique?
-                    unique = (System.IO.File.Exists(path & ".jpg"))
-                Loop Until unique = False
+                    ' Does this name exist already?
+                    fileExists = (System.IO.File.Exists(path & ".jpg"))
+                Loop Until fileExists = False
 
                 image.Save(path & ".jpg")
                 NewDocument.source = "ASFORMFVMA Doc ID: " & Key

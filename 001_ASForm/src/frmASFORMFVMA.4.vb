@@ -10,7 +10,7 @@ Partial Class frmASFORMFVMA
         Dim theCase As String = ""
         Dim parDOC As ADODB.Parameter
         Dim dbSO As ADODB.Recordset
-        Dim theMinDate As String
+        Dim mdateText As String
         Dim soAnn As mdlMain.soa2Info
         Dim lastDiagram As Integer
 
@@ -48,12 +48,12 @@ Partial Class frmASFORMFVMA
             If dbSO.EOF = False Then
                 txtstudyid.Text = StrNull(dbSO("studyid").Value, theCase)
 
-                theMinDate = DateNull(dbSO("mdate").Value)
+                mdateText = DateNull(dbSO("mdate").Value)
                 ' An empty result leaves the date picker unchecked, so no date is shown for a
                 ' record without one.
-                If Not String.IsNullOrEmpty(theMinDate) Then
+                If Not String.IsNullOrEmpty(mdateText) Then
                     mtxtdate.Checked = True
-                    mtxtdate.Value = CDate(theMinDate)
+                    mtxtdate.Value = CDate(mdateText)
                 End If
 
                 txtVisitNumber.Text = StrNull(dbSO("visitnum").Value, "")
@@ -195,8 +195,7 @@ Partial Class frmASFORMFVMA
 
 
                 ' A null idiagram falls back to diagram 3, the same default a new record asks for.
-                ' The text is trimmed before CInt, so " 5 " gives 5.
-                lastDiagram = CInt(StrNull(dbSO("idiagram").Value, "3").ToString.Trim)
+                lastDiagram = CInt(StrNull(dbSO("idiagram").Value, "3"))
                 _diagramIndex = lastDiagram 'Set diagram index so when it saves to file, it will save this value
                 setDiagramsOnChartControl(lastDiagram)
 
@@ -243,7 +242,7 @@ Partial Class frmASFORMFVMA
     ''' </summary>
     Private Sub btnLesions_Click(sender As Object, e As EventArgs) Handles btnLesions.Click
         Dim newChildForm As frmLesionInput = New frmLesionInput()
-        Dim soann As SOAnnotationChartControl.SOAnnotationChartControl.CytologyFields
+        Dim cytologyFields As SOAnnotationChartControl.SOAnnotationChartControl.CytologyFields
         Dim theJSON As String
 
         ' Each click makes a new key, so adding the child to Forms never reuses an existing entry.
@@ -276,9 +275,9 @@ Partial Class frmASFORMFVMA
             newChildForm.SoAnnotationChartControl1.isInTreatmentArm = False
         End If
 
-        soann = Me.SOAnnotationChartControl1.getCytologyFields()
-        If Not soann Is Nothing Then
-            newChildForm.SoAnnotationChartControl1.setCytologyFields(soann)
+        cytologyFields = Me.SOAnnotationChartControl1.getCytologyFields()
+        If Not cytologyFields Is Nothing Then
+            newChildForm.SoAnnotationChartControl1.setCytologyFields(cytologyFields)
         End If
 
         ' Locked and orange-red annotations are removed before this form takes over the child's

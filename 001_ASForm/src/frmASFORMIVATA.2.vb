@@ -96,7 +96,7 @@ Partial Public Class frmASFORMIVATA
         Dim chaspothercontroller As New RBController(chaspotheron, New List(Of CheckBox))
         chaspothercontroller.AddControl(txtaspoth)
         'end
-        'start dontknow
+        'start DARE normal
 
         Dim dnRB = New List(Of RadioButton)
         dnRB.Add(rbdnn)
@@ -122,7 +122,7 @@ Partial Public Class frmASFORMIVATA
         ' controls.
         dnorcControlRB.AddControlsFromGroupBox(GroupBox9, True, True, False, True, True, True, False, True)
 
-        ''start other don't know checkbox and textbox
+        ''start DARE other checkbox and textbox
         Dim dnoCRB As New List(Of CheckBox)
         dnoCRB.Add(chdnother)
 
@@ -197,7 +197,7 @@ Partial Public Class frmASFORMIVATA
         osfControlRB.AddControl(rbosfothi)
         osfControlRB.AddControl(rbosfothp)
 
-        'Blebbing lung
+        'Bleeding
         Dim bleOnCB As New List(Of CheckBox)
         bleOnCB.Add(chosfble)
 
@@ -206,7 +206,7 @@ Partial Public Class frmASFORMIVATA
         bleOnCRB.AddControl(rbosfblep)
         bleOnCRB.AddControl(txtosfble)
 
-        'Infiltrates
+        'Infection
         Dim infOnCB As New List(Of CheckBox)
         infOnCB.Add(cbosfinf)
 
@@ -216,7 +216,7 @@ Partial Public Class frmASFORMIVATA
         infOnCRB.AddControl(txtosfinf)
 
 
-        'Hemidiaphragm
+        'Hemorrhoids
         Dim heOnCB As New List(Of CheckBox)
         heOnCB.Add(cbosfhem)
 
@@ -225,7 +225,7 @@ Partial Public Class frmASFORMIVATA
         heOnCRB.AddControl(rbosfhemp)
         heOnCRB.AddControl(txtosfhem)
 
-        'Free fluid
+        'Fissure
         Dim ffOnCB As New List(Of CheckBox)
         ffOnCB.Add(cbosffi)
 
@@ -234,7 +234,7 @@ Partial Public Class frmASFORMIVATA
         ffCRB.AddControl(rbosffip)
         ffCRB.AddControl(txtosffi)
 
-        'Free fluid in scrotum
+        'Fistula
         Dim ffisOnCB As New List(Of CheckBox)
         ffisOnCB.Add(cbosffis)
 
@@ -243,7 +243,7 @@ Partial Public Class frmASFORMIVATA
         ffisCRB.AddControl(rbosffisp)
         ffisCRB.AddControl(txtosffis)
 
-        'Soft tissue contusions
+        'Scar
         Dim scOnCB As New List(Of CheckBox)
         scOnCB.Add(cbosfsc)
 
@@ -253,7 +253,7 @@ Partial Public Class frmASFORMIVATA
         scCRB.AddControl(rbosfscp)
         scCRB.AddControl(txtosfsc)
 
-        'Head, Spine, Vessels
+        'HSV
         Dim hsvOnCB As New List(Of CheckBox)
         hsvOnCB.Add(cbosfhsv)
 
@@ -263,7 +263,7 @@ Partial Public Class frmASFORMIVATA
         hsvCRB.AddControl(rbosfhsvp)
         hsvCRB.AddControl(txtosfhsv)
 
-        'Expanding collapsing
+        'Excoriation
         Dim excOnCB As New List(Of CheckBox)
         excOnCB.Add(cbosfexc)
 
@@ -272,7 +272,7 @@ Partial Public Class frmASFORMIVATA
         excCRB.AddControl(rbosfexcp)
         excCRB.AddControl(txtosfexc)
 
-        'AFIH
+        'Incomplete healing
         Dim afihOnCB As New List(Of CheckBox)
         afihOnCB.Add(cboafih)
 

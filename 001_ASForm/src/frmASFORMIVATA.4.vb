@@ -24,8 +24,8 @@ Partial Public Class frmASFORMIVATA
                 Dim objDocument As Object
                 Dim objFile As FileInfo
 
-                Dim T As Long
-                Dim r As String
+                Dim dateNumber As Long
+                Dim docName As String
                 Dim strPath As String
 
                 objFolder = mdlMain.g_ManagerApplication.AllFolders.Folder
@@ -33,9 +33,9 @@ Partial Public Class frmASFORMIVATA
                 strPath = ""
                 Do
                     Dim dat = DateAndTime.Now
-                    T = Format(dat, "yymmdd")
-                    r = Hex(T) & Hex(DateTime.Now.Millisecond)
-                    strPath = objDocument.abslocation & r
+                    dateNumber = Format(dat, "yymmdd")
+                    docName = Hex(dateNumber) & Hex(DateTime.Now.Millisecond)
+                    strPath = objDocument.abslocation & docName
                 Loop While IO.File.Exists(strPath & ".jpg")
                 image.Save(strPath & ".jpg")
                 objDocument.source = "ASFORMIVATA Doc ID: " & Key

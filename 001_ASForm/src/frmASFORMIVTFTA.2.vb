@@ -54,13 +54,13 @@ Partial Public Class frmASFORMIVTFTA
     Private Sub ddlExaminer_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles exmnr1.KeyUp
         If (e.KeyCode = System.Windows.Forms.Keys.F2) Then 'let the user pick an examiner if the key F2 is pressed.
             ' The handler is attached only to exmnr1, so the sender is always that ComboBox.
-            Dim eDLL As System.Windows.Forms.ComboBox = CType(sender, System.Windows.Forms.ComboBox)
+            Dim oCombo As System.Windows.Forms.ComboBox = CType(sender, System.Windows.Forms.ComboBox)
             Dim result As String = CStr(g_ManagerApplication.lookups.UserSelect("ASFORM.Examiner", "", "", False, "Examiner:"))
             ' An empty result from the picker leaves the current examiner text unchanged. VB
             ' string comparison treats Nothing as equal to "", so a cancelled pick is also
             ' ignored.
             If (Not result Is Nothing And result <> "") Then
-                eDLL.Text = result
+                oCombo.Text = result
             End If
             ' The examiner list is reloaded from the lookup after every F2. Clearing it first
             ' keeps entries from being added twice.
