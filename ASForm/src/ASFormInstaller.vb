@@ -278,6 +278,9 @@ Public Class ASFormInstaller
                     }
                     MigrationProcess.Start()
                     MigrationProcess.WaitForExit()
+                    If MigrationProcess.ExitCode <> 0 Then
+                        Throw New Exception("Merge of " & destRelativePath & " into " & sourceRelativePath & " failed with exit code " & CStr(MigrationProcess.ExitCode))
+                    End If
                     Debug.WriteLine("Appended database " & sourceRelativePath & " from " & destRelativePath)
                 End If
 
