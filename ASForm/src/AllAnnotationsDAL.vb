@@ -98,8 +98,11 @@ Module AllAnnotationsDAL
       ' An existing row for this DOC_ID is updated in place. Otherwise a new row is inserted and
       ' then filled.
       If rs.EOF = False Then
-        Return UpdateDoc(rs, fld_id, doc_id, doctype)
+        Dim updated As Boolean = UpdateDoc(rs, fld_id, doc_id, doctype)
+        rs.Close()
+        Return updated
       Else
+        rs.Close()
         rs = New Recordset
         gcn_SO.CursorLocation = CursorLocationEnum.adUseClient
         rs.Open("AllAnnotations", gcn_SO, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdTable)
@@ -113,7 +116,9 @@ Module AllAnnotationsDAL
         ' The new row is saved first so it exists. UpdateDoc then fills doctype and the cytology
         ' fields on this same current record and saves it again.
         rs.Update()
-        Return UpdateDoc(rs, fld_id, doc_id, doctype)
+        Dim saved As Boolean = UpdateDoc(rs, fld_id, doc_id, doctype)
+        rs.Close()
+        Return saved
       End If
     End If
   End Function
@@ -161,7 +166,7 @@ Module AllAnnotationsDAL
     updateLesionAnnotationsPVs(fld_id, doc_id)
     updateBiopsyAnnotations(fld_id, doc_id)
     updateBiopsyAnnotationsPVs(fld_id, doc_id)
-    Return False
+    Return True
   End Function
 
   Public Function getCytologyFields(doc_id As String)
@@ -258,6 +263,7 @@ Module AllAnnotationsDAL
         rs.Fields("resultdt").Value = biopsyField.resultDate
       End If
       rs.Update()
+      rs.Close()
     Next
 
   End Function
@@ -293,6 +299,7 @@ Module AllAnnotationsDAL
       rs.Fields("IfNotTreW").Value = lesionField.IfNotTreatedWhy
 
       rs.Update()
+      rs.Close()
     Next
 
   End Function
@@ -329,6 +336,7 @@ Module AllAnnotationsDAL
         rs.Fields("resultdt").Value = biopsyField.BiopsyResultDate
       End If
       rs.Update()
+      rs.Close()
     Next
 
   End Function
@@ -412,6 +420,7 @@ Module AllAnnotationsDAL
       rs.Fields("adtnlDesc").Value = lesionField.adtnlDesc
       rs.Fields("lbioped").Value = lesionField.LesionBiopsied
       rs.Update()
+      rs.Close()
     Next
   End Function
   ''' <summary>
