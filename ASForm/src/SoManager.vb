@@ -104,6 +104,7 @@ Public Class SoManager
                 If Not rs.EOF Then
                     result = rs.Fields("annotation").Value
                 End If
+                rs.Close()
             End If
 
             'Now delete the file
@@ -260,7 +261,7 @@ Public Class SoManager
         Return True
     End Function
     ''' <summary>
-    ''' These fields carry NewDoc's arguments to Appl, because the thread start takes no arguments.
+    ''' These fields hold NewDoc's latest arguments for Appl, which takes no arguments.
     ''' </summary>
     Private ddoctype As String
     Private pparams As String
@@ -285,7 +286,7 @@ Public Class SoManager
             ddoctype = doctype
             pparams = params
             ffolder = Folder
-            Dim th As New System.Threading.Thread(AddressOf Appl)
+            Dim th As New System.Threading.Thread(Sub() AddDocument(doctype, params, Folder))
             ' Windows Forms needs a single-threaded apartment, so the thread is set to STA before
             ' it starts.
             th.SetApartmentState(Threading.ApartmentState.STA)
