@@ -61,7 +61,7 @@ Partial Public Class frmASFORM
                     Dim fileStem As String
                     nowtime = Now()
                     'obtain timestamp as string to use as filename
-                    dateStamp = Format$(nowtime, "yymmdd")
+                    dateStamp = Format$(nowtime, "yyMMdd")
                     Dim thisDateHex As String = Hex$(dateStamp)
                     Dim thisMs As Date = Date.Now
                     fileStem = thisDateHex + Hex(thisMs.Millisecond)
@@ -315,6 +315,8 @@ Partial Public Class frmASFORM
             ' editor is cancelled, the previous chart and diagram index stay unchanged.
             SOAnnotationChartControl1 = form.SoAnnotationChartControl1
             Me._diagramIndex = SOAnnotationChartControl1.getDiagramIndex()
+        Else
+            form.Dispose()
         End If
         form = Nothing
 
