@@ -318,12 +318,16 @@ Partial Public Class frmASFORM1
 
                     rs.Fields("DOC_ID").Value = Key
                     rs.Update()
-                    UpdateDoc(rs)
+                    If Not UpdateDoc(rs) Then Return False
 
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                     Return False
+                Finally
+                    If (rs.State And ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
                 End Try
+            Else
+                Return False
             End If
             Return True
         Else
@@ -346,10 +350,13 @@ Partial Public Class frmASFORM1
                 Return UpdateDoc(rs)
             Else
                 MsgBox("Cannot update")
+                Return False
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
             Return False
+        Finally
+            If (rs.State And ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
         End Try
 
         Return True

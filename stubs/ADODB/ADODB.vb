@@ -36,6 +36,11 @@ Namespace ADODB
         adParamInput = 1
     End Enum
 
+    Public Enum ObjectStateEnum
+        adStateClosed = 0
+        adStateOpen = 1
+    End Enum
+
     Public Class Connection
         ' The file inside the SourceDB folder that holds every table.
         Public Const DatabaseFile As String = "database.db"
@@ -164,6 +169,7 @@ Namespace ADODB
         Sub AddNew()
         Sub Update()
         Sub Close()
+        ReadOnly Property State As Integer
         ReadOnly Property Fields As Fields
         Default ReadOnly Property Item(ByVal Index As Object) As Field
     End Interface
@@ -238,8 +244,15 @@ Namespace ADODB
         End Sub
 
         Public Sub Close() Implements Recordset.Close
-            Reset(Conn)
+            Reset(Nothing)
         End Sub
+
+        ' Open from its Open or Execute until Close.
+        Public ReadOnly Property State As Integer Implements Recordset.State
+            Get
+                Return If(Conn Is Nothing, ObjectStateEnum.adStateClosed, ObjectStateEnum.adStateOpen)
+            End Get
+        End Property
 
         Friend Sub Reset(ByVal cn As Connection)
             Conn = cn
