@@ -69,7 +69,7 @@ Partial Public Class frmASFORM1
                 Loop While isImage
 
                 'save the image to file
-                image.Save(filename & ".jpg")
+                image.Save(filename & ".jpg", ImageFormat.Jpeg)
 
                 'Label the document with the label "Summary Image"
                 myImage.source = "ASForm1 Doc ID: " & Key
