@@ -291,7 +291,12 @@ Partial Public Class frmASFORM6MMA
                     MsgBox(ex.ToString())
                     AddDoc = False
                     Exit Function
+                Finally
+                    If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
                 End Try
+            Else
+                AddDoc = False
+                Exit Function
             End If
             AddDoc = True
         Else
@@ -321,6 +326,8 @@ Partial Public Class frmASFORM6MMA
                 Exit Function
             Else
                 MsgBox("Cannot update")
+                UpdateDoc = False
+                Exit Function
             End If
         Catch ex As Exception
             ' Errors from opening or writing are shown and return False, so the form is not
@@ -328,6 +335,8 @@ Partial Public Class frmASFORM6MMA
             MsgBox(ex.ToString())
             UpdateDoc = False
             Exit Function
+        Finally
+            If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
         End Try
         UpdateDoc = True
     End Function
