@@ -50,7 +50,7 @@ Partial Public Class frmASFORM6MMA
                 Do
                     Dim textIdTImeStampString As String
                     Dim textIdTImeStamp As Date = Now
-                    textIdTImeStampInt = Format(textIdTImeStamp, "yymmdd")
+                    textIdTImeStampInt = Format(textIdTImeStamp, "yyMMdd")
                     textIdTImeStampString = Hex(textIdTImeStampInt)
                     appendString = Hex(Date.Now.Millisecond)
                     docname = textIdTImeStampString & appendString
@@ -260,6 +260,7 @@ Partial Public Class frmASFORM6MMA
                 Me.Close()
             End If
         End If
+        CmdRst.Close()
     End Sub
 
     ''' <summary>
