@@ -33,7 +33,11 @@ Partial Public Class frmASFORM6MTA
             Catch ex As Exception
                 MsgBox(ex.ToString())
                 Return False
+            Finally
+                If rsTemp.State <> ADODB.ObjectStateEnum.adStateClosed Then rsTemp.Close()
             End Try
+        Else
+            Return False
         End If
 
         Return True
@@ -51,10 +55,13 @@ Partial Public Class frmASFORM6MTA
                 Return UpdateDoc(rsTmp)
             Else
                 MsgBox("Cannot update")
+                Return False
             End If
         Catch ex As Exception
             MsgBox(ex.ToString())
             Return False
+        Finally
+            If rsTmp.State <> ADODB.ObjectStateEnum.adStateClosed Then rsTmp.Close()
         End Try
 
         Return True
