@@ -22,15 +22,16 @@ Partial Class frmASFORM6MTA
 
             ' Square brackets serve as string delimiters in these statements, both here for Key
             ' and below for text values.
-            SQL = "UPDATE ASFORM6MTA SET changedate=DATE(" & Now.Year.ToString & "," & Now.Month.ToString & "," & Now.Day.ToString & ") WHERE doc_id=[" & Key & "]"
+            Dim stamp As DateTime = Now
+            SQL = "UPDATE ASFORM6MTA SET changedate=DATE(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & ") WHERE doc_id=[" & Key & "]"
             gcn_SO.Execute(SQL)
             ' "HH" is the 24-hour hour, zero-padded, so a quarter past two in the afternoon is
             ' written as 14:15:00.
-            SQL = "UPDATE ASFORM6MTA SET changetime=[" & Now.ToString("HH:mm:ss") & "] WHERE doc_id=[" & Key & "]"
+            SQL = "UPDATE ASFORM6MTA SET changetime=[" & stamp.ToString("HH:mm:ss") & "] WHERE doc_id=[" & Key & "]"
             gcn_SO.Execute(SQL)
             ' createdttm is overwritten with the current moment on every call to UpdateDoc, not
             ' only the first. Components are unpadded, so a month of 3 appears as 3, not 03.
-            SQL = "UPDATE ASFORM6MTA SET createdttm=DATETIME(" & Now.Year.ToString & "," & Now.Month.ToString & "," & Now.Day.ToString & "," & Now.Hour.ToString & "," & Now.Minute.ToString & "," & Now.Second.ToString & ") WHERE doc_id=[" & Key & "]"
+            SQL = "UPDATE ASFORM6MTA SET createdttm=DATETIME(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & "," & stamp.Hour.ToString & "," & stamp.Minute.ToString & "," & stamp.Second.ToString & ") WHERE doc_id=[" & Key & "]"
             gcn_SO.Execute(SQL)
 
             ' Free-text values go through sanitize before being placed between brackets. The same
