@@ -66,11 +66,17 @@ Public Class frmASFORMCHRR
                     rsNew.Fields("FLD_ID").Value = vDoc.fld_id
                     rsNew.Fields("DOC_ID").Value = Key
                     rsNew.Update()
-                    UpdateDoc(rsNew)
+                    If Not UpdateDoc(rsNew) Then
+                        Return False
+                    End If
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                     Return False
+                Finally
+                    If rsNew.State <> 0 Then rsNew.Close()
                 End Try
+            Else
+                Return False
             End If
 
             Return True
@@ -135,19 +141,20 @@ Public Class frmASFORMCHRR
 
             Dim sql As String = ""
 
+            Dim stamp As DateTime = DateTime.Now
             ' DATE takes year, month and day as separate numbers, so no locale-formatted date
             ' string reaches the SQL.
             sql = "UPDATE ASFORMCHRR SET " & _
-                    "changedate=DATE(" & DateTime.Now.Year.ToString & "," & DateTime.Now.Month.ToString & "," & DateTime.Now.Day.ToString & ") WHERE doc_id=?"
+                    "changedate=DATE(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & ") WHERE doc_id=?"
             ExecuteUpdate(sql)
 
             ' HH is the 24-hour clock, so 2:05 pm is stored as '14:05:00'.
             sql = "UPDATE ASFORMCHRR SET " & _
-                    "changetime='" & DateTime.Now.ToString("HH:mm:ss") & "' WHERE doc_id=?"
+                    "changetime='" & stamp.ToString("HH:mm:ss") & "' WHERE doc_id=?"
             ExecuteUpdate(sql)
 
             sql = "UPDATE ASFORMCHRR SET " & _
-                "createdttm=DATETIME(" & DateTime.Now.Year.ToString & "," & DateTime.Now.Month.ToString & "," & DateTime.Now.Day.ToString & "," & DateTime.Now.Hour.ToString & "," & DateTime.Now.Minute.ToString & "," & DateTime.Now.Second.ToString & ") WHERE doc_id=?"
+                "createdttm=DATETIME(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & "," & stamp.Hour.ToString & "," & stamp.Minute.ToString & "," & stamp.Second.ToString & ") WHERE doc_id=?"
             ExecuteUpdate(sql)
             sql = "UPDATE ASFORMCHRR SET " & _
                "cbcrneg = " & "(." & cbcrneg.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?"
@@ -324,6 +331,8 @@ Public Class frmASFORMCHRR
                 Me.Close()
             End If
         End If
+
+        If rsData.State <> 0 Then rsData.Close()
 
     End Sub
     Private Sub frmASFORMCHRR_Load(sender As Object, e As EventArgs) Handles MyBase.Load
