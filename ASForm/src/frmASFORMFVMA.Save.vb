@@ -415,6 +415,8 @@ Partial Public Class frmASFORMFVMA
         ' table row by that value, so the two must stay identical.
         _doc = _folderdocs.Add(Key, "ASFORMFVMA", "", "Int Visit Monitoring")
 
+        If _doc Is Nothing Then Return False
+
 
         If Not _doc Is Nothing Then
 
@@ -437,7 +439,7 @@ Partial Public Class frmASFORMFVMA
 
                 ' The new row is filled by the same recordset overload used for edits, while the
                 ' recordset is still on the record just added.
-                UpdateDoc(_rs)
+                If Not UpdateDoc(_rs) Then Return False
 
             Catch ex As Exception
 
@@ -446,6 +448,10 @@ Partial Public Class frmASFORMFVMA
                 AddDoc = False
 
                 Exit Function
+
+            Finally
+
+                If _rs.State <> 0 Then _rs.Close()
 
             End Try
 
@@ -479,6 +485,8 @@ Partial Public Class frmASFORMFVMA
 
                 MsgBox("Cannot update")
 
+                Return False
+
             End If
 
         Catch ex As Exception
@@ -488,6 +496,10 @@ Partial Public Class frmASFORMFVMA
             UpdateDoc = False
 
             Exit Function
+
+        Finally
+
+            If _rs.State <> 0 Then _rs.Close()
 
         End Try
 
