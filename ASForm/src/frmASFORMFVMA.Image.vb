@@ -40,7 +40,7 @@ Partial Public Class frmASFORMFVMA
 
                     'name
                     Dim CurrentDateTime As Date = Now
-                    AccessionID = Format(CurrentDateTime, "yymmdd")
+                    AccessionID = Format(CurrentDateTime, "yyMMdd")
                     sHexAccessionID = Hex(AccessionID)
                     sHexAccessionID &= Hex(DateTime.Now.Millisecond)
 
