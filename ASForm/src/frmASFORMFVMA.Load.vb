@@ -212,6 +212,7 @@ Partial Class frmASFORMFVMA
                 Me.Close()
             End If
         End If
+        dbSO.Close()
     End Sub
 
     Private Sub frmASFORMFVMA_Load(sender As Object, e As EventArgs) Handles MyBase.Load
