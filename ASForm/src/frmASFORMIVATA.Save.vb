@@ -34,6 +34,8 @@ Partial Public Class frmASFORMIVATA
                 Catch ex As Exception
                     Call MsgBox(ex.ToString)
                     Return False
+                Finally
+                    If rsSO.State <> ADODB.ObjectStateEnum.adStateClosed Then rsSO.Close()
                 End Try
             End If
 
@@ -59,10 +61,13 @@ Partial Public Class frmASFORMIVATA
                 Return UpdateDoc(rsSO)
             Else
                 Call MsgBox("Cannot update")
+                Return False
             End If
         Catch ex As Exception
             Call MsgBox(ex.ToString)
             Return False
+        Finally
+            If rsSO.State <> ADODB.ObjectStateEnum.adStateClosed Then rsSO.Close()
         End Try
 
         UpdateDoc = True
