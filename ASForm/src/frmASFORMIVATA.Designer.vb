@@ -1448,7 +1448,7 @@ Partial Class frmASFORMIVATA
         'mtxtpregtmperf
         Me.mtxtpregtmperf.Checked = False
         Me.mtxtpregtmperf.CustomFormat = "M/d/yyyy hh:mm tt"
-        Me.mtxtpregtmperf.Format = System.Windows.Forms.DateTimePickerFormat.Time
+        Me.mtxtpregtmperf.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.mtxtpregtmperf.Location = New System.Drawing.Point(124, 15)
         Me.mtxtpregtmperf.Name = "mtxtpregtmperf"
         Me.mtxtpregtmperf.Size = New System.Drawing.Size(153, 20)
