@@ -1216,7 +1216,7 @@ Partial Class frmASFORMIVTFTA
         '
         Me.mtxtpregtmperf.Checked = False
         Me.mtxtpregtmperf.CustomFormat = "M/d/yyyy hh:mm tt"
-        Me.mtxtpregtmperf.Format = System.Windows.Forms.DateTimePickerFormat.Time
+        Me.mtxtpregtmperf.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.mtxtpregtmperf.Location = New System.Drawing.Point(124, 13)
         Me.mtxtpregtmperf.Name = "mtxtpregtmperf"
         Me.mtxtpregtmperf.Size = New System.Drawing.Size(153, 20)
