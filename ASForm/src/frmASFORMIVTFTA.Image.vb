@@ -29,7 +29,7 @@ Partial Public Class frmASFORMIVTFTA
                 Dim ImageFileHEX As String
                 Do
                     CurrentDate = Now
-                    ImageFileNumber = CLng(Format(CurrentDate, "yymmdd"))
+                    ImageFileNumber = CLng(Format(CurrentDate, "yyMMdd"))
                     ' Appends the millisecond in hex, e.g. 255 gives "FF"; the loop retries until
                     ' no such .jpg exists.
                     ImageFileHEX = Hex(ImageFileNumber) & Hex(Date.Now.Millisecond)
