@@ -94,7 +94,11 @@ Partial Public Class frmASFORMPE
                     ' The error is shown and the function returns False, so the form stays open.
                     MsgBox(ex.ToString)
                     Exit Function
+                Finally
+                    If (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
                 End Try
+            Else
+                Exit Function
             End If
         End With
         AddDoc = True
@@ -116,10 +120,13 @@ Partial Public Class frmASFORMPE
                 Exit Function
             Else
                 MsgBox("Cannot update")
+                Exit Function
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
             Exit Function
+        Finally
+            If (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
         End Try
         UpdateDoc = True
     End Function
