@@ -325,7 +325,7 @@ Partial Class frmASFORMPE
         '
         Me.pregtmperf.Checked = False
         Me.pregtmperf.CustomFormat = "M/d/yyyy hh:mm tt"
-        Me.pregtmperf.Format = System.Windows.Forms.DateTimePickerFormat.Time
+        Me.pregtmperf.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.pregtmperf.Location = New System.Drawing.Point(124, 18)
         Me.pregtmperf.Name = "pregtmperf"
         Me.pregtmperf.Size = New System.Drawing.Size(153, 20)
