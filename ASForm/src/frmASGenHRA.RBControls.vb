@@ -325,7 +325,7 @@ Partial Public Class frmASGenHRA
         doc1 = flds.documents
         doc = doc1.Add(Key, "ASGENHRA", "", "HRA Exam Form")
         If doc Is Nothing Then
-            Return True
+            Return False
         End If
         ' The document is flushed before its fld_id is read into the new row.
         doc.flush()
@@ -343,11 +343,14 @@ Partial Public Class frmASGenHRA
             ' The row is already inserted with FLD_ID and DOC_ID before the exam fields are
             ' filled. If the fill fails, the keyed row still exists, and a later save can find it
             ' through UpdateDoc().
-            UpdateDoc(rs)
+            If Not UpdateDoc(rs) Then
+                Return False
+            End If
         Catch ex As Exception
             MsgBox(ex.ToString)
             Return False
-
+        Finally
+            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
         End Try
 
         Return True
@@ -372,12 +375,15 @@ Partial Public Class frmASGenHRA
                 Return UpdateDoc(rs)
             Else
                 MsgBox("Cannot update")
+                Return False
             End If
 
 
         Catch ex As Exception
             MsgBox(ex.ToString)
             Return False
+        Finally
+            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
         End Try
         Return True
     End Function
