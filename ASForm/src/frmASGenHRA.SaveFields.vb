@@ -17,14 +17,15 @@ Partial Public Class frmASGenHRA
             setLastDiagramIndex(SOAnnotationChartControl1.getDiagramIndex, "ASGENHRA")
             RBController.clearDisabledFields(Controls)
             Dim strSQL As String = ""
+            Dim dtNow As DateTime = System.DateTime.Now
             'updates the date of latest change to this document
-            strSQL = "UPDATE ASGENHRA SET changedate=DATE(" & System.DateTime.Now.Year.ToString() & "," & System.DateTime.Now.Month.ToString() & "," & System.DateTime.Now.Day.ToString() & ") WHERE doc_id=[" & Key & "]"
+            strSQL = "UPDATE ASGENHRA SET changedate=DATE(" & dtNow.Year.ToString() & "," & dtNow.Month.ToString() & "," & dtNow.Day.ToString() & ") WHERE doc_id=[" & Key & "]"
             gcn_SO.Execute(strSQL)
             'updates the date of latest change to this document
-            strSQL = "UPDATE ASGENHRA SET changetime=[" & System.DateTime.Now.ToString("HH:mm:ss") & "] WHERE doc_id=[" & Key & "]"
+            strSQL = "UPDATE ASGENHRA SET changetime=[" & dtNow.ToString("HH:mm:ss") & "] WHERE doc_id=[" & Key & "]"
             gcn_SO.Execute(strSQL)
             'updates the database with the creation date of this document
-            strSQL = "UPDATE ASGENHRA SET createdttm=DATETIME(" & System.DateTime.Now.Year.ToString() & "," & System.DateTime.Now.Month.ToString() & "," & System.DateTime.Now.Day.ToString() & "," & System.DateTime.Now.Hour.ToString() & "," & System.DateTime.Now.Minute.ToString() & "," & System.DateTime.Now.Second.ToString() & ") WHERE doc_id=[" & Key & "]"
+            strSQL = "UPDATE ASGENHRA SET createdttm=DATETIME(" & dtNow.Year.ToString() & "," & dtNow.Month.ToString() & "," & dtNow.Day.ToString() & "," & dtNow.Hour.ToString() & "," & dtNow.Minute.ToString() & "," & dtNow.Second.ToString() & ") WHERE doc_id=[" & Key & "]"
             gcn_SO.Execute(strSQL)
             'Updating the values for this document
             strSQL = "UPDATE ASGENHRA SET patid = [" & sanitize(txtstudyid.Text) & "] WHERE doc_id=[" & Key & "]"
