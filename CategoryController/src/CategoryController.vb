@@ -83,6 +83,7 @@ Public Module CategoryController
                 f.Key = cc.lookupInfo.category
                 f.TbBoxRich = cc.segmentControl.targetRT
                 f.ShowDialog()
+                f.Dispose()
                 ' Reloads the list after the editor closes so that edited segments appear.
                 LoadExtendedCategoryList()
             End If
@@ -125,7 +126,7 @@ Public Module CategoryController
     End Class
 
     Public Sub LoadExt(ByRef AL As ArrayList, ByVal Key As String, gcn_SO As Connection)
-        Dim rsX As Recordset
+        Dim rsX As Recordset = Nothing
         Dim cmd As New Command
         Dim ee As Exception
         Try
@@ -144,6 +145,8 @@ Public Module CategoryController
                 rsX.MoveNext()
             Loop
         Catch ee
+        Finally
+            If rsX IsNot Nothing AndAlso rsX.State = ObjectStateEnum.adStateOpen Then rsX.Close()
         End Try
     End Sub
 
