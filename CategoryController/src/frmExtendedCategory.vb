@@ -33,9 +33,9 @@ Public Class frmExtendedCategory
     If Modef Then
       Select Case MsgBox("You have unsaved data, would you like to save it?", MsgBoxStyle.Critical Or MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "Lookup Form")
         Case MsgBoxResult.Yes
-          ' Closing continues after the save, because SaveItem reports no failure.
+          ' Closing continues only when the save succeeded, which SaveItem shows by clearing Modef.
           SaveItem()
-          e.Cancel = False
+          e.Cancel = Modef
         Case MsgBoxResult.No
           e.Cancel = False
         Case MsgBoxResult.Cancel
@@ -104,6 +104,7 @@ Public Class frmExtendedCategory
   Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
     If lvNav.SelectedItems.Count > 0 Then
       SaveItem()
+      If Modef Then Exit Sub
       Modef = False
       NewItem = False
       btnInsert.Enabled = Not NewItem
@@ -122,9 +123,9 @@ Public Class frmExtendedCategory
   End Sub
 
   Sub SaveItem()
-    ' Errors are swallowed here. A failed update still clears Modef, and the caller goes on as if
-    ' it had saved.
-    On Error Resume Next
+    ' A failed update shows the error and leaves Modef set, so the caller can tell it did not
+    ' save.
+    On Error GoTo SaveFailed
     Dim m As ExtVal = lvNav.SelectedItems(0).Tag
     Dim cmd As New ADODB.CommandClass
     cmd.ActiveConnection = gcn_SO
@@ -133,6 +134,10 @@ Public Class frmExtendedCategory
     cmd.CommandText = "update CLOOKUP set extended=? where unique_id=?"
     Dim rs As ADODB.Recordset = cmd.Execute
     Modef = False
+    Exit Sub
+SaveFailed:
+    MsgBox(Err.Description)
+    Modef = True
   End Sub
 
 
@@ -162,6 +167,8 @@ Public Class frmExtendedCategory
       reload(dlg.Title)
     Catch ex As Exception
       MsgBox(ex.ToString)
+    Finally
+      If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
     End Try
   End Sub
 
@@ -177,13 +184,14 @@ Public Class frmExtendedCategory
       Dim rs As ADODB.Recordset = cmd.Execute
       Dim i As Integer = 0
       Do While Not rs.EOF
-        Dim str_id As String = CStr(rs.Fields(0).Value).Trim()
+        Dim str_id As String = Convert.ToString(rs.Fields(0).Value).Trim()
         If Not String.IsNullOrEmpty(str_id) Then
           Dim idv As Integer = IntNull(rs.Fields(0).Value)
           If idv > i Then i = idv
         End If
         rs.MoveNext()
       Loop
+      rs.Close()
       i = i + 1
       Return i
     Catch ex As Exception
@@ -239,6 +247,7 @@ Public Class frmExtendedCategory
       End Try
       reload("")
       tbText.Text = ""
+      Modef = False
       btnDel.Enabled = False
     End If
   End Sub
@@ -302,7 +311,7 @@ Public Class frmExtendedCategory
       Select Case MsgBox("You have unsaved data, would you like to save it?", MsgBoxStyle.Critical Or MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "Lookup Form Validating")
         Case MsgBoxResult.Yes
           btnSave_Click(Nothing, Nothing)
-          e.Cancel = False
+          e.Cancel = Modef
         Case MsgBoxResult.No
           e.Cancel = False
         Case MsgBoxResult.Cancel
