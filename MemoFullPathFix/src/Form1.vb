@@ -18,10 +18,12 @@ Public Class Form1
 
         gcn_SO.CursorLocation = CursorLocationEnum.adUseClient
         rst.Open("xdoc", gcn_SO, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdTable)
+        rst.Close()
 
         cmd.ActiveConnection = gcn_SO
         cmd.CommandText = "select location, doc_id from xdoc"
         rst = cmd.Execute
+        Try
 
         Dim rc As Integer = 0
         Dim i As Integer = 0
@@ -55,6 +57,9 @@ Public Class Form1
             lblTotalRecords.Text = "Total Records: " + i.ToString
             rst.MoveNext()
         End While
+        Finally
+            rst.Close()
+        End Try
 
         Button1.Enabled = True
 
@@ -105,6 +110,7 @@ Public Class Form1
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Button1.Enabled = False
         End Try
     End Sub
 
