@@ -4,7 +4,7 @@ Public Class Form1
     ''' <summary>
     ''' Both the settings lookup and the somerge.exe path are built from this folder.
     ''' </summary>
-    Dim progDir As String = "C:\Program Files (x86)\Second Opinion\"
+    Dim progDir As String = If(Environment.Is64BitOperatingSystem, "C:\Program Files (x86)\Second Opinion\", "C:\Program Files\Second Opinion\")
 
     ''' <summary>
     ''' All the work runs in Load and ends with End, so the form is never shown.
@@ -301,6 +301,9 @@ Public Class Form1
                         somerge.StartInfo = somergeStartInfo
                         somerge.Start()
                         somerge.WaitForExit()
+                        If somerge.ExitCode <> 0 Then
+                            Throw New Exception("somerge.exe did not complete for " & baseDBF)
+                        End If
 
                         Debug.WriteLine("Appended database " & baseDBF & " from " & appendDBF)
                     End If
