@@ -97,9 +97,10 @@ Partial Public Class frmASFORM
             setLastDiagramIndex(SOAnnotationChartControl1.getDiagramIndex(), "ASFORM")
             RBController.clearDisabledFields(Me.Controls)
 
-            Execute("UPDATE ASFORM SET changedate=DATE(" & Now.Year.ToString & "," & Now.Month.ToString & "," & Now.Day.ToString & ") WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORM SET changetime=? WHERE doc_id=?", Now.ToString("HH:mm:ss"), Key)
-            Execute("UPDATE ASFORM SET createdttm=DATETIME(" & Now.Year.ToString & "," & Now.Month.ToString & "," & Now.Day.ToString & "," & Now.Hour.ToString & "," & Now.Minute.ToString & "," & Now.Second.ToString & ") WHERE doc_id=?", Key)
+            Dim stamp As Date = Now
+            Execute("UPDATE ASFORM SET changedate=DATE(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & ") WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM SET changetime=? WHERE doc_id=?", stamp.ToString("HH:mm:ss"), Key)
+            Execute("UPDATE ASFORM SET createdttm=DATETIME(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & "," & stamp.Hour.ToString & "," & stamp.Minute.ToString & "," & stamp.Second.ToString & ") WHERE doc_id=?", Key)
             Execute("UPDATE ASFORM SET studyid = ? WHERE doc_id=?", Me.txtstudyid.Text, Key)
             Execute("UPDATE ASFORM SET visitnum = " & If(String.IsNullOrEmpty(txtVisitNumber.Text), "0", Val(txtVisitNumber.Text).ToString(Globalization.CultureInfo.InvariantCulture)) & " WHERE doc_id=?", Key)
             Execute("UPDATE ASFORM SET mdate = " & dateLiteral(Me.mtxtdate.Text, False) & " WHERE doc_id=?", Key)

@@ -13,9 +13,10 @@ Partial Public Class frmASFORM1
             setLastDiagramIndex(SOAnnotationChartControl1.getDiagramIndex(), "ASFORM1")
             RBController.clearDisabledFields(Me.Controls)
 
-            Execute("UPDATE ASFORM1 SET changedate=DATE(" & Now.Year.ToString & "," & Now.Month.ToString & "," & Now.Day.ToString & ") WHERE doc_id=?", Key)
-            Execute("UPDATE ASFORM1 SET changetime=? WHERE doc_id=?", Now.ToString("HH:mm:ss"), Key)
-            Execute("UPDATE ASFORM1 SET createdttm=DATETIME(" & Now.Year.ToString & "," & Now.Month.ToString & "," & Now.Day.ToString & "," & Now.Hour.ToString & "," & Now.Minute.ToString & "," & Now.Second.ToString & ") WHERE doc_id=?", Key)
+            Dim stamp As Date = Now
+            Execute("UPDATE ASFORM1 SET changedate=DATE(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & ") WHERE doc_id=?", Key)
+            Execute("UPDATE ASFORM1 SET changetime=? WHERE doc_id=?", stamp.ToString("HH:mm:ss"), Key)
+            Execute("UPDATE ASFORM1 SET createdttm=DATETIME(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & "," & stamp.Hour.ToString & "," & stamp.Minute.ToString & "," & stamp.Second.ToString & ") WHERE doc_id=?", Key)
             Execute("UPDATE ASFORM1 SET studyid = ? WHERE doc_id=?", Me.txtstudyid.Text, Key)
             Execute("UPDATE ASFORM1 SET visitnum = " & If(String.IsNullOrEmpty(txtVisitNumber.Text), "0", Val(txtVisitNumber.Text).ToString(Globalization.CultureInfo.InvariantCulture)) & " WHERE doc_id=?", Key)
             Execute("UPDATE ASFORM1 SET mdate = " & dateLiteral(Me.mtxtdate.Text, False) & " WHERE doc_id=?", Key)

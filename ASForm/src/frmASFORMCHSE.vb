@@ -128,13 +128,14 @@ Public Class frmASFORMCHSE
             ' This runs before any control is read, so whatever it changes in the controls is what
             ' gets saved.
             RBController.clearDisabledFields(Me.Controls)
-            ' The date and time parts are put into the SQL as plain numbers taken from the local
-            ' clock. DateTime.Now is read again for each part.
-            QueryString = "UPDATE ASFORMCHSE SET changedate=DATE(" & DateTime.Now.Year.ToString & "," & DateTime.Now.Month.ToString & "," & DateTime.Now.Day.ToString & ") WHERE doc_id=?"
+            ' The date and time parts are put into the SQL as plain numbers taken from one reading
+            ' of the local clock.
+            Dim stamp As DateTime = DateTime.Now
+            QueryString = "UPDATE ASFORMCHSE SET changedate=DATE(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & ") WHERE doc_id=?"
             ExecuteQuery(QueryString, Key)
-            QueryString = "UPDATE ASFORMCHSE SET changetime='" & DateTime.Now.ToString("HH:mm:ss") & "' WHERE doc_id=?"
+            QueryString = "UPDATE ASFORMCHSE SET changetime='" & stamp.ToString("HH:mm:ss") & "' WHERE doc_id=?"
             ExecuteQuery(QueryString, Key)
-            QueryString = "UPDATE ASFORMCHSE SET createdttm=DATETIME(" & DateTime.Now.Year.ToString & "," & DateTime.Now.Month.ToString & "," & DateTime.Now.Day.ToString & "," & DateTime.Now.Hour.ToString & "," & DateTime.Now.Minute.ToString & "," & DateTime.Now.Second.ToString & ") WHERE doc_id=?"
+            QueryString = "UPDATE ASFORMCHSE SET createdttm=DATETIME(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & "," & stamp.Hour.ToString & "," & stamp.Minute.ToString & "," & stamp.Second.ToString & ") WHERE doc_id=?"
             ExecuteQuery(QueryString, Key)
 
 

@@ -518,10 +518,11 @@ Partial Public Class frmASFORMFVMA
             setLastDiagramIndex(SOAnnotationChartControl1.getDiagramIndex(), "ASFORMFVMA")
             RBController.clearDisabledFields(Me.Controls)
             Dim mdate As Date
+            Dim stamp As Date = Now
             With rsData
-                .Fields("changedate").Value = Now.Date
-                .Fields("changetime").Value = Now.ToString("HH:mm:ss")
-                .Fields("createdttm").Value = Now
+                .Fields("changedate").Value = stamp.Date
+                .Fields("changetime").Value = stamp.ToString("HH:mm:ss")
+                .Fields("createdttm").Value = stamp
                 .Fields("studyid").Value = txtstudyid.Text
                 ' A blank date picker stores the empty date.
                 .Fields("mdate").Value = If(Date.TryParse(mtxtdate.Text, mdate), CObj(mdate), DBNull.Value)

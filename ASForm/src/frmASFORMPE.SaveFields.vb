@@ -21,16 +21,17 @@ Partial Public Class frmASFORMPE
             Dim strSQL As String = ""
             ' Year, month and day are passed as separate unpadded numbers. Each part reads
             ' Date.Now again, so the parts come from slightly different instants.
-            strSQL = "UPDATE ASFORMPE SET changedate=DATE(" & Date.Now.Year.ToString & "," & Date.Now.Month.ToString & "," & Date.Now.Day.ToString & ") WHERE doc_id=[" & Key & "]"
+            Dim stamp As Date = Date.Now
+            strSQL = "UPDATE ASFORMPE SET changedate=DATE(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & ") WHERE doc_id=[" & Key & "]"
             gcn_SO.Execute(strSQL)
             ' "HH" is the 24-hour clock with two digits per part, so 3:05:07 PM is stored as
             ' [15:05:07].
-            strSQL = "UPDATE ASFORMPE SET changetime=[" & Date.Now.ToString("HH:mm:ss") & "] WHERE doc_id=[" & Key & "]"
+            strSQL = "UPDATE ASFORMPE SET changetime=[" & stamp.ToString("HH:mm:ss") & "] WHERE doc_id=[" & Key & "]"
             gcn_SO.Execute(strSQL)
 
             'createdttm
             strSQL = "UPDATE ASFORMPE" _
-                & " SET createdttm=DATETIME(" & Date.Now.Year.ToString & "," & Date.Now.Month.ToString & "," & Date.Now.Day.ToString & "," & Date.Now.Hour.ToString & "," & Date.Now.Minute.ToString & "," & Date.Now.Second.ToString & ")" _
+                & " SET createdttm=DATETIME(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & "," & stamp.Hour.ToString & "," & stamp.Minute.ToString & "," & stamp.Second.ToString & ")" _
             & " WHERE doc_id=[" & Key & "]"
             gcn_SO.Execute(strSQL)
 
