@@ -51,7 +51,7 @@ Partial Public Class frmASFORM
 
                 Dim abslocation As String = "" 'new image file
 
-                ' The file name is the hex form of the six-digit yymmdd stamp followed by the hex
+                ' The file name is the hex form of the six-digit yyMMdd stamp followed by the hex
                 ' millisecond (0 to 999, so millisecond 255 adds "FF"). Within one day only the
                 ' millisecond part changes, so the loop keeps reading the clock until it produces
                 ' a name with no existing .jpg.
@@ -72,7 +72,7 @@ Partial Public Class frmASFORM
                 End While
 
                 'save image as {timestamp}.jpg
-                image.Save(abslocation & ".jpg")
+                image.Save(abslocation & ".jpg", Imaging.ImageFormat.Jpeg)
 
                 workingFolderDoc.source = "ASForm Doc ID: " + Key
 

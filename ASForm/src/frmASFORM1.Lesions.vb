@@ -56,9 +56,9 @@ Partial Public Class frmASFORM1
                 Do
                     'Find a filename that does not currently exist
                     myDate = Now()
-                    ' The "yymmdd" string is converted to a Long, so a result such as "240315"
+                    ' The "yyMMdd" string is converted to a Long, so a result such as "240315"
                     ' becomes 240315 and Hex gives "3AABB".
-                    intTime = Format(myDate, "yymmdd")
+                    intTime = Format(myDate, "yyMMdd")
                     ' The hex of the current millisecond (0 to 999, at most "3E7") is appended, so
                     ' a retry a moment later produces a different name.
                     hexTime = Hex(intTime) & Hex(Date.Now.Millisecond)

@@ -57,7 +57,7 @@ Partial Public Class frmASFORM6MMA
                     path = doc.abslocation & docname
                     fileExists = File.Exists(path & ".jpg")
                 Loop While fileExists = True
-                image.Save(path & ".jpg")
+                image.Save(path & ".jpg", Imaging.ImageFormat.Jpeg)
                 ' This links the stored image back to the form record through Key.
                 doc.source = "ASFORM6MMA Doc ID: " & Key
                 doc.Type = "IMAGE"

@@ -209,9 +209,9 @@ Partial Public Class frmASFORM6MTA
                 Dim doc As Object = g_ManagerApplication.AllFolders.Folder.Documents.Add("", "IMAGE", "", "")
                 Dim path As String
                 Do
-                    path = doc.abslocation & Hex(CLng(Format(Now, "yymmdd"))) & Hex(Date.Now.Millisecond)
+                    path = doc.abslocation & Hex(CLng(Format(Now, "yyMMdd"))) & Hex(Date.Now.Millisecond)
                 Loop While IO.File.Exists(path & ".jpg")
-                image.Save(path & ".jpg")
+                image.Save(path & ".jpg", Imaging.ImageFormat.Jpeg)
                 doc.source = "ASFORM6MTA Doc ID: " & Key
                 doc.Type = "IMAGE"
                 ' Only the file name: the folder comes from the document.

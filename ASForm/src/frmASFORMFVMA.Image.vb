@@ -52,7 +52,7 @@ Partial Public Class frmASFORMFVMA
                     fileExists = (System.IO.File.Exists(path & ".jpg"))
                 Loop Until fileExists = False
 
-                image.Save(path & ".jpg")
+                image.Save(path & ".jpg", Imaging.ImageFormat.Jpeg)
                 NewDocument.source = "ASFORMFVMA Doc ID: " & Key
                 NewDocument.Type = "IMAGE"
 

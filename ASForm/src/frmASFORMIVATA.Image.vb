@@ -33,11 +33,11 @@ Partial Public Class frmASFORMIVATA
                 strPath = ""
                 Do
                     Dim dat = DateAndTime.Now
-                    dateNumber = Format(dat, "yymmdd")
+                    dateNumber = Format(dat, "yyMMdd")
                     docName = Hex(dateNumber) & Hex(DateTime.Now.Millisecond)
                     strPath = objDocument.abslocation & docName
                 Loop While IO.File.Exists(strPath & ".jpg")
-                image.Save(strPath & ".jpg")
+                image.Save(strPath & ".jpg", Imaging.ImageFormat.Jpeg)
                 objDocument.source = "ASFORMIVATA Doc ID: " & Key
                 objDocument.Type = "IMAGE"
                 objFile = New FileInfo(strPath & ".jpg")

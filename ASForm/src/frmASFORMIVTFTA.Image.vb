@@ -35,7 +35,7 @@ Partial Public Class frmASFORMIVTFTA
                     ImageFileHEX = Hex(ImageFileNumber) & Hex(Date.Now.Millisecond)
                     FileName = ImageDocument.abslocation & ImageFileHEX
                 Loop While System.IO.File.Exists(FileName & ".jpg")
-                image.Save(FileName & ".jpg")
+                image.Save(FileName & ".jpg", Imaging.ImageFormat.Jpeg)
                 ImageDocument.source = "ASFORMIVTFTA Doc ID: " & Key
                 ImageDocument.Type = "IMAGE"
 

@@ -40,13 +40,13 @@ Partial Public Class frmASGenHRA
           Dim datenow As Long
           Dim dateHex As String
           Dim stamp As Date = Now
-          datenow = Format(stamp, "yymmdd")
+          datenow = Format(stamp, "yyMMdd")
           dateHex = Hex(datenow) & Hex(Date.Now.Millisecond)
 
           ImageName = NewImage.abslocation & dateHex
         Loop Until File.Exists(ImageName & ".jpg") = False
 
-        image.Save(ImageName & ".jpg")
+        image.Save(ImageName & ".jpg", Imaging.ImageFormat.Jpeg)
         NewImage.source = "ASGENHRA Doc ID: " & Key
         NewImage.Type = "IMAGE"
         Dim FR As New FileInfo(ImageName & ".jpg")
