@@ -31,6 +31,7 @@ Partial Public Class frmASFORM
 
         If obj Is Nothing Then
             'No document was created.
+            Return False
         Else
             '----------------------------------
             'Add History record
@@ -50,11 +51,13 @@ Partial Public Class frmASFORM
 
                 rs.Update()
                 ' Update the HISTORY record with appropriate information.
-                UpdateDoc(rs)
+                If Not UpdateDoc(rs) Then Return False
 
             Catch ex As Exception
                 MsgBox(ex.ToString)
                 Return False
+            Finally
+                If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
             End Try
         End If
         Return True
@@ -76,10 +79,13 @@ Partial Public Class frmASFORM
                 Return UpdateDoc(rs)
             Else
                 MsgBox("Cannot update")
+                Return False
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
             Return False
+        Finally
+            If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
         End Try
         Return True
     End Function

@@ -284,7 +284,7 @@ Partial Public Class frmASFORM6MMA
                     rs.Fields("DOC_ID").Value = Key
                     rs.Update()
 
-                    UpdateDoc(rs)
+                    If Not UpdateDoc(rs) Then Exit Function
                 Catch ex As Exception
                     ' Any failure in the insert or in filling the row returns False, which keeps
                     ' the form open.

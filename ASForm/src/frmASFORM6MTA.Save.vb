@@ -29,7 +29,7 @@ Partial Public Class frmASFORM6MTA
                 rsTemp.Fields("FLD_ID").Value = ObjDoc.fld_id
                 rsTemp.Fields("DOC_ID").Value = Key
                 rsTemp.Update()
-                UpdateDoc(rsTemp)
+                If Not UpdateDoc(rsTemp) Then Return False
             Catch ex As Exception
                 MsgBox(ex.ToString())
                 Return False

@@ -103,10 +103,13 @@ Public Class frmASFORMCHRR
                 Return UpdateDoc(rsData)
             Else
                 MsgBox("Cannot update")
+                Return False
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
             Return False
+        Finally
+            If rsData.State <> ADODB.ObjectStateEnum.adStateClosed Then rsData.Close()
         End Try
 
         Return True

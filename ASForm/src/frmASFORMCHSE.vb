@@ -69,11 +69,15 @@ Public Class frmASFORMCHSE
                     rs.Update()
                     ' The field values are written by the same code that saves an edit, so a new
                     ' document and an edited one store their fields the same way.
-                    UpdateDoc(rs)
+                    If Not UpdateDoc(rs) Then Return False
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                     Return False
+                Finally
+                    If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
                 End Try
+            Else
+                Return False
             End If
             Return True
         Else
@@ -98,10 +102,13 @@ Public Class frmASFORMCHSE
                 Return UpdateDoc(rs)
             Else
                 MsgBox("Cannot update")
+                Return False
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
             Return False
+        Finally
+            If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
         End Try
         Return True
     End Function

@@ -30,13 +30,15 @@ Partial Public Class frmASFORMIVATA
                     rsSO.Update()
 
                     ' After Update the recordset is still on the newly added row.
-                    UpdateDoc(rsSO)
+                    If Not UpdateDoc(rsSO) Then Return False
                 Catch ex As Exception
                     Call MsgBox(ex.ToString)
                     Return False
                 Finally
                     If rsSO.State <> ADODB.ObjectStateEnum.adStateClosed Then rsSO.Close()
                 End Try
+            Else
+                Return False
             End If
 
             AddDoc = True

@@ -195,9 +195,11 @@ Partial Public Class frmASFORMIVTFTA
             Catch ex As Exception
                 MsgBox(ex.ToString)
                 Return False
+            Finally
+                If rsSO.State <> ADODB.ObjectStateEnum.adStateClosed Then rsSO.Close()
             End Try
         End If
-        Return True
+        Return False
     End Function
 
     ''' <summary>Saves into the existing row of Key.</summary>
@@ -212,9 +214,12 @@ Partial Public Class frmASFORMIVTFTA
             rsSO.Open(cmd, , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rsSO.EOF Then Return UpdateDoc(rsSO)
             MsgBox("Cannot update")
+            Return False
         Catch ex As Exception
             MsgBox(ex.ToString)
             Return False
+        Finally
+            If rsSO.State <> ADODB.ObjectStateEnum.adStateClosed Then rsSO.Close()
         End Try
         Return True
     End Function

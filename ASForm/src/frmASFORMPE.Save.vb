@@ -89,7 +89,7 @@ Partial Public Class frmASFORMPE
                     rs.Fields("FLD_ID").Value = Doc.fld_id
                     rs.Fields("DOC_ID").Value = Key
                     rs.Update()
-                    UpdateDoc(rs)
+                    If Not UpdateDoc(rs) Then Exit Function
                 Catch ex As Exception
                     ' The error is shown and the function returns False, so the form stays open.
                     MsgBox(ex.ToString)
