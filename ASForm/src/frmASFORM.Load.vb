@@ -454,6 +454,7 @@ Partial Public Class frmASFORM
                 MsgBox("Record cannot be found!", MsgBoxStyle.Exclamation)
                 Me.Close()
             End If
+            CmdRst.Close()
         End If
     End Sub
 

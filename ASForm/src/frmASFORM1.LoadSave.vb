@@ -157,6 +157,7 @@ Partial Public Class frmASFORM1
                 MsgBox("Record cannot be found!", MsgBoxStyle.Exclamation)
                 Me.Close()
             End If
+            CmdRst.Close()
         End If
     End Sub
 

@@ -44,6 +44,7 @@ Partial Public Class frmASFORM6MTA
         If rs.EOF Then
             MsgBox("Record cannot be found!", MsgBoxStyle.Exclamation)
             Me.Close()
+            rs.Close()
             Return
         End If
 
@@ -186,6 +187,7 @@ Partial Public Class frmASFORM6MTA
         setDiagramsOnChartControl(CInt(StrNull(rs.Fields("idiagram").Value, "3")))
         SOAnnotationChartControl1.setSerializedAnnotations(LoadAndFixAnnotationsFromDBToFile(rs, "ASFORM6MTA", Key, "annotation").JSONAnnotations, False, False)
         SOAnnotationChartControl1.setCytologyFields(AllAnnotationsDAL.getCytologyFields(Key))
+        rs.Close()
     End Sub
 
     ''' <summary>

@@ -266,6 +266,7 @@ Public Class frmASFORMCHSE
                 Me.Close()
             End If
         End If
+        rs.Close()
     End Sub
 
 

@@ -148,6 +148,7 @@ Partial Public Class frmASFORMIVATA
         If CmdRst.EOF Then
             MsgBox("Record cannot be found!", MsgBoxStyle.Exclamation)
             Me.Close()
+            CmdRst.Close()
             Exit Sub
         End If
 
@@ -168,6 +169,7 @@ Partial Public Class frmASFORMIVATA
         Dim serializedAnnotations As soa2Info = LoadAndFixAnnotationsFromDBToFile(CmdRst, "ASFORMIVATA", Key, "annotation")
         SOAnnotationChartControl1.setSerializedAnnotations(serializedAnnotations.JSONAnnotations, False, False)
         SOAnnotationChartControl1.setCytologyFields(AllAnnotationsDAL.getCytologyFields(Key))
+        CmdRst.Close()
     End Sub
 
     ''' <summary>

@@ -149,6 +149,7 @@ Partial Public Class frmASFORMIVTFTA
         If CmdRst.EOF Then
             MsgBox("Record cannot be found!", MsgBoxStyle.Exclamation)
             Me.Close()
+            CmdRst.Close()
             Exit Sub
         End If
 
@@ -172,6 +173,7 @@ Partial Public Class frmASFORMIVTFTA
         Dim serializedAnnotations As soa2Info = LoadAndFixAnnotationsFromDBToFile(CmdRst, "ASFORMIVTFTA", Key, "annotation")
         SOAnnotationChartControl1.setSerializedAnnotations(serializedAnnotations.JSONAnnotations, False, False)
         SOAnnotationChartControl1.setCytologyFields(AllAnnotationsDAL.getCytologyFields(Key))
+        CmdRst.Close()
     End Sub
 
     ''' <summary>

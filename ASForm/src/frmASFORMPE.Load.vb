@@ -67,6 +67,7 @@ Partial Public Class frmASFORMPE
         If CmdRst.EOF Then
             MsgBox("Record cannot be found!", MsgBoxStyle.Exclamation)
             Me.Close()
+            CmdRst.Close()
             Exit Sub
         End If
 
@@ -84,6 +85,7 @@ Partial Public Class frmASFORMPE
         If DateNull(CmdRst.Fields("pregtmperf").Value) <> "" Then pregtmperf.Checked = True : pregtmperf.Value = CmdRst.Fields("pregtmperf").Value
         ddlPregTestType.Text = CmdRst.Fields("pregtsttyp").Value.ToString.Trim
         ddlPregPerfBy.Text = CmdRst.Fields("pregperfby").Value.ToString.Trim
+        CmdRst.Close()
     End Sub
 
 End Class

@@ -247,6 +247,7 @@ Partial Public Class frmASGenHRA
         MsgBox("Record cannot be found!", MsgBoxStyle.Exclamation)
         Me.Close()
       End If
+      CmdRst.Close()
     End If
   End Sub
 
