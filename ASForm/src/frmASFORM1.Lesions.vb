@@ -181,6 +181,8 @@ Partial Public Class frmASFORM1
             form.SoAnnotationChartControl1.getSOAnnotationChartInstance.DeleteAllLockedAndOrangeRedAnnotations()
             SOAnnotationChartControl1 = form.SoAnnotationChartControl1
             _diagramIndex = SOAnnotationChartControl1.getDiagramIndex()
+        Else
+            form.Dispose()
         End If
         form = Nothing
     End Sub

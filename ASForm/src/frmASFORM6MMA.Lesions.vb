@@ -85,6 +85,8 @@ Partial Public Class frmASFORM6MMA
             ' with its annotations and cytology fields.
             SOAnnotationChartControl1 = frmLI.SoAnnotationChartControl1
             _diagramIndex = SOAnnotationChartControl1.getDiagramIndex()
+        Else
+            frmLI.Dispose()
         End If
         frmLI = Nothing
 

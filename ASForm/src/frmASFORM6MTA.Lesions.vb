@@ -74,6 +74,8 @@ Partial Public Class frmASFORM6MTA
             ' back.
             SOAnnotationChartControl1 = frmLI.SoAnnotationChartControl1
             _diagramIndex = SOAnnotationChartControl1.getDiagramIndex()
+        Else
+            frmLI.Dispose()
         End If
         frmLI = Nothing
     End Sub

@@ -288,6 +288,8 @@ Partial Class frmASFORMFVMA
             newChildForm.SoAnnotationChartControl1.getSOAnnotationChartInstance().DeleteAllLockedAndOrangeRedAnnotations()
             Me.SOAnnotationChartControl1 = newChildForm.SoAnnotationChartControl1
             Me._diagramIndex = Me.SOAnnotationChartControl1.getDiagramIndex
+        Else
+            newChildForm.Dispose()
         End If
 
         newChildForm = Nothing

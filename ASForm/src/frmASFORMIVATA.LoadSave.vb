@@ -92,6 +92,8 @@ Partial Public Class frmASFORMIVATA
             frmLI.SoAnnotationChartControl1.getSOAnnotationChartInstance.DeleteAllLockedAndOrangeRedAnnotations()
             SOAnnotationChartControl1 = frmLI.SoAnnotationChartControl1
             _diagramIndex = SOAnnotationChartControl1.getDiagramIndex()
+        Else
+            frmLI.Dispose()
         End If
         frmLI = Nothing
     End Sub

@@ -69,6 +69,8 @@ Partial Public Class frmASFORMIVTFTA
             ' untouched.
             SOAnnotationChartControl1 = lesionInput.SoAnnotationChartControl1
             _diagramIndex = SOAnnotationChartControl1.getDiagramIndex
+        Else
+            lesionInput.Dispose()
         End If
 
         lesionInput = Nothing

@@ -302,6 +302,8 @@ Partial Public Class frmASGenHRA
             ' read annotations and cytology from the adopted control.
             SOAnnotationChartControl1 = diagramInputForm.SoAnnotationChartControl1
             _diagramIndex = SOAnnotationChartControl1.getDiagramIndex
+        Else
+            diagramInputForm.Dispose()
         End If
         diagramInputForm = Nothing
 

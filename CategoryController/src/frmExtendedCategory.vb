@@ -165,6 +165,7 @@ SaveFailed:
       ' Runs even when the dialog was declined. It reselects the entry whose text matches the
       ' title.
       reload(dlg.Title)
+      dlg.Dispose()
     Catch ex As Exception
       MsgBox(ex.ToString)
     Finally
