@@ -1,6 +1,6 @@
 ' The 6 month visits (monitoring, treatment) and the interim monitoring visit as AddDocument and
 ' OpenDocument open them: their fields saved and loaded, Cancel, a radio-button link, and a lesion
-' drawn through Lesions saved with its file, summary, rows and Summary Image.
+' drawn through Lesions saved with its file, summary, rows and Summary Image (a JPEG named by date).
 Public Class SixMonthVisitTests
     Implements IDisposable
 
@@ -139,6 +139,10 @@ Public Class SixMonthVisitTests
         Assert.Contains("Lesion 1: Left Posterior", CStr(run.Value("select annsummary from " & doctype & " where doc_id=?", key)))
         Assert.Equal(1L, run.Value("select count(*) from Lesionannotations where doc_id=?", key))
         Assert.Equal(doctype & " Doc ID: " & key, run.Value("select source from xdoc where doctype='IMAGE'"))
+        ' The Summary Image: named from the hex of today's yyMMdd and saved as a JPEG (FF D8).
+        Dim image As String = run.Value("select location from xdoc where doctype='IMAGE'")
+        Assert.StartsWith(Hex(CLng(Format(Date.Today, "yyMMdd"))), image)
+        Assert.Equal(New Byte() {&HFF, &HD8}, IO.File.ReadAllBytes(Path.Combine(run.Folder.documents.Locate(key, 0).AbsLocation, image)).Take(2).ToArray())
 
         form = run.OpenDocument(key)
         AddIn.InDialog(Of frmLesionInput)(form, "btnLesions", Sub(editor) Assert.Single(editor.SoAnnotationChartControl1.getAnnotationList().MarkerAnnotations), "Cancel")
