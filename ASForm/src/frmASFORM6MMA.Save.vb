@@ -43,180 +43,166 @@ Partial Public Class frmASFORM6MMA
     End Sub
 
     Private Sub buildRBControls()
-        Dim c2 As RBController
+        Dim radioController As RBController
 
-        Dim temp2 As List(Of System.Windows.Forms.CheckBox)
-        Dim c3 As RBController
+        Dim checkBoxController As RBController
 
         ' Each controller takes a first list and a second list of choices, plus the controls added
-        ' to it. The c2 and c3 variables are overwritten throughout, and this method keeps no
-        ' reference to any controller.
-        c2 = New RBController(New List(Of RadioButton) From {rbrtnhsily}, New List(Of RadioButton) From {rbrtnhsiln, rbaspna})
-        c2.AddControl(txtrtnhsil)
+        ' to it. The radioController and checkBoxController variables are overwritten throughout,
+        ' and this method keeps no reference to any controller.
+        radioController = New RBController(New List(Of RadioButton) From {rbrtnhsily}, New List(Of RadioButton) From {rbrtnhsiln, rbaspna})
+        radioController.AddControl(txtrtnhsil)
 
-        c2 = New RBController(New List(Of RadioButton) From {rbanswabn}, New List(Of RadioButton) From {rbanswaby})
-        c2.AddControl(txtanswab)
+        radioController = New RBController(New List(Of RadioButton) From {rbanswabn}, New List(Of RadioButton) From {rbanswaby})
+        radioController.AddControl(txtanswab)
 
-        c2 = New RBController(New List(Of RadioButton) From {rbaspy}, New List(Of RadioButton) From {rbaspn, rbaspna})
-        c2.AddControl(chasppord)
-        c2.AddControl(chaspitch)
-        c2.AddControl(chasplure)
-        c2.AddControl(chasppdras)
-        c2.AddControl(chaspirrit)
-        c2.AddControl(chaspbleed)
-        c2.AddControl(chasppdbm)
-        c2.AddControl(chaspother)
+        radioController = New RBController(New List(Of RadioButton) From {rbaspy}, New List(Of RadioButton) From {rbaspn, rbaspna})
+        radioController.AddControl(chasppord)
+        radioController.AddControl(chaspitch)
+        radioController.AddControl(chasplure)
+        radioController.AddControl(chasppdras)
+        radioController.AddControl(chaspirrit)
+        radioController.AddControl(chaspbleed)
+        radioController.AddControl(chasppdbm)
+        radioController.AddControl(chaspother)
 
 
         ' The first list is empty, so only the No and N/A choices drive txtaspoth here. The
         ' checkbox controller below also governs the same text box.
-        c2 = New RBController(New List(Of RadioButton), New List(Of RadioButton) From {rbaspn, rbaspna})
-        c2.AddControl(txtaspoth)
+        radioController = New RBController(New List(Of RadioButton), New List(Of RadioButton) From {rbaspn, rbaspna})
+        radioController.AddControl(txtaspoth)
         'fix so checkbox works with rb
-        temp2 = New List(Of CheckBox) From {chaspother}
-        c3 = New RBController(temp2, New List(Of CheckBox))
-        c3.AddControl(txtaspoth)
+        checkBoxController = New RBController(New List(Of CheckBox) From {chaspother}, New List(Of CheckBox))
+        checkBoxController.AddControl(txtaspoth)
 
 
-        c2 = New RBController(New List(Of RadioButton) From {rbdnn}, New List(Of RadioButton) From {rbdny, rbdnna})
+        radioController = New RBController(New List(Of RadioButton) From {rbdnn}, New List(Of RadioButton) From {rbdny, rbdnna})
         ' This takes every checkbox in GroupBox9, including chdnfpod and chdnother. Each of those
         ' then gets its own checkbox controller for its text box.
         For Each c As Control In GroupBox9.Controls
             If TypeOf c Is CheckBox Then
-                c2.AddControl(c)
+                radioController.AddControl(c)
             End If
         Next
 
         'fix so checkbox works with rb
-        c2 = New RBController(New List(Of RadioButton), New List(Of RadioButton) From {rbdny, rbdnna})
-        c2.AddControl(txtdnfpod)
-        temp2 = New List(Of CheckBox) From {chdnfpod}
-        c3 = New RBController(temp2, New List(Of CheckBox))
-        c3.AddControl(txtdnfpod)
+        radioController = New RBController(New List(Of RadioButton), New List(Of RadioButton) From {rbdny, rbdnna})
+        radioController.AddControl(txtdnfpod)
+        checkBoxController = New RBController(New List(Of CheckBox) From {chdnfpod}, New List(Of CheckBox))
+        checkBoxController.AddControl(txtdnfpod)
 
-        c2 = New RBController(New List(Of RadioButton), New List(Of RadioButton) From {rbdny, rbdnna})
-        c2.AddControl(txtdnother)
+        radioController = New RBController(New List(Of RadioButton), New List(Of RadioButton) From {rbdny, rbdnna})
+        radioController.AddControl(txtdnother)
         'fix so checkbox works with rb
-        temp2 = New List(Of CheckBox) From {chdnother}
-        c3 = New RBController(temp2, New List(Of CheckBox))
-        c3.AddControl(txtdnother)
+        checkBoxController = New RBController(New List(Of CheckBox) From {chdnother}, New List(Of CheckBox))
+        checkBoxController.AddControl(txtdnother)
 
-        c2 = New RBController(New List(Of RadioButton), New List(Of RadioButton) From {rbhraay})
+        radioController = New RBController(New List(Of RadioButton), New List(Of RadioButton) From {rbhraay})
         ' GroupBox16 is registered twice, once against rbhraay and once against rbhraan, with
         ' different flag sets.
-        c2.AddControlsFromGroupBox(GroupBox16, True, True, False, True, True, True, False, True)
-        c2 = New RBController(New List(Of RadioButton) From {rbhraan}, New List(Of RadioButton))
-        c2.AddControlsFromGroupBox(GroupBox16, False, True, False, False, False, False, False, True)
+        radioController.AddControlsFromGroupBox(GroupBox16, True, True, False, True, True, True, False, True)
+        radioController = New RBController(New List(Of RadioButton) From {rbhraan}, New List(Of RadioButton))
+        radioController.AddControlsFromGroupBox(GroupBox16, False, True, False, False, False, False, False, True)
 
         'fix so checkbox works with rb
-        temp2 = New List(Of CheckBox) From {cbhraaoth}
-        c3 = New RBController(temp2, New List(Of CheckBox))
-        c3.AddControl(txthraaoth)
+        checkBoxController = New RBController(New List(Of CheckBox) From {cbhraaoth}, New List(Of CheckBox))
+        checkBoxController.AddControl(txthraaoth)
 
 
-        c2 = New RBController(New List(Of RadioButton) From {rbosfy}, New List(Of RadioButton) From {rbosfn})
-        c2.AddControl(chosfble)
-        c2.AddControl(chosfinf)
-        c2.AddControl(chosfhem)
-        c2.AddControl(chosffi)
-        c2.AddControl(chosffis)
-        c2.AddControl(chosfsc)
-        c2.AddControl(chosfhsv)
-        c2.AddControl(chosfexc)
-        c2.AddControl(chosfoth)
+        radioController = New RBController(New List(Of RadioButton) From {rbosfy}, New List(Of RadioButton) From {rbosfn})
+        radioController.AddControl(chosfble)
+        radioController.AddControl(chosfinf)
+        radioController.AddControl(chosfhem)
+        radioController.AddControl(chosffi)
+        radioController.AddControl(chosffis)
+        radioController.AddControl(chosfsc)
+        radioController.AddControl(chosfhsv)
+        radioController.AddControl(chosfexc)
+        radioController.AddControl(chosfoth)
 
 
         'All Osf rb
-        c2 = New RBController(New List(Of RadioButton), New List(Of RadioButton) From {rbosfn})
-        c2.AddControl(rbosfblei)
-        c2.AddControl(rbosfblep)
-        c2.AddControl(rbosfinfi)
-        c2.AddControl(rbosfinfp)
-        c2.AddControl(rbosfhemi)
-        c2.AddControl(rbosfhemp)
-        c2.AddControl(rbosffii)
-        c2.AddControl(rbosffip)
-        c2.AddControl(rbosffisi)
-        c2.AddControl(rbosffisp)
-        c2.AddControl(rbosfsci)
-        c2.AddControl(rbosfscp)
-        c2.AddControl(rbosfhsvi)
-        c2.AddControl(rbosfhsvp)
-        c2.AddControl(rbosfexci)
-        c2.AddControl(rbosfexcp)
-        c2.AddControl(rbosfothi)
-        c2.AddControl(rbosfothp)
+        radioController = New RBController(New List(Of RadioButton), New List(Of RadioButton) From {rbosfn})
+        radioController.AddControl(rbosfblei)
+        radioController.AddControl(rbosfblep)
+        radioController.AddControl(rbosfinfi)
+        radioController.AddControl(rbosfinfp)
+        radioController.AddControl(rbosfhemi)
+        radioController.AddControl(rbosfhemp)
+        radioController.AddControl(rbosffii)
+        radioController.AddControl(rbosffip)
+        radioController.AddControl(rbosffisi)
+        radioController.AddControl(rbosffisp)
+        radioController.AddControl(rbosfsci)
+        radioController.AddControl(rbosfscp)
+        radioController.AddControl(rbosfhsvi)
+        radioController.AddControl(rbosfhsvp)
+        radioController.AddControl(rbosfexci)
+        radioController.AddControl(rbosfexcp)
+        radioController.AddControl(rbosfothi)
+        radioController.AddControl(rbosfothp)
 
-        c2.AddControl(txtosfble)
-        c2.AddControl(txtosfinf)
-        c2.AddControl(txtosfhem)
-        c2.AddControl(txtosffi)
-        c2.AddControl(txtosffis)
-        c2.AddControl(txtosfsc)
-        c2.AddControl(txtosfhsv)
-        c2.AddControl(txtosfexc)
-        c2.AddControl(txtosfoth)
+        radioController.AddControl(txtosfble)
+        radioController.AddControl(txtosfinf)
+        radioController.AddControl(txtosfhem)
+        radioController.AddControl(txtosffi)
+        radioController.AddControl(txtosffis)
+        radioController.AddControl(txtosfsc)
+        radioController.AddControl(txtosfhsv)
+        radioController.AddControl(txtosfexc)
+        radioController.AddControl(txtosfoth)
 
-        temp2 = New List(Of CheckBox) From {chosfble}
-        c3 = New RBController(temp2, New List(Of CheckBox))
-        c3.AddControl(rbosfblei)
-        c3.AddControl(rbosfblep)
-        c3.AddControl(txtosfble)
+        checkBoxController = New RBController(New List(Of CheckBox) From {chosfble}, New List(Of CheckBox))
+        checkBoxController.AddControl(rbosfblei)
+        checkBoxController.AddControl(rbosfblep)
+        checkBoxController.AddControl(txtosfble)
 
-        temp2 = New List(Of CheckBox) From {chosfinf}
-        c3 = New RBController(temp2, New List(Of CheckBox))
-        c3.AddControl(rbosfinfi)
-        c3.AddControl(rbosfinfp)
-        c3.AddControl(txtosfinf)
+        checkBoxController = New RBController(New List(Of CheckBox) From {chosfinf}, New List(Of CheckBox))
+        checkBoxController.AddControl(rbosfinfi)
+        checkBoxController.AddControl(rbosfinfp)
+        checkBoxController.AddControl(txtosfinf)
 
-        temp2 = New List(Of CheckBox) From {chosfhem}
-        c3 = New RBController(temp2, New List(Of CheckBox))
-        c3.AddControl(rbosfhemi)
-        c3.AddControl(rbosfhemp)
-        c3.AddControl(txtosfhem)
+        checkBoxController = New RBController(New List(Of CheckBox) From {chosfhem}, New List(Of CheckBox))
+        checkBoxController.AddControl(rbosfhemi)
+        checkBoxController.AddControl(rbosfhemp)
+        checkBoxController.AddControl(txtosfhem)
 
-        temp2 = New List(Of CheckBox) From {chosffi}
-        c3 = New RBController(temp2, New List(Of CheckBox))
-        c3.AddControl(rbosffii)
-        c3.AddControl(rbosffip)
-        c3.AddControl(txtosffi)
+        checkBoxController = New RBController(New List(Of CheckBox) From {chosffi}, New List(Of CheckBox))
+        checkBoxController.AddControl(rbosffii)
+        checkBoxController.AddControl(rbosffip)
+        checkBoxController.AddControl(txtosffi)
 
-        temp2 = New List(Of CheckBox) From {chosffis}
-        c3 = New RBController(temp2, New List(Of CheckBox))
-        c3.AddControl(rbosffisi)
-        c3.AddControl(rbosffisp)
-        c3.AddControl(txtosffis)
+        checkBoxController = New RBController(New List(Of CheckBox) From {chosffis}, New List(Of CheckBox))
+        checkBoxController.AddControl(rbosffisi)
+        checkBoxController.AddControl(rbosffisp)
+        checkBoxController.AddControl(txtosffis)
 
-        temp2 = New List(Of CheckBox) From {chosfsc}
-        c3 = New RBController(temp2, New List(Of CheckBox))
-        c3.AddControl(rbosfsci)
-        c3.AddControl(rbosfscp)
-        c3.AddControl(txtosfsc)
+        checkBoxController = New RBController(New List(Of CheckBox) From {chosfsc}, New List(Of CheckBox))
+        checkBoxController.AddControl(rbosfsci)
+        checkBoxController.AddControl(rbosfscp)
+        checkBoxController.AddControl(txtosfsc)
 
 
-        temp2 = New List(Of CheckBox) From {chosfhsv}
-        c3 = New RBController(temp2, New List(Of CheckBox))
-        c3.AddControl(rbosfhsvi)
-        c3.AddControl(rbosfhsvp)
-        c3.AddControl(txtosfhsv)
+        checkBoxController = New RBController(New List(Of CheckBox) From {chosfhsv}, New List(Of CheckBox))
+        checkBoxController.AddControl(rbosfhsvi)
+        checkBoxController.AddControl(rbosfhsvp)
+        checkBoxController.AddControl(txtosfhsv)
 
 
-        temp2 = New List(Of CheckBox) From {chosfexc}
-        c3 = New RBController(temp2, New List(Of CheckBox))
-        c3.AddControl(rbosfexci)
-        c3.AddControl(rbosfexcp)
-        c3.AddControl(txtosfexc)
+        checkBoxController = New RBController(New List(Of CheckBox) From {chosfexc}, New List(Of CheckBox))
+        checkBoxController.AddControl(rbosfexci)
+        checkBoxController.AddControl(rbosfexcp)
+        checkBoxController.AddControl(txtosfexc)
 
-        temp2 = New List(Of CheckBox) From {chosfoth}
-        c3 = New RBController(temp2, New List(Of CheckBox))
-        c3.AddControl(rbosfothi)
-        c3.AddControl(rbosfothp)
-        c3.AddControl(txtosfoth)
+        checkBoxController = New RBController(New List(Of CheckBox) From {chosfoth}, New List(Of CheckBox))
+        checkBoxController.AddControl(rbosfothi)
+        checkBoxController.AddControl(rbosfothp)
+        checkBoxController.AddControl(txtosfoth)
 
 
         'pin any adverse events
-        c2 = New RBController(New List(Of RadioButton) From {rbpin}, New List(Of RadioButton) From {})
-        c2.AddControl(txtpiwhy)
+        radioController = New RBController(New List(Of RadioButton) From {rbpin}, New List(Of RadioButton) From {})
+        radioController.AddControl(txtpiwhy)
 
     End Sub
 
