@@ -279,7 +279,7 @@ Public Class ASFormInstaller
                     MigrationProcess.Start()
                     MigrationProcess.WaitForExit()
                     If MigrationProcess.ExitCode <> 0 Then
-                        Throw New Exception("Merge of " & destRelativePath & " into " & sourceRelativePath & " failed with exit code " & CStr(MigrationProcess.ExitCode))
+                        Throw New Exception("Merge of " & destRelativePath & " into " & sourceRelativePath & " failed with exit code " & MigrationProcess.ExitCode)
                     End If
                     Debug.WriteLine("Appended database " & sourceRelativePath & " from " & destRelativePath)
                 End If
