@@ -415,8 +415,6 @@ Partial Public Class frmASFORMFVMA
         ' table row by that value, so the two must stay identical.
         _doc = _folderdocs.Add(Key, "ASFORMFVMA", "", "Int Visit Monitoring")
 
-        If _doc Is Nothing Then Return False
-
 
         If Not _doc Is Nothing Then
 
@@ -454,6 +452,10 @@ Partial Public Class frmASFORMFVMA
                 If _rs.State <> 0 Then _rs.Close()
 
             End Try
+
+        Else
+
+            Return False
 
         End If
 
