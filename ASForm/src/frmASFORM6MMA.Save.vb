@@ -50,7 +50,7 @@ Partial Public Class frmASFORM6MMA
         ' Each controller takes a first list and a second list of choices, plus the controls added
         ' to it. The radioController and checkBoxController variables are overwritten throughout,
         ' and this method keeps no reference to any controller.
-        radioController = New RBController(New List(Of RadioButton) From {rbrtnhsily}, New List(Of RadioButton) From {rbrtnhsiln, rbaspna})
+        radioController = New RBController(New List(Of RadioButton) From {rbrtnhsily}, New List(Of RadioButton) From {rbrtnhsiln})
         radioController.AddControl(txtrtnhsil)
 
         radioController = New RBController(New List(Of RadioButton) From {rbanswabn}, New List(Of RadioButton) From {rbanswaby})

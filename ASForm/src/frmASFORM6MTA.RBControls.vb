@@ -99,7 +99,7 @@ Partial Public Class frmASFORM6MTA
         ' and hide control(s) from the second.
 
 #Region "RECEIVED TREATMENT (NON-HSIL) RADIOBUTTONS"
-        Dim RBRecTxNonHsilY As New RBController(New List(Of RadioButton) From {rbrtnhsily}, New List(Of RadioButton) From {rbrtnhsiln, rbaspna})
+        Dim RBRecTxNonHsilY As New RBController(New List(Of RadioButton) From {rbrtnhsily}, New List(Of RadioButton) From {rbrtnhsiln})
         With RBRecTxNonHsilY
             .AddControl(txtrtnhsil)
         End With

@@ -105,6 +105,20 @@ Public Class SixMonthVisitTests
         AddIn.WaitClosed(form)
         Assert.True(CBool(run.Value("select rbpaacy from ASFORM6MTA where doc_id=?", key)))
         Assert.Equal("", run.Value("select txtpaac from ASFORM6MTA where doc_id=?", key))
+
+        ' The non-HSIL treatment text follows its own answer only, not the anal symptoms' N/A.
+        For Each doctype In {"ASFORM6MMA", "ASFORM6MTA"}
+            Dim visit As Form = run.NewDocument(doctype)
+            key = CObj(visit).Key
+            AddIn.OnForm(visit, Sub()
+                                    Ctl(visit, "rbrtnhsily").Checked = True
+                                    Ctl(visit, "txtrtnhsil").Text = "imiquimod"
+                                    Ctl(visit, "rbaspna").Checked = True
+                                    Ctl(visit, "btnOKTop").PerformClick()
+                                End Sub)
+            AddIn.WaitClosed(visit)
+            Assert.Equal("imiquimod", run.Value("select txtrtnhsil from " & doctype & " where doc_id=?", key))
+        Next
     End Sub
 
     ''' <summary>Clicks Lesions, draws a lesion (Left Posterior) in the lesion editor and keeps it with OK.</summary>
