@@ -479,7 +479,7 @@ namespace SOAnnotationChartForm
         /// </summary>
         private void Complete()
         {
-            MarkerAnnotation.Annotation.ResizeToContent(); MarkerAnnotation.Annotation.Text = this.txtMarkerLabel.Text;
+            MarkerAnnotation.Annotation.Text = this.txtMarkerLabel.Text; MarkerAnnotation.Annotation.ResizeToContent();
             MarkerAnnotation.Descriptors.Descriptors = _chkSummary; MarkerAnnotation.Descriptors.Additional = txtAdditional.Text;
             MarkerAnnotation.nvPairList = this.getNVPairList();
             

@@ -289,8 +289,8 @@ namespace SOAnnotationChartForm
         /// </summary>
         private void Complete()
         {
-            MarkerAnnotation.Annotation.ResizeToContent();
             MarkerAnnotation.Annotation.Text = txtMarkerID.Text;
+            MarkerAnnotation.Annotation.ResizeToContent();
             MarkerAnnotation.Descriptors.Descriptors = "";
             MarkerAnnotation.Descriptors.Additional = txtAdditional.Text;
             MarkerAnnotation.nvPairList = new List<SOAnnotationChart.SummaryNameValuePair>();
