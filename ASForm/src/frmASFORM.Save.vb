@@ -106,7 +106,7 @@ Partial Public Class frmASFORM
             Dim stamp As Date = Now
             Execute("UPDATE ASFORM SET changedate=DATE(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & ") WHERE doc_id=?", Key)
             Execute("UPDATE ASFORM SET changetime=? WHERE doc_id=?", stamp.ToString("HH:mm:ss"), Key)
-            Execute("UPDATE ASFORM SET createdttm=DATETIME(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & "," & stamp.Hour.ToString & "," & stamp.Minute.ToString & "," & stamp.Second.ToString & ") WHERE doc_id=?", Key)
+            If NewDoc Then Execute("UPDATE ASFORM SET createdttm=DATETIME(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & "," & stamp.Hour.ToString & "," & stamp.Minute.ToString & "," & stamp.Second.ToString & ") WHERE doc_id=?", Key)
             Execute("UPDATE ASFORM SET studyid = ? WHERE doc_id=?", Me.txtstudyid.Text, Key)
             Execute("UPDATE ASFORM SET visitnum = " & If(String.IsNullOrEmpty(txtVisitNumber.Text), "0", Val(txtVisitNumber.Text).ToString(Globalization.CultureInfo.InvariantCulture)) & " WHERE doc_id=?", Key)
             Execute("UPDATE ASFORM SET mdate = " & dateLiteral(Me.mtxtdate.Text, False) & " WHERE doc_id=?", Key)

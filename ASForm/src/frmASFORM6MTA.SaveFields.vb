@@ -29,10 +29,10 @@ Partial Class frmASFORM6MTA
             ' written as 14:15:00.
             SQL = "UPDATE ASFORM6MTA SET changetime=[" & stamp.ToString("HH:mm:ss") & "] WHERE doc_id=[" & Key & "]"
             gcn_SO.Execute(SQL)
-            ' createdttm is overwritten with the current moment on every call to UpdateDoc, not
-            ' only the first. Components are unpadded, so a month of 3 appears as 3, not 03.
+            ' createdttm is set to the current moment when the document is new, and an edit keeps
+            ' it. Components are unpadded, so a month of 3 appears as 3, not 03.
             SQL = "UPDATE ASFORM6MTA SET createdttm=DATETIME(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & "," & stamp.Hour.ToString & "," & stamp.Minute.ToString & "," & stamp.Second.ToString & ") WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(SQL)
+            If NewDoc Then gcn_SO.Execute(SQL)
 
             ' Free-text values go through sanitize before being placed between brackets. The same
             ' applies to every txt field and to each annotation summary piece below.

@@ -158,7 +158,7 @@ Public Class frmASFORMCHRR
 
             sql = "UPDATE ASFORMCHRR SET " & _
                 "createdttm=DATETIME(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & "," & stamp.Hour.ToString & "," & stamp.Minute.ToString & "," & stamp.Second.ToString & ") WHERE doc_id=?"
-            ExecuteUpdate(sql)
+            If NewDoc Then ExecuteUpdate(sql)
             sql = "UPDATE ASFORMCHRR SET " & _
                "cbcrneg = " & "(." & cbcrneg.Checked.ToString.Substring(0, 1) & ".) WHERE doc_id=?"
             ExecuteUpdate(sql)

@@ -143,7 +143,7 @@ Public Class frmASFORMCHSE
             QueryString = "UPDATE ASFORMCHSE SET changetime='" & stamp.ToString("HH:mm:ss") & "' WHERE doc_id=?"
             ExecuteQuery(QueryString, Key)
             QueryString = "UPDATE ASFORMCHSE SET createdttm=DATETIME(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & "," & stamp.Hour.ToString & "," & stamp.Minute.ToString & "," & stamp.Second.ToString & ") WHERE doc_id=?"
-            ExecuteQuery(QueryString, Key)
+            If NewDoc Then ExecuteQuery(QueryString, Key)
 
 
             ' Checked.ToString gives "True" or "False", so its first letter builds the literal

@@ -524,7 +524,7 @@ Partial Public Class frmASFORMFVMA
             With rsData
                 .Fields("changedate").Value = stamp.Date
                 .Fields("changetime").Value = stamp.ToString("HH:mm:ss")
-                .Fields("createdttm").Value = stamp
+                If NewDoc Then .Fields("createdttm").Value = stamp
                 .Fields("studyid").Value = txtstudyid.Text
                 ' A blank date picker stores the empty date.
                 .Fields("mdate").Value = If(Date.TryParse(mtxtdate.Text, mdate), CObj(mdate), DBNull.Value)

@@ -188,7 +188,7 @@ Partial Public Class frmASFORMIVATA
             Dim stamp As Date = Now
             Execute("UPDATE ASFORMIVATA SET changedate=DATE(" & stamp.Year & "," & stamp.Month & "," & stamp.Day & ") WHERE doc_id=?", Key)
             Execute("UPDATE ASFORMIVATA SET changetime=? WHERE doc_id=?", stamp.ToString("HH:mm:ss"), Key)
-            Execute("UPDATE ASFORMIVATA SET createdttm=DATETIME(" & stamp.Year & "," & stamp.Month & "," & stamp.Day & "," & stamp.Hour & "," & stamp.Minute & "," & stamp.Second & ") WHERE doc_id=?", Key)
+            If NewDoc Then Execute("UPDATE ASFORMIVATA SET createdttm=DATETIME(" & stamp.Year & "," & stamp.Month & "," & stamp.Day & "," & stamp.Hour & "," & stamp.Minute & "," & stamp.Second & ") WHERE doc_id=?", Key)
             Execute("UPDATE ASFORMIVATA SET studyid = ? WHERE doc_id=?", txtstudyid.Text, Key)
             Execute("UPDATE ASFORMIVATA SET visitnum = " & Val(txtVisitNumber.Text).ToString(Globalization.CultureInfo.InvariantCulture) & " WHERE doc_id=?", Key)
             Execute("UPDATE ASFORMIVATA SET mdate = " & dateLiteral(mtxtdate.Text, False) & " WHERE doc_id=?", Key)

@@ -240,7 +240,7 @@ Partial Public Class frmASFORMIVTFTA
             Dim stamp As Date = Now
             Execute("UPDATE ASFORMIVTFTA SET changedate=DATE(" & stamp.Year & "," & stamp.Month & "," & stamp.Day & ") WHERE doc_id=?", Key)
             Execute("UPDATE ASFORMIVTFTA SET changetime=? WHERE doc_id=?", stamp.ToString("HH:mm:ss"), Key)
-            Execute("UPDATE ASFORMIVTFTA SET createdttm=DATETIME(" & stamp.Year & "," & stamp.Month & "," & stamp.Day & "," & stamp.Hour & "," & stamp.Minute & "," & stamp.Second & ") WHERE doc_id=?", Key)
+            If NewDoc Then Execute("UPDATE ASFORMIVTFTA SET createdttm=DATETIME(" & stamp.Year & "," & stamp.Month & "," & stamp.Day & "," & stamp.Hour & "," & stamp.Minute & "," & stamp.Second & ") WHERE doc_id=?", Key)
             Execute("UPDATE ASFORMIVTFTA SET studyid = ? WHERE doc_id=?", txtstudyid.Text, Key)
             Execute("UPDATE ASFORMIVTFTA SET visitnum = " & Val(txtVisitNumber.Text).ToString(Globalization.CultureInfo.InvariantCulture) & " WHERE doc_id=?", Key)
             Execute("UPDATE ASFORMIVTFTA SET mdate = " & dateLiteral(mtxtdate.Text, False) & " WHERE doc_id=?", Key)

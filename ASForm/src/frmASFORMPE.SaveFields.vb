@@ -33,7 +33,7 @@ Partial Public Class frmASFORMPE
             strSQL = "UPDATE ASFORMPE" _
                 & " SET createdttm=DATETIME(" & stamp.Year.ToString & "," & stamp.Month.ToString & "," & stamp.Day.ToString & "," & stamp.Hour.ToString & "," & stamp.Minute.ToString & "," & stamp.Second.ToString & ")" _
             & " WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(strSQL)
+            If NewDoc Then gcn_SO.Execute(strSQL)
 
             'studyid
             strSQL = "UPDATE ASFORMPE" _

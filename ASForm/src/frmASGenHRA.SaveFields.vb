@@ -26,7 +26,7 @@ Partial Public Class frmASGenHRA
             gcn_SO.Execute(strSQL)
             'updates the database with the creation date of this document
             strSQL = "UPDATE ASGENHRA SET createdttm=DATETIME(" & dtNow.Year.ToString() & "," & dtNow.Month.ToString() & "," & dtNow.Day.ToString() & "," & dtNow.Hour.ToString() & "," & dtNow.Minute.ToString() & "," & dtNow.Second.ToString() & ") WHERE doc_id=[" & Key & "]"
-            gcn_SO.Execute(strSQL)
+            If NewDoc Then gcn_SO.Execute(strSQL)
             'Updating the values for this document
             strSQL = "UPDATE ASGENHRA SET patid = [" & sanitize(txtstudyid.Text) & "] WHERE doc_id=[" & Key & "]"
             gcn_SO.Execute(strSQL)

@@ -55,15 +55,19 @@ Public Class SoManagerTests
         Dim key As String = SaveNewChrr()
         Assert.Equal("ASFORMCHRR", run.Value("select doctype from xdoc where doc_id=?", key))
         Assert.True(CBool(run.Value("select cbcrlsil from ASFORMCHRR where doc_id=?", key)))
+        Assert.Equal(Date.Today, CDate(run.Value("select createdttm from ASFORMCHRR where doc_id=?", key)).Date)
+        run.Value("update ASFORMCHRR set createdttm='2024-01-10 09:00:00' where doc_id=?", key)
 
         Dim form As frmASFORMCHRR = run.OpenDocument(key)
         AddIn.OnForm(form, Sub()
                                Assert.True(form.cbcrlsil.Checked)
                                Assert.False(form.cbcrneg.Checked)
                                Assert.Equal("LSIL on cytology, [repeat] in 6 months", form.txtcrcom.Text)
-                               form.btnCancel.PerformClick()
+                               form.btnOK.PerformClick()
                            End Sub)
         AddIn.WaitClosed(form)
+        ' An edit keeps the time the document was created.
+        Assert.Equal(New Date(2024, 1, 10, 9, 0, 0), CDate(run.Value("select createdttm from ASFORMCHRR where doc_id=?", key)))
     End Sub
 
     <Fact>
